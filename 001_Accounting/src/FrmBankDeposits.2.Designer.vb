@@ -1,0 +1,55 @@
+Partial Class FrmBankDeposits
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TxtNet As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LblLetterAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtNoteDescriptions As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents CmbAccountNameTo As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtTime As System.Windows.Forms.TextBox
+    Friend WithEvents BtnFind As System.Windows.Forms.Button
+    Friend WithEvents BtnPrint As System.Windows.Forms.Button
+    Friend WithEvents BtnUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents BtnEdit As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TxtEntryNo As System.Windows.Forms.TextBox
+    Friend WithEvents TxtID As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TxtCheckNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents CmbBank As System.Windows.Forms.ComboBox
+    Friend WithEvents RECORDSLABEL As Label
+    Friend WithEvents BtnFirst As Button
+    Friend WithEvents BtnLast As Button
+    Friend WithEvents BtnPrevious As Button
+    Friend WithEvents BtnNext As Button
+    Friend WithEvents DTInvoice As Classes.NullableDateTimePicker2
+    Friend WithEvents DtCheck As Classes.NullableDateTimePicker1
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents DGVINVOICE As DataGridView
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents BtnAddItem As Button
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents TxtAmount As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents TxtIDDe As TextBox
+    Friend WithEvents CmbAccountNameFrom As ComboBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents BtnBrowse As Button
+    Friend WithEvents TxtAccountNo As TextBox
+    Friend WithEvents Label14 As Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmMovementsEntry
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtIDDe As TextBox
+    Friend WithEvents DGVINVOICE As DataGridView
+    Friend WithEvents Label9 As Label
+    Friend WithEvents TxtCredit As TextBox
+    Friend WithEvents BtnAddItem As Button
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents TxtDebit As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TxtID As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TxtEntryNo As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents TxtCreditNet As TextBox
+    Friend WithEvents BtnFind As Button
+    Friend WithEvents BtnPrint As Button
+    Friend WithEvents BtnUndo As Button
+    Friend WithEvents BtnExit As Button
+    Friend WithEvents BtnNew As Button
+    Friend WithEvents BtnDelete As Button
+    Friend WithEvents BtnEdit As Button
+    Friend WithEvents BtnSave As Button
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents TxtTime As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents CmbGaidType As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TxtNote As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents CmbAccountName As ComboBox
+    Friend WithEvents TxtDocNo As TextBox
+    Friend WithEvents BtnBrowse As Button
+    Friend WithEvents Label7 As Label
+    Friend WithEvents TxtDebitNet As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents DataGridViewImageColumn1 As DataGridViewImageColumn
+    Friend WithEvents TxtAccountNo As TextBox
+    Friend WithEvents DTInvoice As Classes.NullableDateTimePicker2
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents DTDocNo As DateTimePicker
+    Friend WithEvents TxtCenterNo As TextBox
+    Friend WithEvents BtnBrowseCenter As Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmReceiptVouchers
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents CmbType As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtNet As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LblLetterAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtBalanceFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtNote As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents CmbAccountName As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtTime As System.Windows.Forms.TextBox
+    Friend WithEvents BtnFind As System.Windows.Forms.Button
+    Friend WithEvents BtnPrint As System.Windows.Forms.Button
+    Friend WithEvents BtnUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents BtnEdit As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TxtEntryNo As System.Windows.Forms.TextBox
+    Friend WithEvents TxtID As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TxtCheckNo As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents CmbBank As ComboBox
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents TxtIDDe As TextBox
+    Friend WithEvents RECORDSLABEL As Label
+    Friend WithEvents BtnFirst As Button
+    Friend WithEvents BtnLast As Button
+    Friend WithEvents BtnPrevious As Button
+    Friend WithEvents BtnNext As Button
+    Friend WithEvents DTInvoice As Classes.NullableDateTimePicker2
+    Friend WithEvents DtCheck As Classes.NullableDateTimePicker1
+    Friend WithEvents TxtAccountNo As Classes.UserControl2
+    Friend WithEvents LabelCostCenter As Label
+    Friend WithEvents CmbCostCenter As ComboBox
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents DTSalesman As Classes.NullableDateTimePicker1
+    Friend WithEvents Label14 As Label
+    Friend WithEvents TxtSalesmanNo As TextBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents CmbNameSalesman As ComboBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmReceiptVouchersComposite
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewImageColumn1 As DataGridViewImageColumn
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents CmbType As ComboBox
+    Friend WithEvents TxtNet As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents LblLetterAmount As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TxtNoteDescriptions As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents CmbAccountNameTo As ComboBox
+    Friend WithEvents TxtTime As TextBox
+    Friend WithEvents BtnFind As Button
+    Friend WithEvents BtnPrint As Button
+    Friend WithEvents BtnUndo As Button
+    Friend WithEvents BtnExit As Button
+    Friend WithEvents BtnNew As Button
+    Friend WithEvents BtnDelete As Button
+    Friend WithEvents BtnEdit As Button
+    Friend WithEvents BtnSave As Button
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TxtEntryNo As TextBox
+    Friend WithEvents TxtID As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TxtCheckNo As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents CmbBank As ComboBox
+    Friend WithEvents RECORDSLABEL As Label
+    Friend WithEvents BtnFirst As Button
+    Friend WithEvents BtnLast As Button
+    Friend WithEvents BtnPrevious As Button
+    Friend WithEvents BtnNext As Button
+    Friend WithEvents DTInvoice As Classes.NullableDateTimePicker2
+    Friend WithEvents DtCheck As Classes.NullableDateTimePicker1
+    Friend WithEvents LabelCostCenter As Label
+    Friend WithEvents CmbCostCenter As ComboBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents BtnBrowseAcc As Button
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents DGVINVOICE As DataGridView
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents BtnAddItem As Button
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents TxtAmount As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents TxtIDDe As TextBox
+End Class

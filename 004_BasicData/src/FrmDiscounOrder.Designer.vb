@@ -1,0 +1,421 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmDiscounOrder
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmDiscounOrder))
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.CmTypeLeave = New System.Windows.Forms.ComboBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.DTADDMonth = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.DtOrder = New System.Windows.Forms.DateTimePicker()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TxtAmount = New System.Windows.Forms.TextBox()
+        Me.TxtNote = New System.Windows.Forms.TextBox()
+        Me.TxtOrderNo = New System.Windows.Forms.TextBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DeductionOrderNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DeductionOrderDate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DeductionTypeNameA = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DeductionAmount = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Note = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.BtnBrowse = New System.Windows.Forms.Button()
+        Me.CmbEmpName = New System.Windows.Forms.ComboBox()
+        Me.CmbEmpNo = New System.Windows.Forms.ComboBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.BtnNew = New System.Windows.Forms.Button()
+        Me.BtnPrint = New System.Windows.Forms.Button()
+        Me.BtnUndo = New System.Windows.Forms.Button()
+        Me.BtnExit = New System.Windows.Forms.Button()
+        Me.BtnDelete = New System.Windows.Forms.Button()
+        Me.BtnEdit = New System.Windows.Forms.Button()
+        Me.BtnSave = New System.Windows.Forms.Button()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'CmTypeLeave
+        '
+        Me.CmTypeLeave.BackColor = System.Drawing.SystemColors.Control
+        Me.CmTypeLeave.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        resources.ApplyResources(Me.CmTypeLeave, "CmTypeLeave")
+        Me.CmTypeLeave.ForeColor = System.Drawing.Color.Maroon
+        Me.CmTypeLeave.FormattingEnabled = True
+        Me.CmTypeLeave.Name = "CmTypeLeave"
+        '
+        'Label9
+        '
+        Me.Label9.BackColor = System.Drawing.Color.Transparent
+        Me.Label9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label9, "Label9")
+        Me.Label9.ForeColor = System.Drawing.Color.Maroon
+        Me.Label9.Name = "Label9"
+        '
+        'DTADDMonth
+        '
+        resources.ApplyResources(Me.DTADDMonth, "DTADDMonth")
+        Me.DTADDMonth.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DTADDMonth.Name = "DTADDMonth"
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label2.Name = "Label2"
+        '
+        'Label5
+        '
+        Me.Label5.BackColor = System.Drawing.Color.Transparent
+        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label5, "Label5")
+        Me.Label5.ForeColor = System.Drawing.Color.Maroon
+        Me.Label5.Name = "Label5"
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.Color.Transparent
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label3.Name = "Label3"
+        '
+        'DtOrder
+        '
+        resources.ApplyResources(Me.DtOrder, "DtOrder")
+        Me.DtOrder.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DtOrder.Name = "DtOrder"
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.ForeColor = System.Drawing.Color.Maroon
+        Me.Label1.Name = "Label1"
+        '
+        'TxtAmount
+        '
+        Me.TxtAmount.BackColor = System.Drawing.Color.White
+        Me.TxtAmount.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.TxtAmount, "TxtAmount")
+        Me.TxtAmount.ForeColor = System.Drawing.Color.Maroon
+        Me.TxtAmount.Name = "TxtAmount"
+        '
+        'TxtNote
+        '
+        Me.TxtNote.BackColor = System.Drawing.Color.White
+        Me.TxtNote.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.TxtNote, "TxtNote")
+        Me.TxtNote.Name = "TxtNote"
+        '
+        'TxtOrderNo
+        '
+        Me.TxtOrderNo.BackColor = System.Drawing.Color.White
+        Me.TxtOrderNo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.TxtOrderNo, "TxtOrderNo")
+        Me.TxtOrderNo.ForeColor = System.Drawing.Color.Maroon
+        Me.TxtOrderNo.Name = "TxtOrderNo"
+        Me.TxtOrderNo.ReadOnly = True
+        '
+        'Label17
+        '
+        Me.Label17.BackColor = System.Drawing.Color.Transparent
+        Me.Label17.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label17, "Label17")
+        Me.Label17.ForeColor = System.Drawing.Color.Maroon
+        Me.Label17.Name = "Label17"
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.LightCyan
+        Me.DataGridView1.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.DataGridView1.BackgroundColor = System.Drawing.Color.WhiteSmoke
+        Me.DataGridView1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.DataGridView1.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.Color.FromArgb(CType(CType(11, Byte), Integer), CType(CType(67, Byte), Integer), CType(CType(123, Byte), Integer))
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Times New Roman", 11.25!, System.Drawing.FontStyle.Bold)
+        DataGridViewCellStyle2.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DataGridView1.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        resources.ApplyResources(Me.DataGridView1, "DataGridView1")
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DeductionOrderNo, Me.DeductionOrderDate, Me.DeductionTypeNameA, Me.DeductionAmount, Me.Note})
+        Me.DataGridView1.Cursor = System.Windows.Forms.Cursors.Hand
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Times New Roman", 11.25!, System.Drawing.FontStyle.Bold)
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle3
+        Me.DataGridView1.EnableHeadersVisualStyles = False
+        Me.DataGridView1.GridColor = System.Drawing.Color.Gray
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView1.RowHeadersVisible = False
+        Me.DataGridView1.RowTemplate.Height = 30
+        Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'DeductionOrderNo
+        '
+        Me.DeductionOrderNo.DataPropertyName = "DeductionOrderNo"
+        resources.ApplyResources(Me.DeductionOrderNo, "DeductionOrderNo")
+        Me.DeductionOrderNo.Name = "DeductionOrderNo"
+        Me.DeductionOrderNo.ReadOnly = True
+        Me.DeductionOrderNo.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DeductionOrderNo.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'DeductionOrderDate
+        '
+        Me.DeductionOrderDate.DataPropertyName = "DeductionOrderDate"
+        resources.ApplyResources(Me.DeductionOrderDate, "DeductionOrderDate")
+        Me.DeductionOrderDate.Name = "DeductionOrderDate"
+        Me.DeductionOrderDate.ReadOnly = True
+        Me.DeductionOrderDate.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'DeductionTypeNameA
+        '
+        Me.DeductionTypeNameA.DataPropertyName = "DeductionTypeNameA"
+        resources.ApplyResources(Me.DeductionTypeNameA, "DeductionTypeNameA")
+        Me.DeductionTypeNameA.Name = "DeductionTypeNameA"
+        Me.DeductionTypeNameA.ReadOnly = True
+        Me.DeductionTypeNameA.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'DeductionAmount
+        '
+        Me.DeductionAmount.DataPropertyName = "DeductionAmount"
+        DataGridViewCellStyle4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        DataGridViewCellStyle4.Format = "N2"
+        DataGridViewCellStyle4.NullValue = Nothing
+        Me.DeductionAmount.DefaultCellStyle = DataGridViewCellStyle4
+        resources.ApplyResources(Me.DeductionAmount, "DeductionAmount")
+        Me.DeductionAmount.Name = "DeductionAmount"
+        Me.DeductionAmount.ReadOnly = True
+        Me.DeductionAmount.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Note
+        '
+        Me.Note.DataPropertyName = "Note"
+        resources.ApplyResources(Me.Note, "Note")
+        Me.Note.Name = "Note"
+        Me.Note.ReadOnly = True
+        Me.Note.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Panel1
+        '
+        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Panel1, "Panel1")
+        Me.Panel1.Name = "Panel1"
+        '
+        'BtnBrowse
+        '
+        Me.BtnBrowse.BackColor = System.Drawing.SystemColors.Control
+        Me.BtnBrowse.Cursor = System.Windows.Forms.Cursors.Hand
+        resources.ApplyResources(Me.BtnBrowse, "BtnBrowse")
+        Me.BtnBrowse.Image = My.Resources.Resources.props
+        Me.BtnBrowse.Name = "BtnBrowse"
+        Me.BtnBrowse.UseVisualStyleBackColor = False
+        '
+        'CmbEmpName
+        '
+        Me.CmbEmpName.BackColor = System.Drawing.SystemColors.Control
+        Me.CmbEmpName.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        resources.ApplyResources(Me.CmbEmpName, "CmbEmpName")
+        Me.CmbEmpName.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.CmbEmpName.FormattingEnabled = True
+        Me.CmbEmpName.Name = "CmbEmpName"
+        '
+        'CmbEmpNo
+        '
+        Me.CmbEmpNo.BackColor = System.Drawing.SystemColors.Control
+        Me.CmbEmpNo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        resources.ApplyResources(Me.CmbEmpNo, "CmbEmpNo")
+        Me.CmbEmpNo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.CmbEmpNo.FormattingEnabled = True
+        Me.CmbEmpNo.Name = "CmbEmpNo"
+        '
+        'Label11
+        '
+        Me.Label11.BackColor = System.Drawing.Color.Transparent
+        Me.Label11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label11, "Label11")
+        Me.Label11.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label11.Name = "Label11"
+        '
+        'BtnNew
+        '
+        Me.BtnNew.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnNew, "BtnNew")
+        Me.BtnNew.ForeColor = System.Drawing.Color.Black
+        Me.BtnNew.Image = My.Resources.Resources.add_32x32
+        Me.BtnNew.Name = "BtnNew"
+        Me.BtnNew.UseVisualStyleBackColor = False
+        '
+        'BtnPrint
+        '
+        Me.BtnPrint.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnPrint, "BtnPrint")
+        Me.BtnPrint.ForeColor = System.Drawing.Color.Black
+        Me.BtnPrint.Image = My.Resources.Resources.print_32x32
+        Me.BtnPrint.Name = "BtnPrint"
+        Me.BtnPrint.UseVisualStyleBackColor = False
+        '
+        'BtnUndo
+        '
+        Me.BtnUndo.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnUndo, "BtnUndo")
+        Me.BtnUndo.ForeColor = System.Drawing.Color.Black
+        Me.BtnUndo.Image = My.Resources.Resources.block_icon
+        Me.BtnUndo.Name = "BtnUndo"
+        Me.BtnUndo.UseVisualStyleBackColor = False
+        '
+        'BtnExit
+        '
+        Me.BtnExit.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnExit, "BtnExit")
+        Me.BtnExit.ForeColor = System.Drawing.Color.Black
+        Me.BtnExit.Image = My.Resources.Resources.Exit_32x32
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.UseVisualStyleBackColor = False
+        '
+        'BtnDelete
+        '
+        Me.BtnDelete.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnDelete, "BtnDelete")
+        Me.BtnDelete.ForeColor = System.Drawing.Color.Black
+        Me.BtnDelete.Image = My.Resources.Resources.delete_32x32
+        Me.BtnDelete.Name = "BtnDelete"
+        Me.BtnDelete.UseVisualStyleBackColor = False
+        '
+        'BtnEdit
+        '
+        Me.BtnEdit.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnEdit, "BtnEdit")
+        Me.BtnEdit.ForeColor = System.Drawing.Color.Black
+        Me.BtnEdit.Image = My.Resources.Resources.edit_32x32
+        Me.BtnEdit.Name = "BtnEdit"
+        Me.BtnEdit.UseVisualStyleBackColor = False
+        '
+        'BtnSave
+        '
+        Me.BtnSave.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnSave, "BtnSave")
+        Me.BtnSave.ForeColor = System.Drawing.Color.Black
+        Me.BtnSave.Image = My.Resources.Resources.save_32x32
+        Me.BtnSave.Name = "BtnSave"
+        Me.BtnSave.UseVisualStyleBackColor = False
+        '
+        'Panel4
+        '
+        Me.Panel4.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        resources.ApplyResources(Me.Panel4, "Panel4")
+        Me.Panel4.Name = "Panel4"
+        '
+        'FrmDiscounOrder
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Controls.Add(Me.Panel4)
+        Me.Controls.Add(Me.BtnBrowse)
+        Me.Controls.Add(Me.CmbEmpName)
+        Me.Controls.Add(Me.DTADDMonth)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.CmbEmpNo)
+        Me.Controls.Add(Me.DataGridView1)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.DtOrder)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TxtAmount)
+        Me.Controls.Add(Me.TxtNote)
+        Me.Controls.Add(Me.BtnNew)
+        Me.Controls.Add(Me.CmTypeLeave)
+        Me.Controls.Add(Me.BtnPrint)
+        Me.Controls.Add(Me.TxtOrderNo)
+        Me.Controls.Add(Me.BtnUndo)
+        Me.Controls.Add(Me.BtnExit)
+        Me.Controls.Add(Me.BtnDelete)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.BtnEdit)
+        Me.Controls.Add(Me.Label17)
+        Me.Controls.Add(Me.BtnSave)
+        Me.Controls.Add(Me.Panel1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.MaximizeBox = False
+        Me.Name = "FrmDiscounOrder"
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label11 As Label
+    Friend WithEvents BtnPrint As Button
+    Friend WithEvents BtnUndo As Button
+    Friend WithEvents BtnExit As Button
+    Friend WithEvents BtnDelete As Button
+    Friend WithEvents BtnEdit As Button
+    Friend WithEvents BtnSave As Button
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents Label9 As Label
+    Friend WithEvents CmTypeLeave As ComboBox
+    Friend WithEvents BtnNew As Button
+    Friend WithEvents TxtOrderNo As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents CmbEmpName As ComboBox
+    Friend WithEvents CmbEmpNo As ComboBox
+    Friend WithEvents TxtAmount As TextBox
+    Friend WithEvents TxtNote As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents DtOrder As DateTimePicker
+    Friend WithEvents Label1 As Label
+    Friend WithEvents DTADDMonth As DateTimePicker
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents BtnBrowse As Button
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents DeductionOrderNo As DataGridViewTextBoxColumn
+    Friend WithEvents DeductionOrderDate As DataGridViewTextBoxColumn
+    Friend WithEvents DeductionTypeNameA As DataGridViewTextBoxColumn
+    Friend WithEvents DeductionAmount As DataGridViewTextBoxColumn
+    Friend WithEvents Note As DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,232 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmInvoiceCreditDue
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmInvoiceCreditDue))
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.LisBSearch = New System.Windows.Forms.ListBox()
+        Me.TxtNameArb = New System.Windows.Forms.TextBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.TxtNo = New System.Windows.Forms.TextBox()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.TxtNameEng = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.BtnUndo = New System.Windows.Forms.Button()
+        Me.BtnExit = New System.Windows.Forms.Button()
+        Me.BtnNew = New System.Windows.Forms.Button()
+        Me.BtnDelete = New System.Windows.Forms.Button()
+        Me.BtnEdit = New System.Windows.Forms.Button()
+        Me.BtnSave = New System.Windows.Forms.Button()
+        Me.TxtDayNo = New System.Windows.Forms.NumericUpDown()
+        Me.GroupBox3.SuspendLayout()
+        CType(Me.TxtDayNo, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.LisBSearch)
+        resources.ApplyResources(Me.GroupBox3, "GroupBox3")
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.TabStop = False
+        '
+        'LisBSearch
+        '
+        Me.LisBSearch.Cursor = System.Windows.Forms.Cursors.Hand
+        resources.ApplyResources(Me.LisBSearch, "LisBSearch")
+        Me.LisBSearch.FormattingEnabled = True
+        Me.LisBSearch.Name = "LisBSearch"
+        '
+        'TxtNameArb
+        '
+        Me.TxtNameArb.BackColor = System.Drawing.Color.White
+        Me.TxtNameArb.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.TxtNameArb, "TxtNameArb")
+        Me.TxtNameArb.ForeColor = System.Drawing.Color.Black
+        Me.TxtNameArb.Name = "TxtNameArb"
+        '
+        'Label14
+        '
+        Me.Label14.BackColor = System.Drawing.Color.Transparent
+        Me.Label14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label14, "Label14")
+        Me.Label14.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label14.Name = "Label14"
+        '
+        'Label4
+        '
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label4, "Label4")
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label4.Name = "Label4"
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.Color.Transparent
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label3.Name = "Label3"
+        '
+        'TxtNo
+        '
+        Me.TxtNo.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.TxtNo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.TxtNo, "TxtNo")
+        Me.TxtNo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TxtNo.Name = "TxtNo"
+        Me.TxtNo.ReadOnly = True
+        '
+        'GroupBox1
+        '
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.TabStop = False
+        '
+        'TxtNameEng
+        '
+        Me.TxtNameEng.BackColor = System.Drawing.Color.White
+        Me.TxtNameEng.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.TxtNameEng, "TxtNameEng")
+        Me.TxtNameEng.ForeColor = System.Drawing.Color.Black
+        Me.TxtNameEng.Name = "TxtNameEng"
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label2.Name = "Label2"
+        '
+        'BtnUndo
+        '
+        Me.BtnUndo.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnUndo, "BtnUndo")
+        Me.BtnUndo.ForeColor = System.Drawing.Color.Black
+        Me.BtnUndo.Image = My.Resources.Resources.undo_32x32
+        Me.BtnUndo.Name = "BtnUndo"
+        Me.BtnUndo.UseVisualStyleBackColor = False
+        '
+        'BtnExit
+        '
+        Me.BtnExit.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnExit, "BtnExit")
+        Me.BtnExit.ForeColor = System.Drawing.Color.Black
+        Me.BtnExit.Image = My.Resources.Resources.Exit_32x32
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.UseVisualStyleBackColor = False
+        '
+        'BtnNew
+        '
+        Me.BtnNew.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnNew, "BtnNew")
+        Me.BtnNew.ForeColor = System.Drawing.Color.Black
+        Me.BtnNew.Image = My.Resources.Resources.add_32x32
+        Me.BtnNew.Name = "BtnNew"
+        Me.BtnNew.UseVisualStyleBackColor = False
+        '
+        'BtnDelete
+        '
+        Me.BtnDelete.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnDelete, "BtnDelete")
+        Me.BtnDelete.ForeColor = System.Drawing.Color.Black
+        Me.BtnDelete.Image = My.Resources.Resources.delete_32x32
+        Me.BtnDelete.Name = "BtnDelete"
+        Me.BtnDelete.UseVisualStyleBackColor = False
+        '
+        'BtnEdit
+        '
+        Me.BtnEdit.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnEdit, "BtnEdit")
+        Me.BtnEdit.ForeColor = System.Drawing.Color.Black
+        Me.BtnEdit.Image = My.Resources.Resources.edit_32x32
+        Me.BtnEdit.Name = "BtnEdit"
+        Me.BtnEdit.UseVisualStyleBackColor = False
+        '
+        'BtnSave
+        '
+        Me.BtnSave.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.BtnSave, "BtnSave")
+        Me.BtnSave.ForeColor = System.Drawing.Color.Black
+        Me.BtnSave.Image = My.Resources.Resources.save_32x32
+        Me.BtnSave.Name = "BtnSave"
+        Me.BtnSave.UseVisualStyleBackColor = False
+        '
+        'TxtDayNo
+        '
+        resources.ApplyResources(Me.TxtDayNo, "TxtDayNo")
+        Me.TxtDayNo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TxtDayNo.Maximum = New Decimal(New Integer() {366, 0, 0, 0})
+        Me.TxtDayNo.Name = "TxtDayNo"
+        '
+        'FrmInvoiceCreditDue
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Controls.Add(Me.TxtDayNo)
+        Me.Controls.Add(Me.TxtNameEng)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.BtnUndo)
+        Me.Controls.Add(Me.BtnExit)
+        Me.Controls.Add(Me.BtnNew)
+        Me.Controls.Add(Me.BtnDelete)
+        Me.Controls.Add(Me.BtnEdit)
+        Me.Controls.Add(Me.BtnSave)
+        Me.Controls.Add(Me.TxtNameArb)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.TxtNo)
+        Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.MaximizeBox = False
+        Me.Name = "FrmInvoiceCreditDue"
+        Me.GroupBox3.ResumeLayout(False)
+        CType(Me.TxtDayNo, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents LisBSearch As System.Windows.Forms.ListBox
+    Friend WithEvents TxtNameArb As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtNo As System.Windows.Forms.TextBox
+    Friend WithEvents BtnUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents BtnEdit As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtNameEng As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtDayNo As System.Windows.Forms.NumericUpDown
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmOrderPurchase
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtIDDe As System.Windows.Forms.TextBox
+    Friend WithEvents DGVINVOICE As System.Windows.Forms.DataGridView
+    Friend WithEvents CmbItemName As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtQty As System.Windows.Forms.TextBox
+    Friend WithEvents BtnAddItem As System.Windows.Forms.Button
+    Friend WithEvents CmbUnitName As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbWarehoseName As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtPrice As System.Windows.Forms.TextBox
+    Friend WithEvents TxtQtyFill As System.Windows.Forms.TextBox
+    Friend WithEvents TxtID As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TxtInvoiceNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtNet As System.Windows.Forms.TextBox
+    Friend WithEvents BtnFind As System.Windows.Forms.Button
+    Friend WithEvents BtnPrint As System.Windows.Forms.Button
+    Friend WithEvents BtnUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents BtnEdit As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents CmbItemNo As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TxtTime As System.Windows.Forms.TextBox
+    Friend WithEvents CmbNameProvider As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtNote As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TxtTotals As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TxtDiscountAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TxtDiscountPer As System.Windows.Forms.TextBox
+    Friend WithEvents CmbTypeInvoice As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TxtDiscountItems As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents Label20 As Label
+    Friend WithEvents TxtNetItems As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label19 As Label
+End Class

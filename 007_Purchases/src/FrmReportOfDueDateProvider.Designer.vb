@@ -1,0 +1,433 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmReportOfDueDateProvider
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmReportOfDueDateProvider))
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle7 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.TxtFromNo = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TxtToNo = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.DGVINVOICE = New System.Windows.Forms.DataGridView()
+        Me.Sr = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.InvoiceCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.InvoiceID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DateGr = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PCName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DueDate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.NetTotal = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.DUOrder = New System.Windows.Forms.ComboBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.BtnShow = New System.Windows.Forms.Button()
+        Me.BtnPrint = New System.Windows.Forms.Button()
+        Me.BtnExit = New System.Windows.Forms.Button()
+        Me.DTTo = New Classes.NullableDateTimePicker1()
+        Me.DTFrom = New Classes.NullableDateTimePicker1()
+        Me.TxtBalance = New System.Windows.Forms.TextBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.CmbProviderGroup = New System.Windows.Forms.ComboBox()
+        Me.TxtProviderName = New Classes.UserProvider()
+        Me.LabelCostCenter = New System.Windows.Forms.Label()
+        Me.CmbCostCenter = New System.Windows.Forms.ComboBox()
+        CType(Me.DGVINVOICE, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label5
+        '
+        resources.ApplyResources(Me.Label5, "Label5")
+        Me.Label5.BackColor = System.Drawing.Color.LightGray
+        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label5.Name = "Label5"
+        Me.Label5.Tag = ""
+        '
+        'TxtFromNo
+        '
+        resources.ApplyResources(Me.TxtFromNo, "TxtFromNo")
+        Me.TxtFromNo.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.TxtFromNo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TxtFromNo.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.TxtFromNo.Name = "TxtFromNo"
+        '
+        'Label1
+        '
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.BackColor = System.Drawing.Color.LightGray
+        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label1.Name = "Label1"
+        Me.Label1.Tag = ""
+        '
+        'TxtToNo
+        '
+        resources.ApplyResources(Me.TxtToNo, "TxtToNo")
+        Me.TxtToNo.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.TxtToNo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TxtToNo.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.TxtToNo.Name = "TxtToNo"
+        '
+        'Label2
+        '
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.BackColor = System.Drawing.Color.LightGray
+        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label2.Name = "Label2"
+        Me.Label2.Tag = ""
+        '
+        'Label3
+        '
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.BackColor = System.Drawing.Color.LightGray
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label3.Name = "Label3"
+        Me.Label3.Tag = ""
+        '
+        'DGVINVOICE
+        '
+        resources.ApplyResources(Me.DGVINVOICE, "DGVINVOICE")
+        Me.DGVINVOICE.AllowUserToAddRows = False
+        Me.DGVINVOICE.AllowUserToDeleteRows = False
+        Me.DGVINVOICE.AllowUserToResizeColumns = False
+        Me.DGVINVOICE.AllowUserToResizeRows = False
+        Me.DGVINVOICE.BackgroundColor = System.Drawing.Color.WhiteSmoke
+        Me.DGVINVOICE.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.DGVINVOICE.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(11, Byte), Integer), CType(CType(67, Byte), Integer), CType(CType(123, Byte), Integer))
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Times New Roman", 11.0!, System.Drawing.FontStyle.Bold)
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DGVINVOICE.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.DGVINVOICE.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DGVINVOICE.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Sr, Me.InvoiceCode, Me.InvoiceID, Me.DateGr, Me.PCName, Me.DueDate, Me.NetTotal})
+        Me.DGVINVOICE.Cursor = System.Windows.Forms.Cursors.Hand
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Times New Roman", 11.0!, System.Drawing.FontStyle.Bold)
+        DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DGVINVOICE.DefaultCellStyle = DataGridViewCellStyle2
+        Me.DGVINVOICE.EnableHeadersVisualStyles = False
+        Me.DGVINVOICE.GridColor = System.Drawing.Color.Gray
+        Me.DGVINVOICE.Name = "DGVINVOICE"
+        Me.DGVINVOICE.ReadOnly = True
+        Me.DGVINVOICE.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Times New Roman", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DGVINVOICE.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
+        Me.DGVINVOICE.RowHeadersVisible = False
+        Me.DGVINVOICE.RowTemplate.Height = 28
+        Me.DGVINVOICE.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'Sr
+        '
+        Me.Sr.DataPropertyName = "Sr"
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle4.BackColor = System.Drawing.Color.FromArgb(CType(CType(11, Byte), Integer), CType(CType(67, Byte), Integer), CType(CType(123, Byte), Integer))
+        DataGridViewCellStyle4.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle4.ForeColor = System.Drawing.Color.White
+        Me.Sr.DefaultCellStyle = DataGridViewCellStyle4
+        resources.ApplyResources(Me.Sr, "Sr")
+        Me.Sr.Name = "Sr"
+        Me.Sr.ReadOnly = True
+        Me.Sr.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'InvoiceCode
+        '
+        Me.InvoiceCode.DataPropertyName = "InvoiceCode"
+        resources.ApplyResources(Me.InvoiceCode, "InvoiceCode")
+        Me.InvoiceCode.Name = "InvoiceCode"
+        Me.InvoiceCode.ReadOnly = True
+        '
+        'InvoiceID
+        '
+        Me.InvoiceID.DataPropertyName = "InvoiceID"
+        resources.ApplyResources(Me.InvoiceID, "InvoiceID")
+        Me.InvoiceID.Name = "InvoiceID"
+        Me.InvoiceID.ReadOnly = True
+        Me.InvoiceID.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'DateGr
+        '
+        Me.DateGr.DataPropertyName = "DateGr"
+        DataGridViewCellStyle5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DateGr.DefaultCellStyle = DataGridViewCellStyle5
+        resources.ApplyResources(Me.DateGr, "DateGr")
+        Me.DateGr.Name = "DateGr"
+        Me.DateGr.ReadOnly = True
+        Me.DateGr.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'PCName
+        '
+        Me.PCName.DataPropertyName = "PCName"
+        DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        Me.PCName.DefaultCellStyle = DataGridViewCellStyle6
+        resources.ApplyResources(Me.PCName, "PCName")
+        Me.PCName.Name = "PCName"
+        Me.PCName.ReadOnly = True
+        Me.PCName.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'DueDate
+        '
+        Me.DueDate.DataPropertyName = "DueDate"
+        resources.ApplyResources(Me.DueDate, "DueDate")
+        Me.DueDate.Name = "DueDate"
+        Me.DueDate.ReadOnly = True
+        Me.DueDate.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'NetTotal
+        '
+        Me.NetTotal.DataPropertyName = "NetTotal"
+        DataGridViewCellStyle7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        DataGridViewCellStyle7.Format = "N2"
+        DataGridViewCellStyle7.NullValue = Nothing
+        Me.NetTotal.DefaultCellStyle = DataGridViewCellStyle7
+        resources.ApplyResources(Me.NetTotal, "NetTotal")
+        Me.NetTotal.Name = "NetTotal"
+        Me.NetTotal.ReadOnly = True
+        Me.NetTotal.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Label6
+        '
+        resources.ApplyResources(Me.Label6, "Label6")
+        Me.Label6.BackColor = System.Drawing.Color.LightGray
+        Me.Label6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label6.Name = "Label6"
+        Me.Label6.Tag = ""
+        '
+        'DUOrder
+        '
+        resources.ApplyResources(Me.DUOrder, "DUOrder")
+        Me.DUOrder.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.DUOrder.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.DUOrder.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.DUOrder.FormattingEnabled = True
+        Me.DUOrder.Items.AddRange(New Object() {resources.GetString("DUOrder.Items"), resources.GetString("DUOrder.Items1"), resources.GetString("DUOrder.Items2"), resources.GetString("DUOrder.Items3")})
+        Me.DUOrder.Name = "DUOrder"
+        '
+        'Label7
+        '
+        resources.ApplyResources(Me.Label7, "Label7")
+        Me.Label7.BackColor = System.Drawing.Color.LightGray
+        Me.Label7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label7.Name = "Label7"
+        Me.Label7.Tag = ""
+        '
+        'BtnShow
+        '
+        resources.ApplyResources(Me.BtnShow, "BtnShow")
+        Me.BtnShow.BackColor = System.Drawing.Color.Transparent
+        Me.BtnShow.ForeColor = System.Drawing.Color.Black
+        Me.BtnShow.Image = My.Resources.Resources.lens_32x32
+        Me.BtnShow.Name = "BtnShow"
+        Me.BtnShow.UseVisualStyleBackColor = False
+        '
+        'BtnPrint
+        '
+        resources.ApplyResources(Me.BtnPrint, "BtnPrint")
+        Me.BtnPrint.BackColor = System.Drawing.Color.Transparent
+        Me.BtnPrint.ForeColor = System.Drawing.Color.Black
+        Me.BtnPrint.Image = My.Resources.Resources.print_32x32
+        Me.BtnPrint.Name = "BtnPrint"
+        Me.BtnPrint.UseVisualStyleBackColor = False
+        '
+        'BtnExit
+        '
+        resources.ApplyResources(Me.BtnExit, "BtnExit")
+        Me.BtnExit.BackColor = System.Drawing.Color.Transparent
+        Me.BtnExit.ForeColor = System.Drawing.Color.Black
+        Me.BtnExit.Image = My.Resources.Resources.Exit_32x32
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.UseVisualStyleBackColor = False
+        '
+        'DTTo
+        '
+        resources.ApplyResources(Me.DTTo, "DTTo")
+        Me.DTTo.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.DTTo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DTTo.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.DTTo.Name = "DTTo"
+        Me.DTTo.Value = Nothing
+        '
+        'DTFrom
+        '
+        resources.ApplyResources(Me.DTFrom, "DTFrom")
+        Me.DTFrom.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.DTFrom.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DTFrom.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.DTFrom.Name = "DTFrom"
+        Me.DTFrom.Value = Nothing
+        '
+        'TxtBalance
+        '
+        resources.ApplyResources(Me.TxtBalance, "TxtBalance")
+        Me.TxtBalance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.TxtBalance.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TxtBalance.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.TxtBalance.Name = "TxtBalance"
+        '
+        'Label9
+        '
+        resources.ApplyResources(Me.Label9, "Label9")
+        Me.Label9.BackColor = System.Drawing.Color.LightGray
+        Me.Label9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label9.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label9.Name = "Label9"
+        Me.Label9.Tag = ""
+        '
+        'Label4
+        '
+        resources.ApplyResources(Me.Label4, "Label4")
+        Me.Label4.BackColor = System.Drawing.Color.LightGray
+        Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label4.Name = "Label4"
+        Me.Label4.Tag = ""
+        '
+        'CmbProviderGroup
+        '
+        resources.ApplyResources(Me.CmbProviderGroup, "CmbProviderGroup")
+        Me.CmbProviderGroup.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.CmbProviderGroup.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.CmbProviderGroup.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbProviderGroup.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CmbProviderGroup.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbProviderGroup.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbProviderGroup.FormattingEnabled = True
+        Me.CmbProviderGroup.Name = "CmbProviderGroup"
+        '
+        'TxtProviderName
+        '
+        resources.ApplyResources(Me.TxtProviderName, "TxtProviderName")
+        Me.TxtProviderName.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.TxtProviderName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TxtProviderName.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.TxtProviderName.Name = "TxtProviderName"
+        '
+        'LabelCostCenter
+        '
+        resources.ApplyResources(Me.LabelCostCenter, "LabelCostCenter")
+        Me.LabelCostCenter.BackColor = System.Drawing.Color.LightGray
+        Me.LabelCostCenter.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.LabelCostCenter.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.LabelCostCenter.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.LabelCostCenter.Name = "LabelCostCenter"
+        Me.LabelCostCenter.Tag = ""
+        '
+        'CmbCostCenter
+        '
+        resources.ApplyResources(Me.CmbCostCenter, "CmbCostCenter")
+        Me.CmbCostCenter.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.CmbCostCenter.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.CmbCostCenter.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbCostCenter.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbCostCenter.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbCostCenter.FormattingEnabled = True
+        Me.CmbCostCenter.Name = "CmbCostCenter"
+        '
+        'FrmReportOfDueDateProvider
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Controls.Add(Me.TxtProviderName)
+        Me.Controls.Add(Me.LabelCostCenter)
+        Me.Controls.Add(Me.CmbCostCenter)
+        Me.Controls.Add(Me.CmbProviderGroup)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.TxtBalance)
+        Me.Controls.Add(Me.DTFrom)
+        Me.Controls.Add(Me.DTTo)
+        Me.Controls.Add(Me.DUOrder)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.BtnShow)
+        Me.Controls.Add(Me.BtnPrint)
+        Me.Controls.Add(Me.BtnExit)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TxtToNo)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.TxtFromNo)
+        Me.Controls.Add(Me.DGVINVOICE)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.Name = "FrmReportOfDueDateProvider"
+        CType(Me.DGVINVOICE, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TxtFromNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtToNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents DGVINVOICE As System.Windows.Forms.DataGridView
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents BtnPrint As System.Windows.Forms.Button
+    Friend WithEvents BtnShow As System.Windows.Forms.Button
+    Friend WithEvents DUOrder As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents DTTo As Classes.NullableDateTimePicker1
+    Friend WithEvents DTFrom As Classes.NullableDateTimePicker1
+    Friend WithEvents TxtBalance As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents CmbProviderGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtProviderName As Classes.UserProvider
+    Friend WithEvents LabelCostCenter As System.Windows.Forms.Label
+    Friend WithEvents CmbCostCenter As System.Windows.Forms.ComboBox
+    Friend WithEvents Sr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DateGr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PCName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DueDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NetTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,536 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmItemExpiredDate
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmItemExpiredDate))
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle7 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle8 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle9 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.DGVINVOICE = New System.Windows.Forms.DataGridView()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.CmbGroups = New System.Windows.Forms.ComboBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.DTTo = New Classes.NullableDateTimePicker1()
+        Me.DTFrom = New Classes.NullableDateTimePicker1()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.CmbWarehouse = New System.Windows.Forms.ComboBox()
+        Me.CmbType = New System.Windows.Forms.ComboBox()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.CmbStats = New System.Windows.Forms.ComboBox()
+        Me.CmbCompany = New System.Windows.Forms.ComboBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.CmbModelName = New System.Windows.Forms.ComboBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.CmbClass = New System.Windows.Forms.ComboBox()
+        Me.CmbItemName = New System.Windows.Forms.TextBox()
+        Me.CmbItemToNo = New System.Windows.Forms.TextBox()
+        Me.CmbItemFromNo = New System.Windows.Forms.TextBox()
+        Me.BtnShow = New System.Windows.Forms.Button()
+        Me.BtnPrint = New System.Windows.Forms.Button()
+        Me.BtnExit = New System.Windows.Forms.Button()
+        Me.PageNoID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ItemID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ItemName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Groups = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Units = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ExpireDate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Quantity = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PriceCost = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Net = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.DGVINVOICE, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'DGVINVOICE
+        '
+        Me.DGVINVOICE.AllowUserToAddRows = False
+        Me.DGVINVOICE.AllowUserToDeleteRows = False
+        Me.DGVINVOICE.AllowUserToResizeColumns = False
+        Me.DGVINVOICE.AllowUserToResizeRows = False
+        resources.ApplyResources(Me.DGVINVOICE, "DGVINVOICE")
+        Me.DGVINVOICE.BackgroundColor = System.Drawing.Color.WhiteSmoke
+        Me.DGVINVOICE.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.DGVINVOICE.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(11, Byte), Integer), CType(CType(67, Byte), Integer), CType(CType(123, Byte), Integer))
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Times New Roman", 11.0!, System.Drawing.FontStyle.Bold)
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DGVINVOICE.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.DGVINVOICE.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DGVINVOICE.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.PageNoID, Me.ItemID, Me.ItemName, Me.Groups, Me.Units, Me.ExpireDate, Me.Quantity, Me.PriceCost, Me.Net})
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Times New Roman", 11.0!, System.Drawing.FontStyle.Bold)
+        DataGridViewCellStyle2.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DGVINVOICE.DefaultCellStyle = DataGridViewCellStyle2
+        Me.DGVINVOICE.EnableHeadersVisualStyles = False
+        Me.DGVINVOICE.GridColor = System.Drawing.Color.Gray
+        Me.DGVINVOICE.Name = "DGVINVOICE"
+        Me.DGVINVOICE.ReadOnly = True
+        Me.DGVINVOICE.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Times New Roman", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DGVINVOICE.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
+        Me.DGVINVOICE.RowHeadersVisible = False
+        Me.DGVINVOICE.RowTemplate.Height = 28
+        Me.DGVINVOICE.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'Label2
+        '
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.BackColor = System.Drawing.Color.LightGray
+        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label2.Name = "Label2"
+        Me.Label2.Tag = ""
+        '
+        'Label3
+        '
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.BackColor = System.Drawing.Color.LightGray
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label3.Name = "Label3"
+        Me.Label3.Tag = ""
+        '
+        'Label4
+        '
+        resources.ApplyResources(Me.Label4, "Label4")
+        Me.Label4.BackColor = System.Drawing.Color.LightGray
+        Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label4.Name = "Label4"
+        Me.Label4.Tag = ""
+        '
+        'Label1
+        '
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.BackColor = System.Drawing.Color.LightGray
+        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label1.Name = "Label1"
+        Me.Label1.Tag = ""
+        '
+        'CmbGroups
+        '
+        resources.ApplyResources(Me.CmbGroups, "CmbGroups")
+        Me.CmbGroups.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.CmbGroups.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.CmbGroups.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbGroups.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbGroups.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbGroups.FormattingEnabled = True
+        Me.CmbGroups.Items.AddRange(New Object() {resources.GetString("CmbGroups.Items"), resources.GetString("CmbGroups.Items1"), resources.GetString("CmbGroups.Items2")})
+        Me.CmbGroups.Name = "CmbGroups"
+        '
+        'Label5
+        '
+        resources.ApplyResources(Me.Label5, "Label5")
+        Me.Label5.BackColor = System.Drawing.Color.LightGray
+        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label5.Name = "Label5"
+        Me.Label5.Tag = ""
+        '
+        'DTTo
+        '
+        resources.ApplyResources(Me.DTTo, "DTTo")
+        Me.DTTo.BackColor = System.Drawing.Color.Transparent
+        Me.DTTo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DTTo.Name = "DTTo"
+        Me.DTTo.Value = Nothing
+        '
+        'DTFrom
+        '
+        resources.ApplyResources(Me.DTFrom, "DTFrom")
+        Me.DTFrom.BackColor = System.Drawing.Color.Transparent
+        Me.DTFrom.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DTFrom.Name = "DTFrom"
+        Me.DTFrom.Value = Nothing
+        '
+        'Label6
+        '
+        resources.ApplyResources(Me.Label6, "Label6")
+        Me.Label6.BackColor = System.Drawing.Color.LightGray
+        Me.Label6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label6.Name = "Label6"
+        Me.Label6.Tag = ""
+        '
+        'CmbWarehouse
+        '
+        resources.ApplyResources(Me.CmbWarehouse, "CmbWarehouse")
+        Me.CmbWarehouse.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbWarehouse.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbWarehouse.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbWarehouse.FormattingEnabled = True
+        Me.CmbWarehouse.Name = "CmbWarehouse"
+        '
+        'CmbType
+        '
+        resources.ApplyResources(Me.CmbType, "CmbType")
+        Me.CmbType.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbType.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbType.FormattingEnabled = True
+        Me.CmbType.Items.AddRange(New Object() {resources.GetString("CmbType.Items"), resources.GetString("CmbType.Items1"), resources.GetString("CmbType.Items2"), resources.GetString("CmbType.Items3"), resources.GetString("CmbType.Items4"), resources.GetString("CmbType.Items5"), resources.GetString("CmbType.Items6"), resources.GetString("CmbType.Items7")})
+        Me.CmbType.Name = "CmbType"
+        '
+        'Label21
+        '
+        resources.ApplyResources(Me.Label21, "Label21")
+        Me.Label21.BackColor = System.Drawing.Color.LightGray
+        Me.Label21.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label21.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Label21.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label21.Name = "Label21"
+        '
+        'Label20
+        '
+        resources.ApplyResources(Me.Label20, "Label20")
+        Me.Label20.BackColor = System.Drawing.Color.LightGray
+        Me.Label20.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label20.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Label20.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label20.Name = "Label20"
+        '
+        'CmbStats
+        '
+        resources.ApplyResources(Me.CmbStats, "CmbStats")
+        Me.CmbStats.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbStats.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbStats.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbStats.FormattingEnabled = True
+        Me.CmbStats.Items.AddRange(New Object() {resources.GetString("CmbStats.Items"), resources.GetString("CmbStats.Items1"), resources.GetString("CmbStats.Items2")})
+        Me.CmbStats.Name = "CmbStats"
+        '
+        'CmbCompany
+        '
+        resources.ApplyResources(Me.CmbCompany, "CmbCompany")
+        Me.CmbCompany.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.CmbCompany.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.CmbCompany.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbCompany.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbCompany.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbCompany.FormattingEnabled = True
+        Me.CmbCompany.Name = "CmbCompany"
+        '
+        'Label8
+        '
+        resources.ApplyResources(Me.Label8, "Label8")
+        Me.Label8.BackColor = System.Drawing.Color.LightGray
+        Me.Label8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label8.Name = "Label8"
+        Me.Label8.Tag = ""
+        '
+        'Label7
+        '
+        resources.ApplyResources(Me.Label7, "Label7")
+        Me.Label7.BackColor = System.Drawing.Color.LightGray
+        Me.Label7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label7.Name = "Label7"
+        Me.Label7.Tag = ""
+        '
+        'Label9
+        '
+        resources.ApplyResources(Me.Label9, "Label9")
+        Me.Label9.BackColor = System.Drawing.Color.LightGray
+        Me.Label9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label9.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label9.Name = "Label9"
+        Me.Label9.Tag = ""
+        '
+        'CmbModelName
+        '
+        resources.ApplyResources(Me.CmbModelName, "CmbModelName")
+        Me.CmbModelName.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbModelName.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbModelName.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbModelName.FormattingEnabled = True
+        Me.CmbModelName.Name = "CmbModelName"
+        '
+        'Label10
+        '
+        resources.ApplyResources(Me.Label10, "Label10")
+        Me.Label10.BackColor = System.Drawing.Color.LightGray
+        Me.Label10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label10.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Label10.Name = "Label10"
+        Me.Label10.Tag = ""
+        '
+        'CmbClass
+        '
+        resources.ApplyResources(Me.CmbClass, "CmbClass")
+        Me.CmbClass.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbClass.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbClass.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.CmbClass.FormattingEnabled = True
+        Me.CmbClass.Name = "CmbClass"
+        '
+        'CmbItemName
+        '
+        resources.ApplyResources(Me.CmbItemName, "CmbItemName")
+        Me.CmbItemName.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
+        Me.CmbItemName.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
+        Me.CmbItemName.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbItemName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CmbItemName.ForeColor = System.Drawing.Color.Maroon
+        Me.CmbItemName.Name = "CmbItemName"
+        '
+        'CmbItemToNo
+        '
+        resources.ApplyResources(Me.CmbItemToNo, "CmbItemToNo")
+        Me.CmbItemToNo.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
+        Me.CmbItemToNo.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
+        Me.CmbItemToNo.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbItemToNo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CmbItemToNo.ForeColor = System.Drawing.Color.Navy
+        Me.CmbItemToNo.Name = "CmbItemToNo"
+        '
+        'CmbItemFromNo
+        '
+        resources.ApplyResources(Me.CmbItemFromNo, "CmbItemFromNo")
+        Me.CmbItemFromNo.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
+        Me.CmbItemFromNo.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
+        Me.CmbItemFromNo.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.CmbItemFromNo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CmbItemFromNo.ForeColor = System.Drawing.Color.Navy
+        Me.CmbItemFromNo.Name = "CmbItemFromNo"
+        '
+        'BtnShow
+        '
+        resources.ApplyResources(Me.BtnShow, "BtnShow")
+        Me.BtnShow.BackColor = System.Drawing.Color.Transparent
+        Me.BtnShow.ForeColor = System.Drawing.Color.Black
+        Me.BtnShow.Image = My.Resources.Resources.lens_32x32
+        Me.BtnShow.Name = "BtnShow"
+        Me.BtnShow.UseVisualStyleBackColor = False
+        '
+        'BtnPrint
+        '
+        resources.ApplyResources(Me.BtnPrint, "BtnPrint")
+        Me.BtnPrint.BackColor = System.Drawing.Color.Transparent
+        Me.BtnPrint.ForeColor = System.Drawing.Color.Black
+        Me.BtnPrint.Image = My.Resources.Resources.print_32x32
+        Me.BtnPrint.Name = "BtnPrint"
+        Me.BtnPrint.UseVisualStyleBackColor = False
+        '
+        'BtnExit
+        '
+        resources.ApplyResources(Me.BtnExit, "BtnExit")
+        Me.BtnExit.BackColor = System.Drawing.Color.Transparent
+        Me.BtnExit.ForeColor = System.Drawing.Color.Black
+        Me.BtnExit.Image = My.Resources.Resources.Exit_32x32
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.UseVisualStyleBackColor = False
+        '
+        'PageNoID
+        '
+        Me.PageNoID.DataPropertyName = "PageNoID"
+        resources.ApplyResources(Me.PageNoID, "PageNoID")
+        Me.PageNoID.Name = "PageNoID"
+        Me.PageNoID.ReadOnly = True
+        '
+        'ItemID
+        '
+        Me.ItemID.DataPropertyName = "ItemID"
+        DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle5.ForeColor = System.Drawing.Color.Navy
+        Me.ItemID.DefaultCellStyle = DataGridViewCellStyle5
+        resources.ApplyResources(Me.ItemID, "ItemID")
+        Me.ItemID.Name = "ItemID"
+        Me.ItemID.ReadOnly = True
+        Me.ItemID.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'ItemName
+        '
+        Me.ItemName.DataPropertyName = "ItemName"
+        DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle6.ForeColor = System.Drawing.Color.Navy
+        Me.ItemName.DefaultCellStyle = DataGridViewCellStyle6
+        resources.ApplyResources(Me.ItemName, "ItemName")
+        Me.ItemName.Name = "ItemName"
+        Me.ItemName.ReadOnly = True
+        Me.ItemName.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Groups
+        '
+        Me.Groups.DataPropertyName = "Groups"
+        resources.ApplyResources(Me.Groups, "Groups")
+        Me.Groups.Name = "Groups"
+        Me.Groups.ReadOnly = True
+        Me.Groups.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Units
+        '
+        Me.Units.DataPropertyName = "Units"
+        resources.ApplyResources(Me.Units, "Units")
+        Me.Units.Name = "Units"
+        Me.Units.ReadOnly = True
+        Me.Units.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'ExpireDate
+        '
+        Me.ExpireDate.DataPropertyName = "ExpireDate"
+        DataGridViewCellStyle7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.ExpireDate.DefaultCellStyle = DataGridViewCellStyle7
+        resources.ApplyResources(Me.ExpireDate, "ExpireDate")
+        Me.ExpireDate.Name = "ExpireDate"
+        Me.ExpireDate.ReadOnly = True
+        Me.ExpireDate.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Quantity
+        '
+        Me.Quantity.DataPropertyName = "Quantity"
+        DataGridViewCellStyle8.ForeColor = System.Drawing.Color.Green
+        Me.Quantity.DefaultCellStyle = DataGridViewCellStyle8
+        resources.ApplyResources(Me.Quantity, "Quantity")
+        Me.Quantity.Name = "Quantity"
+        Me.Quantity.ReadOnly = True
+        Me.Quantity.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'PriceCost
+        '
+        Me.PriceCost.DataPropertyName = "PriceCost"
+        DataGridViewCellStyle9.Format = "N2"
+        DataGridViewCellStyle9.NullValue = Nothing
+        Me.PriceCost.DefaultCellStyle = DataGridViewCellStyle9
+        resources.ApplyResources(Me.PriceCost, "PriceCost")
+        Me.PriceCost.Name = "PriceCost"
+        Me.PriceCost.ReadOnly = True
+        Me.PriceCost.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'Net
+        '
+        Me.Net.DataPropertyName = "Net"
+        DataGridViewCellStyle4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        DataGridViewCellStyle4.Format = "N2"
+        DataGridViewCellStyle4.NullValue = Nothing
+        Me.Net.DefaultCellStyle = DataGridViewCellStyle4
+        resources.ApplyResources(Me.Net, "Net")
+        Me.Net.Name = "Net"
+        Me.Net.ReadOnly = True
+        Me.Net.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        '
+        'FrmItemExpiredDate
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Controls.Add(Me.CmbItemName)
+        Me.Controls.Add(Me.CmbItemToNo)
+        Me.Controls.Add(Me.CmbItemFromNo)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.CmbModelName)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.CmbClass)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.CmbCompany)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.CmbType)
+        Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.CmbStats)
+        Me.Controls.Add(Me.CmbWarehouse)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.DTFrom)
+        Me.Controls.Add(Me.DTTo)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.CmbGroups)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.BtnShow)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.BtnPrint)
+        Me.Controls.Add(Me.BtnExit)
+        Me.Controls.Add(Me.DGVINVOICE)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.Name = "FrmItemExpiredDate"
+        CType(Me.DGVINVOICE, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents DGVINVOICE As DataGridView
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents BtnShow As Button
+    Friend WithEvents BtnPrint As Button
+    Friend WithEvents BtnExit As Button
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents CmbGroups As ComboBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents DTTo As Classes.NullableDateTimePicker1
+    Friend WithEvents DTFrom As Classes.NullableDateTimePicker1
+    Friend WithEvents Label6 As Label
+    Friend WithEvents CmbWarehouse As ComboBox
+    Friend WithEvents CmbType As ComboBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents CmbStats As ComboBox
+    Friend WithEvents CmbCompany As ComboBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents CmbModelName As ComboBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents CmbClass As ComboBox
+    Friend WithEvents CmbItemName As TextBox
+    Friend WithEvents CmbItemToNo As TextBox
+    Friend WithEvents CmbItemFromNo As TextBox
+    Friend WithEvents PageNoID As DataGridViewTextBoxColumn
+    Friend WithEvents ItemID As DataGridViewTextBoxColumn
+    Friend WithEvents ItemName As DataGridViewTextBoxColumn
+    Friend WithEvents Groups As DataGridViewTextBoxColumn
+    Friend WithEvents Units As DataGridViewTextBoxColumn
+    Friend WithEvents ExpireDate As DataGridViewTextBoxColumn
+    Friend WithEvents Quantity As DataGridViewTextBoxColumn
+    Friend WithEvents PriceCost As DataGridViewTextBoxColumn
+    Friend WithEvents Net As DataGridViewTextBoxColumn
+End Class
