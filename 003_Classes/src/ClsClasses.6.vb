@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Net
 Imports System.Windows.Forms
 Partial Public Class ClsClasses
-    Public Sub FILLCOMBOBOXVOUVHAERS8(ByVal TABLE As String, ByVal FIELD As String, ByVal FIELD1 As String, ByVal FIELD2 As String, ByVal FIELD3 As String, FIELD4 As String, FIELD5 As String, ByVal COMBO)
+    Public Sub FILLCOMBOBOXVOUVHAERS8(ByVal TABLE As String, ByVal FIELD As String, ByVal FIELD1 As String, ByVal FIELD2 As String, ByVal FIELD3 As String, FIELD4 As String, FIELD5 As String, ByVal COMBO As Object)
         Try
             Dim ds As New DataSet
             Dim sqlstr As String = "SELECT DISTINCT " & FIELD & "," & FIELD1 & " FROM " & TABLE & " WHERE  " & FIELD2 & "=@Field3 and " & FIELD4 & "= @Field5 and (select COUNT(*) from AllVouchersDetails where AllVouchersDetails.VoucherID=AllVouchers.VoucherID)<=1 order by " & FIELD1 & " "
@@ -213,9 +213,9 @@ Partial Public Class ClsClasses
         Try
             Dim Path As String = "SOFTWARE" & "\" & RegKey
             My.Computer.Registry.CurrentUser.CreateSubKey(Path)
-            Dim regKey As Microsoft.Win32.RegistryKey
-            regKey = My.Computer.Registry.CurrentUser.OpenSubKey(Path, True)
-            regKey.SetValue(VarName, datapath)
+            Dim regKey2 As Microsoft.Win32.RegistryKey
+            regKey2 = My.Computer.Registry.CurrentUser.OpenSubKey(Path, True)
+            regKey2.SetValue(VarName, datapath)
         Catch ex As Exception
 
         End Try
@@ -245,9 +245,9 @@ Partial Public Class ClsClasses
     Sub SetCommCurrentUserVar(ByVal RegKey As String, ByVal VarName As String, ByVal datapath As String)
         Dim Path = DataBasePath + "\" + RegKey
         My.Computer.Registry.CurrentUser.CreateSubKey(Path)
-        Dim regKey As Microsoft.Win32.RegistryKey
-        regKey = My.Computer.Registry.CurrentUser.OpenSubKey(Path, True)
-        regKey.SetValue(VarName, datapath)
+        Dim regKey2 As Microsoft.Win32.RegistryKey
+        regKey2 = My.Computer.Registry.CurrentUser.OpenSubKey(Path, True)
+        regKey2.SetValue(VarName, datapath)
     End Sub
 
     Function GetMsg(ByVal Msg As String) As String

@@ -344,7 +344,7 @@ Partial Public Class ClsClasses
             DayLeaveMonth = CStr(Val(MaxAccount("Select isnull(Sum(NoOfVacationDay),0) from Contracts where EmployeeCode='" & EmpID & "' and ContractStart in (select max(ContractStart) from Contracts where  EmployeeCode='" & EmpID & "')")))
             DayLeaveFY = CStr(Val(MaxAccount("Select isnull(LeaveFiveYear,0) from SettingSystemHR")))
             If Val(DayLEave) + Val(DayLeave_YearP) + Val(DayLeave_Sett) <> 0 Then
-                OurDateTo = Format(DateAdd(DateInterval.Day, -1 * (Val(DayLEave) + Val(DayLeave_YearP) + Val(DayLeave_Sett)), OurDateTo), "yyyy/MM/dd")
+                OurDateTo = Format(DateAdd(DateInterval.Day, -1 * (Val(DayLEave) + Val(DayLeave_YearP) + Val(DayLeave_Sett)), CDate(OurDateTo)), "yyyy/MM/dd")
             End If
             Dim LeaveYear As String = GetAnyDataAll(HireDate, OurDateTo, "Y")
             Dim LeaveMonth As String = GetAnyDataAll(HireDate, OurDateTo, "M")

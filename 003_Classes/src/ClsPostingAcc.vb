@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 
 Partial Public Class ClsPostingAcc
+    Inherits ClsClasses
 
     Dim ClsSys As New ClsSettingSystem
     Dim Clsmain As New ClsClasses
@@ -25,6 +26,31 @@ Partial Public Class ClsPostingAcc
     Dim TableItemsAcc
 
     Public PostGaidOnly As String = "0"
+    Public GaidPostNo As String = ""
+    Public GaidPostMNo As String = ""
+
+    ' Posting accounts by AccountValue, loaded by GetAllSetting (MainAccCompany) and GetAllSettingHR.
+    Dim objSettAcc(100) As String
+    Dim objSettAccSer(100) As String
+    Dim objSettAccEx(100) As String
+    Dim objSettAccHR(100) As String
+
+    ' System options as ClsSys last loaded them (ValdationPostDoc calls GetSettingSystem).
+    ReadOnly Property SerialInvoNo As Boolean
+        Get
+            Return ClsSys.SerialInvoNo
+        End Get
+    End Property
+    ReadOnly Property TypeCalendarNo As Integer
+        Get
+            Return ClsSys.TypeCalendarNo
+        End Get
+    End Property
+    ReadOnly Property PostVouchersSummary As Boolean
+        Get
+            Return ClsSys.PostVouchersSummary
+        End Get
+    End Property
     Public TypeLoadSett As String = "0"
 
     Function SumTotal(T As String)

@@ -174,6 +174,8 @@ Public Class UserControl2
     Protected Class Calendar
         Public Cl As New ClsClasses
     End Class
+    Dim FrmR As String
+    Dim FrmTypeR As String
     Public Function GetVal(ByVal Frm As String)
         FrmR = Frm
     End Function

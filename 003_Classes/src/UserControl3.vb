@@ -160,6 +160,8 @@ Public Class UserControl3
     End Sub
 
 
+    Dim FrmR As String
+    Dim FrmTypeR1 As String
     Function GetVal(ByVal Frm As String)
         FrmR = Frm
     End Function
