@@ -8,6 +8,8 @@ if ! dotnet msbuild build.proj -restore -v:q -nologo -clp:NoSummary > ${B%/}.log
   grep -E ': error |error MSB' ${B%/}.log | sort -u | head -50
   echo "build failed"; echo "0 passed, 1 failed"; exit 1
 fi
+bash stubs/SqlServer/service.sh start
+trap 'bash stubs/SqlServer/service.sh stop' EXIT
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/*/tools/nunit3-console.exe | tail -1)
 mono "$runner" ${B}bin/Tests.dll --inprocess --result=${B}TestResult.xml --noheader || true
 passed=$(grep -o 'passed="[0-9]*"' ${B}TestResult.xml | head -1 | tr -dc 0-9)

@@ -104,9 +104,9 @@ Public Class FrmAccountCustomerDebit
 #Region "SetThisFormPermissions"
     Private Sub SetThisFormPermissions()
         Dim CurrentPermissions As New Classes.ClsPermissions
-        CmbBranchName.Enabled = CurrentPermissions.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ChangeBranchBeforEnter)
-        BtnShow.Enabled = CurrentPermissions.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ABShowData)
-        BtnPrint.Enabled = CurrentPermissions.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ABPrintData)
+        CmbBranchName.Enabled = CurrentPermissions.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.AllBranchDebitBalance)
+        BtnShow.Enabled = CurrentPermissions.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ShowReportDebitOrCrditAccount)
+        BtnPrint.Enabled = CurrentPermissions.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintReportDebitOrCrditAccount)
 
     End Sub
 

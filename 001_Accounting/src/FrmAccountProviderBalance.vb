@@ -20,7 +20,7 @@ Public Class FrmAccountProviderBalance
     Private Sub CmbProviderGroup_KeyUp(sender As Object, e As KeyEventArgs) Handles CmbProviderGroup.KeyUp
         On Error Resume Next
         Select Case e.KeyCode
-            Case vbKeyControl
+            Case Keys.ControlKey
 
                 Dim f As New BasicData.FrmSearchData
                 f.Frm = "27"
@@ -35,7 +35,7 @@ Public Class FrmAccountProviderBalance
     Private Sub CmbBranchName_KeyUp(sender As Object, e As KeyEventArgs) Handles CmbBranchName.KeyUp
         On Error Resume Next
         Select Case e.KeyCode
-            Case vbKeyControl
+            Case Keys.ControlKey
 
                 Dim F As New BasicData.FrmSearchData
                 F.Frm = "16"
@@ -50,7 +50,7 @@ Public Class FrmAccountProviderBalance
     Private Sub CmbNameCustomers_KeyUp(sender As Object, e As KeyEventArgs) Handles CmbNameCustomers.KeyUp
         On Error Resume Next
         Select Case e.KeyCode
-            Case vbKeyControl
+            Case Keys.ControlKey
 
                 Dim F As New BasicData.FrmSearchData
                 F.Frm = "33"

@@ -101,7 +101,7 @@ Partial Public Class FrmBankDeposits
             Dim MS As String = MessageBox.Show(Clsmain.GetMsg("DeleteDocN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
             If MS = DialogResult.Yes Then
                 'الصلاحيات
-                If ClsPer.HasPermission(PermissionString, ScreenPermission.Delete581_3) = False Then
+                If ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.OperationPIN) = False Then
                     Dim FPass As New Classes.FrmConfimPasswordPIN
                     FPass.ShowDialog()
                     If Not FPass.P = 0 Then
@@ -426,7 +426,7 @@ ReturnHere:
     Private Sub LblGaidNo_Click(sender As Object, e As EventArgs) Handles LblGaidNo.Click
         ' "0" means no journal entry is linked, so nothing opens.
         If Not LblGaidNo.Text = "0" Then
-            If ClsPer.HasPermission(PermissionString, ScreenPermission.View44_1) = True Then
+            If ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.GaidEntry) = True Then
                 Dim Frm As New FrmMovementsEntry
                 Frm.DocNoR = LblGaidNo.Text
                 Frm.MdiParent = MdiParent
@@ -436,7 +436,7 @@ ReturnHere:
     End Sub
     Private Sub LblUserNo_Click(sender As Object, e As EventArgs) Handles LblUserNo.Click
         If Not LblUserNo.Text = "0" Then
-            If ClsPer.HasPermission(PermissionString, ScreenPermission.View477_1) = True Then
+            If ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.RecordAllTran) = True Then
                 Dim Frm As New BasicData.FrmReportOfAllTransUser
                 ' 220 is this screen's code, matching the codes passed to SaveAllTransfer and
                 ' SaveAllTransferDoc.

@@ -8,12 +8,12 @@ Partial Public Class FrmFxiedAsset
     ''' Each button's availability comes from the user's permission string.
     ''' </summary>
     Private Sub SetThisFormPermissions()
-        BtnNew.Enabled = ClsPer.HasPermission(PermissionString, Permission.AddFixedAssets)
-        BtnEdit.Enabled = ClsPer.HasPermission(PermissionString, Permission.EditFixedAssets)
-        BtnDelete.Enabled = ClsPer.HasPermission(PermissionString, Permission.DeleteFixedAssets)
-        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, Permission.PrintFixedAssets)
-        BtnFinised.Enabled = ClsPer.HasPermission(PermissionString, Permission.FinishedFinancialOperations)
-        BtnFind.Enabled = ClsPer.HasPermission(PermissionString, Permission.FindFixedAssets)
+        BtnNew.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.NewAssetCards)
+        BtnEdit.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.EditAssetCards)
+        BtnDelete.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.DeleteAssetCards)
+        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintAssetCards)
+        BtnFinised.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.RemoveAssetCards)
+        BtnFind.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ReportFexidAssets)
     End Sub
 
     ''' <summary>

@@ -46,16 +46,16 @@ Partial Class FrmFxiedAssetRemove
         Me.Label41 = New System.Windows.Forms.Label()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.DtStart = New Accounting.Classes.NullableDateTimePicker1()
-        Me.DTRemove = New Accounting.Classes.NullableDateTimePicker1()
+        Me.DtStart = New Classes.NullableDateTimePicker1()
+        Me.DTRemove = New Classes.NullableDateTimePicker1()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TxtBookingAmount = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.TxtProfit = New System.Windows.Forms.TextBox()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.BtnBrowseGaid = New System.Windows.Forms.Button()
-        Me.TxtAccountProfitNo = New Accounting.Classes.UserControl2()
-        Me.TxtAccountNo = New Accounting.Classes.UserControl2()
+        Me.TxtAccountProfitNo = New Classes.UserControl2()
+        Me.TxtAccountNo = New Classes.UserControl2()
         Me.BtnExit = New System.Windows.Forms.Button()
         Me.BtnDelete = New System.Windows.Forms.Button()
         Me.BtnSave = New System.Windows.Forms.Button()
@@ -409,7 +409,7 @@ Partial Class FrmFxiedAssetRemove
     Friend WithEvents TxtID As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents DTRemove As Accounting.Classes.NullableDateTimePicker1
+    Friend WithEvents DTRemove As Classes.NullableDateTimePicker1
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents TxtAmountPeriod As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
@@ -417,7 +417,7 @@ Partial Class FrmFxiedAssetRemove
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents TxtAmountCurrent As System.Windows.Forms.TextBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents DtStart As Accounting.Classes.NullableDateTimePicker1
+    Friend WithEvents DtStart As Classes.NullableDateTimePicker1
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
@@ -427,7 +427,7 @@ Partial Class FrmFxiedAssetRemove
     Friend WithEvents TxtProfit As System.Windows.Forms.TextBox
     Friend WithEvents BtnBrowseGaid As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents TxtAccountProfitNo As Accounting.Classes.UserControl2
-    Friend WithEvents TxtAccountNo As Accounting.Classes.UserControl2
+    Friend WithEvents TxtAccountProfitNo As Classes.UserControl2
+    Friend WithEvents TxtAccountNo As Classes.UserControl2
     Friend WithEvents LblBrCode As Label
 End Class

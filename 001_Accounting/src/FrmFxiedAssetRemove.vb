@@ -1,4 +1,4 @@
-Imports Accounting.Classes
+Imports Classes
 Imports System.Data.SqlClient
 
 Public Class FrmFxiedAssetRemove

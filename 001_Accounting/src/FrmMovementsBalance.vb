@@ -184,7 +184,7 @@ NextLine:
             D = 0
             Add = "M"
             day = 1
-            DL = Format(DateAdd(Add, D, DtFrom.Text), "yyyy/MM/dd")
+            DL = Format(DateAdd(Add, Val(D), DtFrom.Text), "yyyy/MM/dd")
             DE = Format(DateAdd(Add, D + day, DtFrom.Text), "yyyy/MM/dd")
             Dim NewRow As DataRow
             ' With the box unchecked, a "-" row ending the day before DtFrom is added first.
@@ -208,7 +208,7 @@ NextLine:
                 ' back. For example, with a start on day 15 and an end on day 20 two months later,
                 ' the rows are 15th–14th, 15th–14th, then 15th–20th.
                 If DTTo.Text > DE Then
-                    DL = Format(DateAdd(Add, D, DtFrom.Text), "yyyy/MM/dd")
+                    DL = Format(DateAdd(Add, Val(D), DtFrom.Text), "yyyy/MM/dd")
                     DE = Format(DateAdd(Add, D + day, DtFrom.Text), "yyyy/MM/dd")
                     DE = Format(DateAdd("D", -1, DE), "yyyy/MM/dd")
 
@@ -227,7 +227,7 @@ NextLine:
                     ' The last period always ends on DTTo itself, and the method returns here.
                     If DTTo.Text <= DE Then
                         NewRow = Tb.Tables("MovementBalance").NewRow
-                        NewRow("FromDate") = Format(DateAdd(Add, D, DtFrom.Text), "yyyy/MM/dd")
+                        NewRow("FromDate") = Format(DateAdd(Add, Val(D), DtFrom.Text), "yyyy/MM/dd")
                         NewRow("ToDate") = DTTo.Text
                         NewRow("DeB") = 0
                         NewRow("CrB") = 0

@@ -395,7 +395,7 @@ Partial Public Class FrmPaymentVouchers
         ' year-first strings and are compared as text, which only works while both keep the same
         ' year/month/day layout. For example, with PostDayNo 5 and a voucher dated on the 10th,
         ' the deadline is the 15th, so from the 16th Edit and Delete are switched off.
-        EEDate = Format(DateAdd(DateInterval.Day, CInt(PostDayNo), DTInvoice.Text), "yyy/MM/dd")
+        EEDate = Format(DateAdd(DateInterval.Day, CInt(PostDayNo), CDate(DTInvoice.Text)), "yyy/MM/dd")
         If MovePoostDate > EEDate Then
             BtnEdit.Enabled = False
             BtnDelete.Enabled = False

@@ -290,7 +290,7 @@ Partial Public Class FrmPaymentVouchersComposite
         ' Without permission 342, a voucher that already has a ledger posting number is locked for
         ' edit and delete, whatever its age.
         If ClsPer.HasPermission(PermissionString, 342) = False Then
-            If Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, GeneralType.GaidPayment) <> 0 Then
+            If Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, 14) <> 0 Then
                 BtnEdit.Enabled = False
                 BtnDelete.Enabled = False
             End If
@@ -313,7 +313,7 @@ Partial Public Class FrmPaymentVouchersComposite
         Try
             If TxtEntryNo.Text <> "" Then
 
-                Dim PostNo As String = Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, GeneralType.GaidPayment)
+                Dim PostNo As String = Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, 14)
 
                 ' PostNo is a string, so this comparison with 0 converts it to a number. A nonzero
                 ' value means the voucher is posted. The title then shows the posting number, and
@@ -472,8 +472,8 @@ Partial Public Class FrmPaymentVouchersComposite
 
         ' The movement ID and its entry count are read before the transaction opens, so they
         ' describe the ledger as it stood before this delete.
-        Dim MoveID As String = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtEntryNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", GeneralType.GaidPayment).ToString
-        Dim GaidCount As String = Clsmain.GetCountGaid(MoveID, BranchID, FinancialID, TxtEntryNo.Text, GeneralType.GaidPayment)
+        Dim MoveID As String = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtEntryNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 14).ToString
+        Dim GaidCount As String = Clsmain.GetCountGaid(MoveID, BranchID, FinancialID, TxtEntryNo.Text, 14)
         ' This local X hides the form-level X field. Assigning it here never changes the
         ' new-record flag.
         Dim X As Integer
@@ -514,7 +514,7 @@ Partial Public Class FrmPaymentVouchersComposite
                     osCmdToExec.Parameters.Add("@GT ", SqlDbType.Int).Direction = ParameterDirection.Input
                     osCmdToExec.Parameters(0).Value = CInt(MoveID)
                     osCmdToExec.Parameters(1).Value = TxtEntryNo.Text
-                    osCmdToExec.Parameters(2).Value = GeneralType.GaidPayment
+                    osCmdToExec.Parameters(2).Value = 14
                     X = osCmdToExec.ExecuteNonQuery()
                 End If
             End If
@@ -529,7 +529,7 @@ Partial Public Class FrmPaymentVouchersComposite
             End If
             ' The deletion is logged to the transfer archive after the commit, using the net
             ' amount and row count still on screen.
-            Clsmain.SaveAllTransferDoc("حذف سند صرف", TypeArchive.PaymentVochers, TypeTransfer.Main, TxtEntryNo.Text, BranchID, Clsmain.GetDisNo(TxtNet.Text), "0", DGVINVOICE.Rows.Count, "0", DTInvoice.Text, "")
+            Clsmain.SaveAllTransferDoc("حذف سند صرف", 32, 2, TxtEntryNo.Text, BranchID, Clsmain.GetDisNo(TxtNet.Text), "0", DGVINVOICE.Rows.Count, "0", DTInvoice.Text, "")
 
 
             ' The list is rebuilt without the deleted code, then the last record is shown in its

@@ -69,13 +69,5 @@ Partial Public Class FrmReceiptVouchers
     Dim Ad1 As SqlDataAdapter
     Dim cmd1 As SqlCommandBuilder
 
-    Dim adjuR As String
-    ''' <summary>
-    ''' Without WithEvents, this control's events can be attached only through AddHandler, never
-    ''' through a Handles clause.
-    ''' </summary>
-    Dim g As Classes.UserControl2
-    Public DocPromID As String
-    Public InvPromID As String
 
 End Class

@@ -86,7 +86,7 @@ Partial Public Class FrmReceiptVouchersComposite
         ElseIf PromID <> "" Then
             BTNLASTRECORD()
             NEWRECORD()
-            Call ClsValType.GetValType("NS")
+            Call g.GetValType("NS")
             FillGridPormissiVou()
             TxtAccountNo.Enabled = False
         Else
@@ -106,14 +106,14 @@ Partial Public Class FrmReceiptVouchersComposite
     End Sub
     Private Sub SetThisFormPermissions()
 
-        BtnNew.Enabled = ClsPer.HasPermission(PermissionString, totypermission.AddNewDoc)
-        BtnRepuet.Enabled = ClsPer.HasPermission(PermissionString, totypermission.AddNewDoc)
-        BtnEdit.Enabled = ClsPer.HasPermission(PermissionString, totypermission.EditDoc)
-        BtnDelete.Enabled = ClsPer.HasPermission(PermissionString, totypermission.Deletedoc)
-        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, totypermission.PrintDoc)
-        BtnArchive.Enabled = ClsPer.HasPermission(PermissionString, totypermission.ArchivingDoc)
-        BtnFind.Enabled = ClsPer.HasPermission(PermissionString, totypermission.Searchdoc)
-        If Not ClsPer.HasPermission(PermissionString, totypermission.EditPrintNumber) Then
+        BtnNew.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.NewReceipts)
+        BtnRepuet.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.NewReceipts)
+        BtnEdit.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.EditReceipts)
+        BtnDelete.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.DeleteReceipts)
+        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintReceipts)
+        BtnArchive.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ArchiveReceipts)
+        BtnFind.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ReportReceipt)
+        If Not ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintDocOnesReciveVou) Then
             ' False converts to 0 here, so without EditPrintNumber the print button is disabled
             ' once the voucher has been printed at least once.
             If Val(LblCopyNo.Text) > False Then
@@ -434,7 +434,7 @@ Partial Public Class FrmReceiptVouchersComposite
         BtnArchive.Enabled = True
         EnableFalseTextBox(Me)
         BTNCONTRALTRUE()
-        Call ClsValType.GetValType("NS")
+        Call g.GetValType("NS")
         SetThisFormPermissions()
         PInvoice.Visible = False
         TxtTime.Enabled = False
@@ -462,12 +462,12 @@ Partial Public Class FrmReceiptVouchersComposite
         BtnBrowseInvoice.Visible = False
         EnableTrueTextBox(Me)
         BTNCONTRALFALSE()
-        Call ClsValType.GetValType("")
-        If ClsPer.HasPermission(PermissionString, totypermission.ChangingTextNoPay) = "False" Then
+        Call g.GetValType("")
+        If ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.EditDocNoReceipts) = "False" Then
             TxtEntryNo.ReadOnly = True
         End If
         ' Only users with SetDate may change the voucher date.
-        DTInvoice.Enabled = ClsPer.HasPermission(PermissionString, totypermission.SetDate)
+        DTInvoice.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.EditDocDateReceipts)
         TxtTime.Enabled = False
         BtnRepuet.Enabled = False
         ' A nonzero CostCenterPosID forces that cost centre and locks it and the account browser.
@@ -532,8 +532,8 @@ Partial Public Class FrmReceiptVouchersComposite
         End If
         ' Without EditDeletPostDoc, a voucher already posted to a journal cannot be edited or
         ' deleted.
-        If Not ClsPer.HasPermission(PermissionString, totypermission.EditDeletPostDoc) Then
-            If Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, PostDocType.Receipt_Voucher_Sales) <> 0 Then
+        If Not ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.EditDocAfterPost) Then
+            If Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, 15) <> 0 Then
                 BtnEdit.Enabled = False
                 BtnDelete.Enabled = False
             End If
@@ -555,7 +555,7 @@ Partial Public Class FrmReceiptVouchersComposite
         Try
             ' With no entry number, the title and labels keep their previous values.
             If TxtEntryNo.Text <> "" Then
-                Dim Val1 As String = Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, PostDocType.Receipt_Voucher_Sales)
+                Dim Val1 As String = Clsmain.DocmentPost(BranchID, FinancialID, TxtEntryNo.Text, 15)
                 ' Val1 is the journal number; a nonzero value means posted, and enables browsing
                 ' that journal.
                 If Val1 <> 0 Then

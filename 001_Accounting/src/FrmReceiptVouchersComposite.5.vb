@@ -100,8 +100,8 @@ Partial Public Class FrmReceiptVouchersComposite
 
         End If
         ' Without edit permission, a PIN confirmation is needed. P = 0 means it was not confirmed.
-        If Not HasPermission(PermissionString, ValueType.EditData) Then
-            Dim Pass As New FrmConfimPasswordPIN
+        If Not HasPermission(PermissionString, Classes.ClsPermissions.Permissions.OperationPIN) Then
+            Dim Pass As New Classes.FrmConfimPasswordPIN
             Pass.ShowDialog()
             If Pass.P = 0 Then
                 Exit Sub
@@ -171,7 +171,7 @@ Partial Public Class FrmReceiptVouchersComposite
         ' SaveVoucherWithoutSalesMan permission.
         If CmbNameSalesman.SelectedValue = 0 Then 'الأفتراضى
 
-            If Not HasPermission(PermissionString, ValueType.SaveVoucherWithoutSalesMan) Then
+            If Not HasPermission(PermissionString, Classes.ClsPermissions.Permissions.SalesmanNoReceipt) Then
 
                 MessageBox.Show(GetMsg("SelectSalesmanN"), GetMsg("HeaderRepN"))
                 CmbNameSalesman.Focus()
@@ -321,7 +321,7 @@ Partial Public Class FrmReceiptVouchersComposite
             UpdateCopayVoNo(TxtEntryNo.Text, BranchID, 1)
             BtnPrint.Enabled = True
 
-            If HasPermission(PermissionString, ValueType.PrintMoreThanOneTimeDoc) = False Then
+            If HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintDocOnesReciveVou) = False Then
                 ' After the increment above, the copy number is at least 1. Without the reprint
                 ' permission, the button therefore stays disabled after the first print.
                 If Val(LblCopyNo.Text) > 0 Then

@@ -16,7 +16,7 @@ Partial Public Class FrmReceiptVouchersComposite
 
             ' A True result hides the figure behind asterisks; otherwise the current balance is
             ' shown, formatted by GetDis.
-            If GetBalanceAcc(AccID, PermissionStringAcc) = True Then
+            If Clsmain.GetBalanceAcc(AccID, PermissionStringAcc) = True Then
                 LblBalance.Text = "***"
 
             Else

@@ -101,7 +101,7 @@ Partial Public Class FrmReceiptVouchersComposite
     ''' </summary>
     Dim X As Boolean
     Dim adjuR As String
-    Dim g As Classes.UserControl2
+    Dim g As New Classes.UserControl2
     ''' <summary>
     ''' These public fields are Nothing, not an empty string, until a caller sets them. Comparing
     ''' one with = "" is True for Nothing, but calling a member such as Length on it throws.

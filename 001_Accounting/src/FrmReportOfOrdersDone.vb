@@ -413,13 +413,13 @@ Public Class FrmReportOfOrdersDone
             exint = cmd.ExecuteNonQuery
             If exint > 0 Then
                 If Frm = 8 Then
-                    Clsmain.SaveAllTransfer("إعتماد عرض سعر", 40, TypeTram.Edit, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
+                    Clsmain.SaveAllTransfer("إعتماد عرض سعر", 40, 1, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
                 ElseIf Frm = 11 Then
-                    Clsmain.SaveAllTransfer("إعتماد طلب شراء", 41, TypeTram.Edit, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
+                    Clsmain.SaveAllTransfer("إعتماد طلب شراء", 41, 1, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
                 ElseIf Frm = 36 Then
-                    Clsmain.SaveAllTransfer("إعتماد نواقص فروع", 216, TypeTram.Edit, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
+                    Clsmain.SaveAllTransfer("إعتماد نواقص فروع", 216, 1, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
                 ElseIf Frm = 38 Then
-                    Clsmain.SaveAllTransfer("إعتماد أمر تحضير", 222, TypeTram.Edit, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
+                    Clsmain.SaveAllTransfer("إعتماد أمر تحضير", 222, 1, DGVINVOICE.CurrentRow.Cells("InvoiceID").Value.ToString, BranchID)
                 End If
                 FillGridSearch()
             End If

@@ -45,8 +45,8 @@ Public Class FrmReportOfVouchersPaymentComposite
         Dim PermissionClass As New ClsPermissions
         JSONValStr = PermissionString
 
-        BtnShow.Enabled = PermissionClass.HasPermission(JSONValStr, EmPermissions.CmdShow_FrmReportOfVouchersPaymentComposite)
-        BtnPrint.Enabled = PermissionClass.HasPermission(JSONValStr, EmPermissions.CmdPrint_FrmReportOfVouchersPaymentComposite)
+        BtnShow.Enabled = PermissionClass.HasPermission(JSONValStr, Classes.ClsPermissions.Permissions.ShowReportPayments)
+        BtnPrint.Enabled = PermissionClass.HasPermission(JSONValStr, Classes.ClsPermissions.Permissions.PrintReportPayments)
     End Sub
 
     Public Function GetTypeAddjR(ByVal Addj As String)

@@ -31,8 +31,8 @@ Public Class FrmReportOfVouchersPromissoryInstall
 
     Private Sub SetThisFormPermissions()
         Dim clsP As New Classes.ClsPermissions
-        Me.BtnShow.Enabled = clsP.HasPermission(PermissionString, Permission.Vouchers.ReportOfPromissoryVouchers_Show)
-        Me.BtnPrint.Enabled = clsP.HasPermission(PermissionString, Permission.Vouchers.ReportOfPromissoryVouchers_Print)
+        Me.BtnShow.Enabled = clsP.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ShowReportVouchersPromissory)
+        Me.BtnPrint.Enabled = clsP.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintReportVouchersPromissory)
 
     End Sub
 

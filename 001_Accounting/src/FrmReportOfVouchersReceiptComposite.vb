@@ -67,8 +67,8 @@ Public Class FrmReportOfVouchersReceiptComposite
 
     Private Sub SetThisFormPermissions()
         Dim permHelper As New ClsPermissions
-        BtnShow.Enabled = permHelper.HasPermission(PermissionString, PermissionsTypes.Show_ReportOfVouchersPayment)
-        BtnPrint.Enabled = permHelper.HasPermission(PermissionString, PermissionsTypes.Print_ReportOfVouchersPayment)
+        BtnShow.Enabled = permHelper.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.ShowReportPayments)
+        BtnPrint.Enabled = permHelper.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintReportPayments)
     End Sub
     Public Function GetTypeAddjR(ByVal Addj As String)
         adjuR = Addj

@@ -80,7 +80,7 @@ Public Class FrmStatementFlowCash
             Dim IDCostCenter As String = ""
             If CmbCostCenter.SelectedValue = "0" Then
             Else
-                Dim CostCenterID As String = Clsmain.LoadTreeCostCenter(CmbCostCenter.SelectedValue)
+                Dim CostCenterID As String = Clsmain.LoadTreeCostCenter(CmbCostCenter.SelectedValue, "")
                 AddQuery = " And CostCenterID  in (" & CostCenterID & ") "
             End If
             Total = Clsmain.MaxAccount("Select isnull(sum(Credit-Debit),0) from ViewTrialBalance where MainFinalAccount <>2 and LevelAccount  = 1 and BranchID in (" & CmbBranch.Text & ") and FinancialID=" & FinancialID & "  and DateGr Between '" & DTFrom.Text & "' and '" & DTTo.Text & "' " & AddQuery & "")
@@ -200,7 +200,7 @@ Public Class FrmStatementFlowCash
         Dim AddQuery As String = ""
         If CmbCostCenter.SelectedValue = "0" Then
         Else
-            Dim CostCenterID As String = Clsmain.LoadTreeCostCenter(CmbCostCenter.SelectedValue)
+            Dim CostCenterID As String = Clsmain.LoadTreeCostCenter(CmbCostCenter.SelectedValue, "")
             AddQuery = " And CostCenterID  in (" & CostCenterID & ") "
         End If
         ''''''''''S=''''''''''''''

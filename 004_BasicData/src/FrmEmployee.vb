@@ -13,7 +13,6 @@ Partial Public Class FrmEmployee
     Friend WithEvents DTEndContract As DateTimePicker
     Friend WithEvents Label50 As Label
 
-    Private strVer As String
     Private bReturn As Boolean
     Private Ad As SqlDataAdapter
     ''' <summary>
@@ -24,5 +23,4 @@ Partial Public Class FrmEmployee
     Private cmd As SqlCommandBuilder
     Private Ad1 As SqlDataAdapter
     Private cmd1 As SqlCommandBuilder
-    Dim PartCurr As String
 End Class

@@ -90,8 +90,6 @@ Partial Public Class FrmItems
     Friend WithEvents DeleteW As DataGridViewImageColumn
     Friend WithEvents CmbTaxExempReason As ComboBox
 
-    Dim Clsmain As New ClsClasses
-    Dim ClsPer As New ClsPermissions
     Private Ad As SqlClient.SqlDataAdapter
     Private cmd As SqlClient.SqlCommandBuilder
     Private Ad1 As SqlClient.SqlDataAdapter

@@ -9,6 +9,15 @@ Imports System.Data.SqlClient
 Public Class FrmTreeAccount
     Dim Clsmain As New ClsClasses
     Dim nod As String = ""
+    ''' <summary>The account picked; it is ModBaiscData.AccNoR, which the callers also read.</summary>
+    Public Property AccNoR As String
+        Get
+            Return ModBaiscData.AccNoR
+        End Get
+        Set(value As String)
+            ModBaiscData.AccNoR = value
+        End Set
+    End Property
     ''' <summary>
     ''' Every way of closing, including Escape and the title bar, runs the same check, so a refused
     ''' choice reaches the caller as AccNoR 0.

@@ -286,9 +286,9 @@ Private Sub InsertDate()
             ' Dates are compared as text. This orders correctly only because both sides are in
             ' "yyyy/MM/dd" form, where text order matches date order. If DTTo is earlier than
             ' DTFrom, no rows are added.
-            While DTTo.Text >= Format(DateAdd("D", D, DTFrom.Text), "yyyy/MM/dd")
+            While DTTo.Text >= Format(DateAdd("D", CDbl(D), DTFrom.Text), "yyyy/MM/dd")
                 Dim DRow = Tb.Tables("ViewMovementsItems").NewRow()
-                DL = Format(DateAdd("D", D, DTFrom.Text), "yyyy/MM/dd")
+                DL = Format(DateAdd("D", CDbl(D), DTFrom.Text), "yyyy/MM/dd")
                 DRow("FromDate") = DL
                 DRow("ToDate") = DL
                 DRow("CASIN") = 0
@@ -324,11 +324,11 @@ Private Sub InsertDate()
             ' Each bound is computed from DTFrom plus a multiple of the step, not from the
             ' previous bound. A start on the 31st therefore does not drift to the 28th after
             ' February.
-            DL = Format(DateAdd(Add, D, DTFrom.Text), "yyyy/MM/dd")
+            DL = Format(DateAdd(Add, CDbl(D), DTFrom.Text), "yyyy/MM/dd")
             DE = Format(DateAdd(Add, D + day, DTFrom.Text), "yyyy/MM/dd")
             While DTTo.Text >= DL
                 If DTTo.Text > DE Then
-                    DL = Format(DateAdd(Add, D, DTFrom.Text), "yyyy/MM/dd")
+                    DL = Format(DateAdd(Add, CDbl(D), DTFrom.Text), "yyyy/MM/dd")
                     DE = Format(DateAdd(Add, D + day, DTFrom.Text), "yyyy/MM/dd")
                     ' A full period ends one day before the next one starts, and the last period
                     ' is cut at DTTo. For example, a monthly run from the 15th gives rows from the
@@ -350,7 +350,7 @@ Private Sub InsertDate()
                     DE = Format(DateAdd(Add, D + day, DTFrom.Text), "yyyy/MM/dd")
                 ElseIf DTTo.Text <= DE Then
                     Dim DRow = Tb.Tables("ViewMovementsItems").NewRow()
-                    DRow("FromDate") = Format(DateAdd(Add, D, DTFrom.Text), "yyyy/MM/dd")
+                    DRow("FromDate") = Format(DateAdd(Add, CDbl(D), DTFrom.Text), "yyyy/MM/dd")
                     DRow("ToDate") = DTTo.Text
                     DRow("CASIN") = 0
                     DRow("CRSIN") = 0

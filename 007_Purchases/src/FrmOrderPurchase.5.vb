@@ -30,7 +30,7 @@ Partial Public Class FrmOrderPurchase
                 ' Row actions apply only while editing; in browse mode only the serial-number
                 ' column below responds.
                 If e.ColumnIndex = DGVINVOICE.Columns("Delete").Index Then
-                    Dim CEInt As String = MessageBox.Show(GetMsg("DeleteN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+                    Dim CEInt As String = MessageBox.Show(Clsmain.GetMsg("DeleteN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
                     If CEInt = MsgBoxResult.Yes Then
                         ' The row index is held as a string and converted back here; totals and
                         ' unit summaries are rebuilt after the row is gone.
@@ -55,7 +55,7 @@ Partial Public Class FrmOrderPurchase
                     CmbWarehoseName.SelectedValue = DGVINVOICE.CurrentRow.Cells("WarehouseID").Value.ToString
                     ' The batch list depends on item, branch and warehouse, so it is loaded before
                     ' the row's batch is selected.
-                    GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                    Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
                     CmbBatchNo.SelectedValue = DGVINVOICE.CurrentRow.Cells("BatchNo").Value.ToString()
                     TxtQty.Text = DGVINVOICE.CurrentRow.Cells("Quantity").Value.ToString
                     TxtBounsQty.Text = DGVINVOICE.CurrentRow.Cells("QuantityBouns").Value.ToString
@@ -252,7 +252,7 @@ Partial Public Class FrmOrderPurchase
     Public Sub PostGaid(ByVal UserIDR As String)
         Try
             If TxtInvoiceNo.Text <> "" Then
-                Me.Text = GetMsg("OrderPurchase") & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                Me.Text = Clsmain.GetMsg("OrderPurchase") & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
             End If
         Catch ex As Exception
         End Try
@@ -267,11 +267,11 @@ Partial Public Class FrmOrderPurchase
             X = False
             CLEARDATA()
             TbD.Clear()
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
             CmbTypeInvoice.SelectedIndex = 0
             ' The invoice number is counted per form value 11, branch and financial year, while
             ' the InvoiceCode above is counted over the whole table.
-            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 11, "BranchID", BranchID, "FinancialID", FinancialID)
+            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 11, "BranchID", BranchID, "FinancialID", FinancialID)
             TxtInvoiceNo.ReadOnly = False
             TxtTime.Text = Format(Now, "HH:mm")
             DTInvoice.Text = Format(Now, "yyyy/MM/dd")
@@ -342,13 +342,13 @@ Partial Public Class FrmOrderPurchase
         End If
         ' This is computed before TxtTotals is passed through GetDis, while it still holds a plain
         ' number that Val can read. Other code reads the formatted boxes back through GetDisNo.
-        TxtBefNet.Text = GetDis(Math.Round(Val(TxtTotals.Text) - Val(TxtDiscountAmount.Text), 2))
-        TxtTotals.Text = GetDis(Math.Round(Val(TxtTotals.Text), 2))
+        TxtBefNet.Text = Clsmain.GetDis(Math.Round(Val(TxtTotals.Text) - Val(TxtDiscountAmount.Text), 2))
+        TxtTotals.Text = Clsmain.GetDis(Math.Round(Val(TxtTotals.Text), 2))
         ' The discount amount is not passed through GetDis, so GetDiscountPer reads it back with
         ' Val directly.
         TxtDiscountAmount.Text = Math.Round(Val(TxtDiscountAmount.Text), 2)
-        TxtTaxTotal.Text = GetDis(Math.Round(Val(TxtTaxTotal.Text), 2))
-        TxtNet.Text = GetDis(Math.Round(Val(TxtNet.Text), 2))
+        TxtTaxTotal.Text = Clsmain.GetDis(Math.Round(Val(TxtTaxTotal.Text), 2))
+        TxtNet.Text = Clsmain.GetDis(Math.Round(Val(TxtNet.Text), 2))
     End Sub
 
     ''' <summary>
@@ -357,12 +357,12 @@ Partial Public Class FrmOrderPurchase
     ''' </summary>
     Sub GetDiscountPer()
         Try
-            TxtDiscountAmount.Text = Math.Round(Val(GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 2)
+            TxtDiscountAmount.Text = Math.Round(Val(Clsmain.GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 2)
             If BtnSave.Enabled = True Then
                 ' The cap applies only in edit mode, and it resets both the amount and the
                 ' percentage to zero.
-                If Val(TxtDiscountAmount.Text) > Val(GetDisNo(TxtTotals.Text)) Then
-                    MessageBox.Show(GetMsg("MaxDiscN"), GetMsg("HeaderRepN"))
+                If Val(TxtDiscountAmount.Text) > Val(Clsmain.GetDisNo(TxtTotals.Text)) Then
+                    MessageBox.Show(Clsmain.GetMsg("MaxDiscN"), Clsmain.GetMsg("HeaderRepN"))
                     TxtDiscountAmount.Text = 0 : TxtDiscountPer.Text = 0
                 End If
             End If
@@ -370,7 +370,7 @@ Partial Public Class FrmOrderPurchase
                 ' For example, a discount of 20 on totals of 200 gives a row with a total of 50 a
                 ' discount of 5. At a 15% rate its tax is (50-5)*0.15 = 6.75, and its net is
                 ' 51.75.
-                R.Cells("DiscountDetails").Value = Math.Round(Val(TxtDiscountAmount.Text) / Val(GetDisNo(TxtTotals.Text)) * Val(R.Cells("TotalDetails").Value), 4)
+                R.Cells("DiscountDetails").Value = Math.Round(Val(TxtDiscountAmount.Text) / Val(Clsmain.GetDisNo(TxtTotals.Text)) * Val(R.Cells("TotalDetails").Value), 4)
                 R.Cells("TaxDetails").Value = Math.Round((Val(R.Cells("TotalDetails").Value) - Val(R.Cells("DiscountDetails").Value)) * Val(R.Cells("TaxPerItem").Value) * 0.01, 4)
                 R.Cells("NetDetails").Value = Math.Round(Val(R.Cells("TotalDetails").Value) - Val(R.Cells("DiscountDetails").Value) + Val(R.Cells("TaxDetails").Value), 4)
             Next
@@ -388,14 +388,14 @@ Partial Public Class FrmOrderPurchase
             If DGVINVOICE.Rows.Count > 0 Then
                 SaveRecord()
             Else
-                MessageBox.Show(GetMsg("ENTREITEMN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ENTREITEMN"), Clsmain.GetMsg("HeaderRepN"))
             End If
         End If
     End Sub
 
     Private Sub DELETERECORDmESSGE()
         If TxtID.Text <> "" Then
-            Dim ContinNo As String = MessageBox.Show(GetMsg("DeleteDocN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+            Dim ContinNo As String = MessageBox.Show(Clsmain.GetMsg("DeleteDocN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
             If ContinNo = MsgBoxResult.Yes Then
                 ' Users without permission 581 must pass the PIN dialog, and a P of 0 cancels the
                 ' deletion.
@@ -411,7 +411,7 @@ Partial Public Class FrmOrderPurchase
                 Exit Sub
             End If
         Else
-            MessageBox.Show(GetMsg("SelectDeleteDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectDeleteDocN"), Clsmain.GetMsg("HeaderRepN"))
         End If
     End Sub
 
@@ -438,9 +438,9 @@ Partial Public Class FrmOrderPurchase
 
             ' The log entry reads the invoice number, net and row count still on screen, so it
             ' must run before BTNLASTRECORD reloads the form.
-            SaveAllTransferDoc("حذف طلب شراء", 41, 2, Me.TxtInvoiceNo.Text, BranchID, GetDisNo(Me.TxtNet.Text), 0, Me.DGVINVOICE.Rows.Count, 0, Me.DTInvoice.Text, "")
+            Clsmain.SaveAllTransferDoc("حذف طلب شراء", 41, 2, Me.TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(Me.TxtNet.Text), 0, Me.DGVINVOICE.Rows.Count, 0, Me.DTInvoice.Text, "")
 
-            FillComboboxUser8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "11", LisNo, "", PermissionString)
+            Clsmain.FillComboboxUser8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "11", LisNo, "", PermissionString)
             BTNLASTRECORD()
             Beep()
         Catch ex As Exception

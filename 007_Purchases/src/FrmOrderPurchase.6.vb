@@ -38,12 +38,12 @@ Partial Public Class FrmOrderPurchase
 ' This is the retry target when the header insert reports no rows. Jumping here takes a fresh
 ' code, and a fresh number when the number box is read-only.
 BackHere:
-                    TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+                    TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
                     ' A new number is generated only while the box is read-only. When it is
                     ' editable, the number the user typed is kept. The number is scoped by
                     ' FrmValue 11, the branch and the financial period.
                     If TxtInvoiceNo.ReadOnly = True Then
-                        TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 11, "BranchID", BranchID, "FinancialID", FinancialID)
+                        TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 11, "BranchID", BranchID, "FinancialID", FinancialID)
                     End If
                 End If
             End If
@@ -98,16 +98,16 @@ BackHere:
             ' ConvertDateCalendarH when CalnderID is 0, and by ConvertDateCalendarG otherwise.
             ' CDate parses the text with the current culture.
             If CalnderID = 0 Then
-                CMD.Parameters(11).Value = ConvertDateCalendarH(CDate(DTInvoice.Text))
+                CMD.Parameters(11).Value = Clsmain.ConvertDateCalendarH(CDate(DTInvoice.Text))
             Else
-                CMD.Parameters(11).Value = ConvertDateCalendarG(CDate(DTInvoice.Text))
+                CMD.Parameters(11).Value = Clsmain.ConvertDateCalendarG(CDate(DTInvoice.Text))
             End If
             CMD.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            CMD.Parameters(12).Value = GetDisNo(TxtTotals.Text)
+            CMD.Parameters(12).Value = Clsmain.GetDisNo(TxtTotals.Text)
             CMD.Parameters.Add("@DiscountInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            CMD.Parameters(13).Value = GetDisNo(TxtDiscountAmount.Text)
+            CMD.Parameters(13).Value = Clsmain.GetDisNo(TxtDiscountAmount.Text)
             CMD.Parameters.Add("@NetInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            CMD.Parameters(14).Value = GetDisNo(TxtNet.Text)
+            CMD.Parameters(14).Value = Clsmain.GetDisNo(TxtNet.Text)
             CMD.Parameters.Add("@Note", SqlDbType.NText).Direction = ParameterDirection.Input
             CMD.Parameters(15).Value = TxtNote.Text
             CMD.Parameters.Add("@Done", SqlDbType.Bit).Direction = ParameterDirection.Input
@@ -174,7 +174,7 @@ BackHere:
             CMD.Parameters(45).Value = 0
             '@TaxAmount,@PerTaxAmount,@PCTaxNo
             CMD.Parameters.Add("@TaxAmount", SqlDbType.Money).Direction = ParameterDirection.Input
-            CMD.Parameters(46).Value = GetDisNo(TxtTaxTotal.Text)
+            CMD.Parameters(46).Value = Clsmain.GetDisNo(TxtTaxTotal.Text)
             CMD.Parameters.Add("@PerTaxAmount", SqlDbType.Float).Direction = ParameterDirection.Input
             CMD.Parameters(47).Value = 0
             CMD.Parameters.Add("@PCTaxNo", SqlDbType.NVarChar, 50).Direction = ParameterDirection.Input
@@ -219,7 +219,7 @@ BackHere:
             CMD.Parameters(65).Value = 0
             CMD.Parameters.Add("@ApprovalsID", SqlDbType.Int).Direction = ParameterDirection.Input
             ' The value is 1 only for users holding Edit_after_Approve, and 0 for everyone else.
-            If Not ClsPer.HasPermission(PermissionString, Enums.eAction.Edit_after_Approve) Then
+            If Not ClsPer.HasPermission(PermissionString, 822) Then
                 CMD.Parameters(66).Value = 0
             Else
                 CMD.Parameters(66).Value = 1
@@ -376,14 +376,14 @@ BackHere:
                 If Not X Then
                     ' For new records, the add action is logged, the number list is refilled for
                     ' this branch and FrmValue 11, and the form moves to the last record.
-                    SaveAllTransfer("إضافة طلب شراء", Enums.eFormName.OrderPurchase_41, 0, TxtInvoiceNo.Text, BranchID)
-                    FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "11", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    Clsmain.SaveAllTransfer("إضافة طلب شراء", 41, 0, TxtInvoiceNo.Text, BranchID)
+                    Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "11", LisNo, TxtInvoiceNo.Text, PermissionString)
                     BTNLASTRECORD()
                     Beep()
                 Else
                     ' For edits, the values held in AmountBefer, RecordBefer and DateBefer are
                     ' logged alongside the current net, row count and date.
-                    SaveAllTransferDoc("تعديل طلب شراء", Enums.eFormName.OrderPurchase_41, Enums.eDoc.Update_1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtNet.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                    Clsmain.SaveAllTransferDoc("تعديل طلب شراء", 41, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtNet.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                     ' LisNo is set to the saved number before the list and count are reloaded.
                     LisNo.Text = TxtInvoiceNo.Text
                     ListNoShow()

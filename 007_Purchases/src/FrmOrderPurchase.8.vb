@@ -1,3 +1,4 @@
+Imports Inventory_Stocks
 Imports System.Data.SqlClient
 Partial Public Class FrmOrderPurchase
     Inherits Form

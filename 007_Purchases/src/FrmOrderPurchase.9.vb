@@ -1,3 +1,4 @@
+Imports BasicData
 Imports Classes.ClsMain
 Imports Classes.ClsReports
 Imports BasicData.ClsMain.ClsOthers
@@ -18,9 +19,9 @@ Partial Public Class FrmOrderPurchase
                 ' Only "ar-Sa" and "en-Us" are matched. Under any other language itemNoStr stays
                 ' empty and the search dialog always opens.
                 If currentLanguage = "ar-Sa" Then
-                    itemNoStr = GetEnter4("Items", "ItemID", "ItemName", CmbItemName.Text)
+                    itemNoStr = Clsmain.GetEnter4("Items", "ItemID", "ItemName", CmbItemName.Text)
                 ElseIf currentLanguage = "en-Us" Then
-                    itemNoStr = GetEnter4("Items", "ItemID", "ItemNameEng", CmbItemName.Text)
+                    itemNoStr = Clsmain.GetEnter4("Items", "ItemID", "ItemNameEng", CmbItemName.Text)
 
                 End If
 
@@ -62,9 +63,9 @@ Partial Public Class FrmOrderPurchase
                 Else
                     CmbItemNo.Text = itemNoStr
                     If currentLanguage = "ar-Sa" Then
-                        FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
+                        Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
                     ElseIf currentLanguage = "en-Us" Then
-                        FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
+                        Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
 
                     End If
                     ' A value other than "0" fixes the warehouse and disables the box.
@@ -134,22 +135,22 @@ Partial Public Class FrmOrderPurchase
                     ' For invoice type index 1, the provider must be an entry in the list, and
                     ' free text is cleared. Other types accept a name that is not in the list.
                     If CmbNameProvider.SelectedValue Is Nothing Then
-                        MessageBox.Show(GetMsg("ProviderFoundN"), GetMsg("HeaderRepN"))
+                        MessageBox.Show(Clsmain.GetMsg("ProviderFoundN"), Clsmain.GetMsg("HeaderRepN"))
                         CmbNameProvider.Text = ""
                         CmbNameProvider.Focus()
                     End If
                 End If
                 If CmbNameProvider.SelectedValue IsNot Nothing Then
-                    GetAccountsTree(CmbNameProvider.SelectedValue, "1", BranchID)
+                    ClsCust.GetAccountsTree(CmbNameProvider.SelectedValue, "1", BranchID)
 
                     ' These values are read only after GetAccountsTree has run for the selected
                     ' provider, so keep that call first.
-                    If CustomerStats Then
-                        ProTax = CustomerTypeTax
-                        TxtPerCu.Text = CustomerPerDis
+                    If ClsCust.CustomerStats Then
+                        ProTax = ClsCust.CustomerTypeTax
+                        TxtPerCu.Text = ClsCust.CustomerPerDis
 
                     Else
-                        MessageBox.Show(GetMsg("ProviderNotActive"), GetMsg("HeaderRepN"))
+                        MessageBox.Show(Clsmain.GetMsg("ProviderNotActive"), Clsmain.GetMsg("HeaderRepN"))
                         CmbNameProvider.Focus()
 
                         TxtPerCu.Text = 0
@@ -227,7 +228,7 @@ Partial Public Class FrmOrderPurchase
 
 
     Private Sub CmbWarehoseName_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CmbWarehoseName.SelectionChangeCommitted
-        Call GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+        Call Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
     End Sub
 
     Private Sub BtnAddItem_KeyUp(sender As Object, e As KeyEventArgs) Handles BtnAddItem.KeyUp
@@ -389,7 +390,7 @@ Partial Public Class FrmOrderPurchase
 
                 ' Both branches move to the unit box. Focus stays here only when the result is not
                 ' 1 and the item number is empty.
-                If GetUnitBarcode(CmbItemNo.Text) = 1 Then
+                If Clsmain.GetUnitBarcode(CmbItemNo.Text) = 1 Then
                     CmbUnitName.Focus()
                 Else
                     If CmbItemNo.Text.Trim = "" Then
@@ -496,7 +497,7 @@ Partial Public Class FrmOrderPurchase
     Private Sub TxtDiscountPer_Leave(sender As Object, e As EventArgs) Handles TxtDiscountPer.Leave
         ' This turns the percentage into an amount against the same base that GetDiscountAmount
         ' caps and spreads by. For example, 10% of 1000 gives 100, rounded to 4 places.
-        TxtDiscountAmount.Text = Math.Round(Val(GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 4)
+        TxtDiscountAmount.Text = Math.Round(Val(Clsmain.GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 4)
         GetDiscountAmount()
     End Sub
 
@@ -509,8 +510,8 @@ Partial Public Class FrmOrderPurchase
             If BtnSave.Enabled = True Then
                 ' The discount may not exceed the order total. The check runs only while BtnSave
                 ' is enabled, and it resets both the amount and the percentage to 0.
-                If Val(TxtDiscountAmount.Text) > Val(GetDisNo(TxtTotals.Text)) Then
-                    MessageBox.Show(GetMsg("MaxDiscN"), GetMsg("HeaderRepN"))
+                If Val(TxtDiscountAmount.Text) > Val(Clsmain.GetDisNo(TxtTotals.Text)) Then
+                    MessageBox.Show(Clsmain.GetMsg("MaxDiscN"), Clsmain.GetMsg("HeaderRepN"))
                     TxtDiscountAmount.Text = 0
                     TxtDiscountPer.Text = 0
                 End If
@@ -521,7 +522,7 @@ Partial Public Class FrmOrderPurchase
                 ' The order discount is spread over the lines in proportion to each line total.
                 ' For example, a discount of 50 on a total of 1000 gives a line of 200 a discount
                 ' of 10.
-                ROW2.Cells("DiscountDetails").Value = Math.Round(Val(TxtDiscountAmount.Text) / Val(GetDisNo(TxtTotals.Text)) * Val(ROW2.Cells("TotalDetails").Value), 4)
+                ROW2.Cells("DiscountDetails").Value = Math.Round(Val(TxtDiscountAmount.Text) / Val(Clsmain.GetDisNo(TxtTotals.Text)) * Val(ROW2.Cells("TotalDetails").Value), 4)
                 ' Tax is charged on the line after its discount share. For example, (200 - 10) at
                 ' 15% gives 28.5, and the net is 200 - 10 + 28.5 = 218.5.
                 ROW2.Cells("TaxDetails").Value = Math.Round((Val(ROW2.Cells("TotalDetails").Value) - Val(ROW2.Cells("DiscountDetails").Value)) * Val(ROW2.Cells("TaxPerItem").Value) * 0.01, 4)
@@ -537,7 +538,7 @@ Partial Public Class FrmOrderPurchase
     Private Sub DGVINVOICE_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGVINVOICE.CellDoubleClick
         ' The item card opens only while BtnSave is disabled and the user holds permission 22.
         If BtnSave.Enabled = False Then
-            If HasPermission(PermissionString, 22) Then
+            If ClsPer.HasPermission(PermissionString, 22) Then
                 Dim frmSales As New BasicData.FrmItems
                 frmSales.MdiParent = Me.MdiParent
                 frmSales.GetItemNo(DGVINVOICE.CurrentRow.Cells("ItemID").Value)
@@ -569,17 +570,17 @@ Partial Public Class FrmOrderPurchase
                 ' Looks for an invoice of FrmValue "12" in this branch and financial year that
                 ' refers to this order number. Val turns an empty result into 0, so "0" means the
                 ' order has not been transferred yet.
-                Dim InvoiceNo As String = Val(GetEnter10("AllInvoices", "InvoiceID", "BranchID", BranchID, "FinancialID", FinancialID, "FrmValue", "12",
+                Dim InvoiceNo As String = Val(Clsmain.GetEnter10("AllInvoices", "InvoiceID", "BranchID", BranchID, "FinancialID", FinancialID, "FrmValue", "12",
                                                  "OrderPurchase", TxtInvoiceNo.Text))
                 If InvoiceNo <> "0" Then
-                    MessageBox.Show(GetMsg("OrderTrnsfer") & InvoiceNo, GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information,
+                    MessageBox.Show(Clsmain.GetMsg("OrderTrnsfer") & InvoiceNo, Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information,
                                     MessageBoxDefaultButton.Button3)
                     Exit Function
                 End If
                 ' The dates are compared as strings. This gives the right order only while
                 ' DTEndDate.Text uses the same yyyy/MM/dd layout.
                 If Format(Now, "yyyy/MM/dd") > DTEndDate.Text Then
-                    MessageBox.Show(GetMsg("NotOrderTrnsfer"), GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information,
+                    MessageBox.Show(Clsmain.GetMsg("NotOrderTrnsfer"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information,
                                     MessageBoxDefaultButton.Button3)
                     Exit Function
                 End If
@@ -588,8 +589,8 @@ Partial Public Class FrmOrderPurchase
                 OrderNo = TxtID.Text
                 Dim Frm As New FrmPurchaseInvoices
                 ' A stored width of "0" means the form keeps its own width.
-                If GetSizeWForm("Purch") <> "0" Then
-                    Frm.Width = GetSizeWForm("Purch")
+                If Clsmain.GetSizeWForm("Purch") <> "0" Then
+                    Frm.Width = Clsmain.GetSizeWForm("Purch")
                 End If
                 Frm.MdiParent = Me.MdiParent
                 Frm.Show()

@@ -1,3 +1,4 @@
+Imports Inventory_Stocks
 Imports System.Data.SqlClient
 
 Partial Public Class FrmOrderShortagesBranches
@@ -7,7 +8,7 @@ Partial Public Class FrmOrderShortagesBranches
         ' Save is enabled only in edit mode, so closing asks for confirmation only while changes
         ' may be unsaved; No keeps the form open.
         If BtnSave.Enabled = True Then
-            Dim MsgResult As String = MessageBox.Show(GetMsg("CloseFormN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo,
+            Dim MsgResult As String = MessageBox.Show(Clsmain.GetMsg("CloseFormN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo,
                                                           MessageBoxIcon.Question, MessageBoxDefaultButton.Button3,
                                                           MessageBoxOptions.RightAlign)
             If MsgResult = vbYes Then
@@ -49,9 +50,9 @@ Partial Public Class FrmOrderShortagesBranches
     End Sub
     Private Sub FrmOrderShortagesBranches_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Must load before BTNENABLEDTRUE, which applies button permissions from PermissionString.
-        PermissionString = GetEnter6("UserDataPermission", "PermssisonString", "UserID", UserLoginID, "BranchID", BranchID)
+        PermissionString = Clsmain.GetEnter6("UserDataPermission", "PermssisonString", "UserID", UserLoginID, "BranchID", BranchID)
         BTNENABLEDTRUE()
-        FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "36", LisNo, DocNoR, PermissionString)
+        Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "36", LisNo, DocNoR, PermissionString)
         If DocNoR.ToString <> "" Then
             LisNo.Text = DocNoR
             TxtID.Text = LisNo.SelectedValue
@@ -60,7 +61,7 @@ Partial Public Class FrmOrderShortagesBranches
             If LisNo.Text.ToString = DocNoR.ToString And TxtID.Text <> "" Then
                 GetInvoiceShow()
             Else
-                MessageBox.Show(GetMsg("NotShowInvoie"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("NotShowInvoie"), Clsmain.GetMsg("HeaderRepN"))
                 BTNLASTRECORD()
             End If
         ElseIf SqlOrderQty <> "" Then
@@ -158,10 +159,10 @@ Partial Public Class FrmOrderShortagesBranches
                 ' done.
                 If Val(DR("ApprovalsID").ToString) = 1 Then
                     LblPost.BackColor = Color.Green
-                    LblPost.Text = GetMsg("Done")
+                    LblPost.Text = Clsmain.GetMsg("Done")
                 Else
                     LblPost.BackColor = Color.Red
-                    LblPost.Text = GetMsg("NotDone")
+                    LblPost.Text = Clsmain.GetMsg("NotDone")
                 End If
             End If
             DR.Close()
@@ -231,7 +232,7 @@ Partial Public Class FrmOrderShortagesBranches
             TotalCount = LisNo.Items.Count()
             ' Shown one-based, e.g. index 0 of 5 items reads as 1 and 5.
             CurrencyCount = LisNo.SelectedIndex + 1
-            RECORDSLABEL.Text = GetMsg("FromN") & CurrencyCount.ToString & GetMsg("ToN") & TotalCount.ToString
+            RECORDSLABEL.Text = Clsmain.GetMsg("FromN") & CurrencyCount.ToString & Clsmain.GetMsg("ToN") & TotalCount.ToString
             ' NextVisible means an earlier record exists and drives First and Previous;
             ' LastVisible means a later one exists and drives Next and Last.
             If LisNo.SelectedIndex > 0 Then NextVisible = True
@@ -270,7 +271,7 @@ Partial Public Class FrmOrderShortagesBranches
     End Sub
     Private Sub CmbUnitName_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CmbUnitName.SelectionChangeCommitted
         ' Val turns a missing units entry into 0.
-        TxtQtyFill.Text = Val(GetEnter8("UnitsItems", "Qty", "ItemID", CmbItemNo.Text, "UnitID", CmbUnitName.SelectedValue, "BranchID", CmbNameBranch.SelectedValue))
+        TxtQtyFill.Text = Val(Clsmain.GetEnter8("UnitsItems", "Qty", "ItemID", CmbItemNo.Text, "UnitID", CmbUnitName.SelectedValue, "BranchID", CmbNameBranch.SelectedValue))
     End Sub
     Private Sub DGVINVOICE_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGVINVOICE.CellClick
         Try
@@ -279,7 +280,7 @@ Partial Public Class FrmOrderShortagesBranches
                 DeleteROW = ""
                 DeleteROW = e.RowIndex.ToString()
                 If e.ColumnIndex = DGVINVOICE.Columns("Delete").Index Then
-                    Dim MsgResult As String = MessageBox.Show(GetMsg("DeleteN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo,
+                    Dim MsgResult As String = MessageBox.Show(Clsmain.GetMsg("DeleteN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo,
                                                               MessageBoxIcon.Question, MessageBoxDefaultButton.Button3,
                                                               MessageBoxOptions.RightAlign)
                     If MsgResult = vbYes = True Then
@@ -299,7 +300,7 @@ Partial Public Class FrmOrderShortagesBranches
                     CmbUnitName.SelectedValue = DGVINVOICE.CurrentRow.Cells("UnitID").Value.ToString()
                     CmbUnitName_SelectionChangeCommitted(sender, e)
                     CmbWarehoseName.SelectedValue = DGVINVOICE.CurrentRow.Cells("WarehouseID").Value.ToString()
-                    GetBatchNo(CmbItemNo.Text, CmbNameBranch.SelectedValue, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                    Clsmain.GetBatchNo(CmbItemNo.Text, CmbNameBranch.SelectedValue, CmbWarehoseName.SelectedValue, CmbBatchNo)
                     CmbBatchNo.SelectedValue = DGVINVOICE.CurrentRow.Cells("BatchNo").Value.ToString()
                     TxtQty.Text = DGVINVOICE.CurrentRow.Cells("Quantity").Value.ToString()
                     SerialNoR = DGVINVOICE.CurrentRow.Cells("SerialNo").Value.ToString()
@@ -432,7 +433,7 @@ Partial Public Class FrmOrderShortagesBranches
     Sub PostGaid(ByVal UserIDR As String)
         Try
             If TxtInvoiceNo.Text <> "" Then
-                Me.Text = GetMsg("OrderShortagesBranch") & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                Me.Text = Clsmain.GetMsg("OrderShortagesBranch") & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
             End If
         Catch ex As Exception
         End Try
@@ -444,8 +445,8 @@ Partial Public Class FrmOrderShortagesBranches
             TbD.Clear()
             ' InvoiceCode is the next value across the whole table, while InvoiceID is numbered
             ' separately per FrmValue 36, branch and financial year.
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
-            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 36, "BranchID", BranchID, "FinancialID", FinancialID)
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 36, "BranchID", BranchID, "FinancialID", FinancialID)
             TxtInvoiceNo.ReadOnly = False
             TxtTime.Text = Format(Now, "HH:mm")
             DTInvoice.Text = Format(Now, "yyyy/MM/dd")
@@ -476,13 +477,13 @@ Partial Public Class FrmOrderShortagesBranches
             If DGVINVOICE.Rows.Count > 0 Then
                 SaveRecord()
             Else
-                MessageBox.Show(GetMsg("ENTREITEMN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ENTREITEMN"), Clsmain.GetMsg("HeaderRepN"))
             End If
         End If
     End Sub
     Private Sub DELETERECORDmESSGE()
         If TxtID.Text <> "" Then
-            Dim MsgResult As String = MessageBox.Show(GetMsg("DeleteDocN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo,
+            Dim MsgResult As String = MessageBox.Show(Clsmain.GetMsg("DeleteDocN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo,
                                                           MessageBoxIcon.Question, MessageBoxDefaultButton.Button3,
                                                           MessageBoxOptions.RightAlign)
             If MsgResult = vbYes Then
@@ -498,7 +499,7 @@ Partial Public Class FrmOrderShortagesBranches
                 Exit Sub
             End If
         Else
-            MessageBox.Show(GetMsg("SelectDeleteDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectDeleteDocN"), Clsmain.GetMsg("HeaderRepN"))
         End If
     End Sub
     Private Sub BtnDelete_Click(sender As Object, e As EventArgs) Handles BtnDelete.Click
@@ -520,10 +521,10 @@ Partial Public Class FrmOrderShortagesBranches
             Result = Sqlcmd.ExecuteNonQuery
             ' Logged before the list is refreshed, while the document number and line count still
             ' belong to the deleted document.
-            SaveAllTransferDoc("حذف طلب نواقص فروع", 216, 2, TxtInvoiceNo.Text, BranchID, 0, 0, CStr(DGVINVOICE.Rows.Count), 0, DTInvoice.Text, "")
+            Clsmain.SaveAllTransferDoc("حذف طلب نواقص فروع", 216, 2, TxtInvoiceNo.Text, BranchID, 0, 0, CStr(DGVINVOICE.Rows.Count), 0, DTInvoice.Text, "")
             ' The list is refilled so the deleted document no longer appears, then the last
             ' remaining one is shown.
-            FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "36", LisNo, "", PermissionString)
+            Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "36", LisNo, "", PermissionString)
             BTNLASTRECORD()
             Beep()
         Catch ex As Exception

@@ -1,3 +1,4 @@
+Imports Inventory_Stocks
 Imports Classes
 Imports System.Data.SqlClient
 Imports BasicData

@@ -79,7 +79,7 @@ Partial Public Class FrmOrderShortagesBranches
                             ' when the search returned no item number.
                             If FrmS.ItemSearchNo = "" Then
 
-                                If ClsPer.HasPermission(PermissionString, Permission.AddItem) = True Then
+                                If ClsPer.HasPermission(PermissionString, 125) = True Then
                                     If MessageBox.Show(Clsmain.GetMsg("CmbItemNameNotN") + vbNewLine + Clsmain.GetMsg("AddItemsNewN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
                                         ItemsNo = CmbItemNo.Text
                                         Dim Frma As New FrmNewItems
@@ -456,7 +456,7 @@ Partial Public Class FrmOrderShortagesBranches
         ' Item cards open only for an order that can no longer be saved, and only with the Items
         ' permission.
         If BtnSave.Enabled = False Then
-            If ClsPer.HasPermission(PermissionString, Permission.Items) = True Then
+            If ClsPer.HasPermission(PermissionString, 22) = True Then
                 Dim FrmItem As New FrmItems
                 FrmItem.MdiParent = MdiParent
                 FrmItem.GetItemNo(DGVINVOICE.CurrentRow.Cells("ItemID").Value)

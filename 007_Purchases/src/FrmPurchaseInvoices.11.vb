@@ -20,9 +20,9 @@ Partial Public Class FrmPurchaseInvoices
                 ' Only "ar-Sa" and "en-Us" are matched. Under any other language ItemID2 stays
                 ' empty, so the search dialog always opens.
                 If currentLanguage = "ar-Sa" Then
-                    ItemID2 = GetEnter4("Items", "ItemID", "ItemName", CmbItemName.Text)
+                    ItemID2 = Clsmain.GetEnter4("Items", "ItemID", "ItemName", CmbItemName.Text)
                 ElseIf currentLanguage = "en-Us" Then
-                    ItemID2 = GetEnter4("Items", "ItemID", "ItemNameEng", CmbItemName.Text)
+                    ItemID2 = Clsmain.GetEnter4("Items", "ItemID", "ItemNameEng", CmbItemName.Text)
                 End If
                 If ItemID2 = "" Then
                     Dim dlg As New BasicData.FrmSearchItemsAll
@@ -62,10 +62,10 @@ Partial Public Class FrmPurchaseInvoices
                     CmbItemNo.Text = ItemID2
 
                     If currentLanguage = "ar-Sa" Then
-                        FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID,
+                        Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID,
                                           "Qty", CmbUnitName)
                     ElseIf currentLanguage = "en-Us" Then
-                        FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID,
+                        Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID,
                                           "Qty", CmbUnitName)
                     End If
 
@@ -140,7 +140,7 @@ Partial Public Class FrmPurchaseInvoices
                 ' rejected and cleared.
                 If CmbTypeInvoice.SelectedIndex = 1 Then
                     If CmbNameProvider.SelectedValue Is Nothing Then
-                        MessageBox.Show(GetMsg("ProviderFoundN"), GetMsg("HeaderRepN"))
+                        MessageBox.Show(Clsmain.GetMsg("ProviderFoundN"), Clsmain.GetMsg("HeaderRepN"))
                         CmbNameProvider.Text = ""
                         CmbNameProvider.Focus()
                     End If
@@ -157,7 +157,7 @@ Partial Public Class FrmPurchaseInvoices
                         TsMaxCreditProvider.Text = Val(ClsCust.CustomerMaxBal)
                         TxtPerCu.Text = ClsCust.CustomerPerDis
                         ProTax = ClsCust.CustomerTypeTax
-                        If GetBalanceAcc(ClsCust.CustomerAccID, PermissionStringAcc) Then
+                        If Clsmain.GetBalanceAcc(ClsCust.CustomerAccID, PermissionStringAcc) Then
                             LblProviderBalance.ForeColor = Color.White
 
                         Else
@@ -165,7 +165,7 @@ Partial Public Class FrmPurchaseInvoices
                         End If
                     Else
 
-                        MessageBox.Show(GetMsg("ProviderNotActive"), GetMsg("HeaderRepN"))
+                        MessageBox.Show(Clsmain.GetMsg("ProviderNotActive"), Clsmain.GetMsg("HeaderRepN"))
                         CmbNameProvider.Focus()
                         LblProviderBalance.Text = 0
                         TsPeriodProvider.Text = 0
@@ -244,12 +244,12 @@ Partial Public Class FrmPurchaseInvoices
             ' is disabled, so an invoice that is only being viewed still shows the right field.
             If CmbTypeInvoice.SelectedIndex = 0 Then
 
-                LblType.Text = GetMsg("Fund")
+                LblType.Text = Clsmain.GetMsg("Fund")
                 DTDue.Visible = False
                 CmbFund.Visible = True
             Else
 
-                LblType.Text = GetMsg("DateDue")
+                LblType.Text = Clsmain.GetMsg("DateDue")
                 DTDue.Visible = True
                 CmbFund.Visible = False
             End If
@@ -318,7 +318,7 @@ Partial Public Class FrmPurchaseInvoices
 
     Private Sub CmbWarehoseName_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CmbWarehoseName.SelectionChangeCommitted
         ' Batches are reloaded for the chosen item, branch and warehouse.
-        GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+        Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
     End Sub
 
     Private Sub BtnAddItem_KeyUp(sender As Object, e As KeyEventArgs) Handles BtnAddItem.KeyUp
@@ -454,7 +454,7 @@ Partial Public Class FrmPurchaseInvoices
             Case Keys.Enter
                 ' Enter moves to the unit box unless the number is empty and GetUnitBarcode does
                 ' not return 1.
-                If GetUnitBarcode(CmbItemNo.Text) = 1 Then
+                If Clsmain.GetUnitBarcode(CmbItemNo.Text) = 1 Then
                     CmbUnitName.Focus()
                 Else
                     If CmbItemNo.Text.Trim = "" Then
@@ -572,7 +572,7 @@ Partial Public Class FrmPurchaseInvoices
 
     Private Sub TxtDiscountPer_Leave(sender As Object, e As EventArgs) Handles TxtDiscountPer.Leave
         ' The percentage is turned into an amount. For example, 10% of totals of 200 gives 20.
-        TxtDiscountAmount.Text = Math.Round(Val(GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 4)
+        TxtDiscountAmount.Text = Math.Round(Val(Clsmain.GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 4)
         GetDiscountAmount()
     End Sub
 
@@ -588,9 +588,9 @@ Partial Public Class FrmPurchaseInvoices
             If BtnSave.Enabled Then
                 ' A discount above the totals is rejected only while editing, and both the amount
                 ' and the percentage are then reset to 0.
-                If Val(TxtDiscountAmount.Text) > Val(GetDisNo(TxtTotals.Text)) Then
+                If Val(TxtDiscountAmount.Text) > Val(Clsmain.GetDisNo(TxtTotals.Text)) Then
 
-                    MessageBox.Show(GetMsg("MaxDiscN"), GetMsg("HeaderRepN"))
+                    MessageBox.Show(Clsmain.GetMsg("MaxDiscN"), Clsmain.GetMsg("HeaderRepN"))
 
                     TxtDiscountAmount.Text = 0
                     TxtDiscountPer.Text = 0
@@ -605,7 +605,7 @@ Partial Public Class FrmPurchaseInvoices
                 ' shares may not add up exactly to the header amount.
                 r.Cells("DiscountDetails").Value =
                     Math.Round(
-                        Val(TxtDiscountAmount.Text) / Val(GetDisNo(TxtTotals.Text)) *
+                        Val(TxtDiscountAmount.Text) / Val(Clsmain.GetDisNo(TxtTotals.Text)) *
                         Val(r.Cells("TotalDetails").Value), 4)
                 ' Tax is worked out again on the discounted line total. At 15%, (50 − 5) × 15 ×
                 ' 0.01 = 6.75, which gives a net of 50 − 5 + 6.75 = 51.75. Lines for a zero-tax

@@ -40,9 +40,9 @@ Partial Public Class FrmPurchaseInvoices
                 ' Only these two language codes refill the list. Any other language leaves it
                 ' unchanged.
                 If currentLanguage = "ar-Sa" Then
-                    FILLCOMBOBOX8("MainData", "MName", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
+                    Clsmain.FILLCOMBOBOX8("MainData", "MName", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
                 ElseIf currentLanguage = "en-Us" Then
-                    FILLCOMBOBOX8("MainData", "MNameEng", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
+                    Clsmain.FILLCOMBOBOX8("MainData", "MNameEng", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
                 End If
                 CmbFund.SelectedValue = CuID
         End Select
@@ -52,7 +52,7 @@ Partial Public Class FrmPurchaseInvoices
         ' Item details open only when the invoice is not being edited and the user has the
         ' permission.
         If BtnSave.Enabled = False Then
-            If HasPermission(PermissionString, Per.PER22) Then
+            If ClsPer.HasPermission(PermissionString, 22) Then
                 Dim F As New FrmItems : F.MdiParent = Me.MdiParent : F.GetItemNo(DGVINVOICE.CurrentRow.Cells("ItemID").Value) : F.Show()
             End If
         End If
@@ -88,7 +88,7 @@ Partial Public Class FrmPurchaseInvoices
                 ' The rate is kept to 4 decimals, the same precision the price conversions use.
                 TxtPriceTransfer.Text = Math.Round(Val(DTR("TransferRateGeneral").ToString), 4)
 
-                Label9.Text = GetMsg("Price") & DTR("CurrencyCode").ToString
+                Label9.Text = Clsmain.GetMsg("Price") & DTR("CurrencyCode").ToString
                 DGVINVOICE.Columns("Price").HeaderText = Label9.Text
             End If
             DTR.Close()
@@ -146,9 +146,9 @@ Partial Public Class FrmPurchaseInvoices
                 If currentLanguage = "ar-Sa" Then
                     ' The supplier list is refilled after the dialog so that edits made there show
                     ' up, and the typed text is restored afterwards.
-                    FILLCOMBOBOX8("ProviderCustomers", "PCName", "ProviderCustomerID", "BranchID", BranchID, "FrmValueCust", 1, CmbNameProvider)
+                    Clsmain.FILLCOMBOBOX8("ProviderCustomers", "PCName", "ProviderCustomerID", "BranchID", BranchID, "FrmValueCust", 1, CmbNameProvider)
                 ElseIf currentLanguage = "en-Us" Then
-                    FILLCOMBOBOX8("ProviderCustomers", "PCNameEng", "ProviderCustomerID", "BranchID", BranchID, "FrmValueCust", 1, CmbNameProvider)
+                    Clsmain.FILLCOMBOBOX8("ProviderCustomers", "PCNameEng", "ProviderCustomerID", "BranchID", BranchID, "FrmValueCust", 1, CmbNameProvider)
                 End If
                 CmbNameProvider.Text = Oldvalue
                 If CmbPayments.SelectedIndex = 0 Then
@@ -228,7 +228,7 @@ Partial Public Class FrmPurchaseInvoices
                 UpdateCostPriceItems()
                 Exit Sub
             End If
-            Dim Result As String = MessageBox.Show(GetMsg("UpdatePriceItems"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+            Dim Result As String = MessageBox.Show(Clsmain.GetMsg("UpdatePriceItems"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
             If Result = DialogResult.Yes Then
                 UpdateCostPriceItems()
                 Exit Sub
@@ -242,7 +242,7 @@ Partial Public Class FrmPurchaseInvoices
         Call LoadDisplayExp("1")
         ' Expense ratio spread over the pre-tax invoice value, e.g. expenses 50, net 1150, tax 150
         ' gives 50 / 1000 = 0.05.
-        Dim TaxCost As Double = Val(GetDisNo(TxtExAmount.Text) / (GetDisNo(TxtNet.Text) - GetDisNo(TxtTaxTotal.Text)))
+        Dim TaxCost As Double = Val(Clsmain.GetDisNo(TxtExAmount.Text) / (Clsmain.GetDisNo(TxtNet.Text) - Clsmain.GetDisNo(TxtTaxTotal.Text)))
         UpdateAllPrice(TaxCost)
         UpdatePriceAverAge(TaxCost)
         UpdatePriceCostOnly(TaxCost)
@@ -254,7 +254,7 @@ Partial Public Class FrmPurchaseInvoices
         For Each Dr As DataGridViewRow In DGVINVOICE.Rows
             ' The grid's blank new row has no ItemID and would fail on ToString.
             If Not Dr.IsNewRow Then
-                SaveAllTransfer("تحديث أسعار الاصناف / فاتورة مشتريات", 63, 1, Dr.Cells("ItemID").Value.ToString, BranchID)
+                Clsmain.SaveAllTransfer("تحديث أسعار الاصناف / فاتورة مشتريات", 63, 1, Dr.Cells("ItemID").Value.ToString, BranchID)
             End If
         Next
         Call LoadDisplayExp("0")
@@ -278,13 +278,13 @@ Partial Public Class FrmPurchaseInvoices
 
     Private Sub CmbCurr_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbCurr.SelectedIndexChanged
         Try
-            Label26.Text = GetMsg("Price") & CmbCurr.Text
-            Label8.Text = GetMsg("Net") & CmbCurr.Text
+            Label26.Text = Clsmain.GetMsg("Price") & CmbCurr.Text
+            Label8.Text = Clsmain.GetMsg("Net") & CmbCurr.Text
             DGVINVOICE.Columns("PriceF").HeaderText = Label26.Text
                 ' The rate is reloaded only while editing, so a displayed invoice keeps whatever
                 ' rate is in the box.
                 If BtnSave.Enabled Then
-                    TxtPriceTransfer.Text = Math.Round(Val(GetEnter4("Currency", "TransferRateGeneral", "CurrencyID", CmbCurr.SelectedValue)), 4)
+                    TxtPriceTransfer.Text = Math.Round(Val(Clsmain.GetEnter4("Currency", "TransferRateGeneral", "CurrencyID", CmbCurr.SelectedValue)), 4)
 
                     ' Currency ID 1 hides the foreign-price box. The grid column and scroll bars
                     ' below follow the same test in every mode.
@@ -336,7 +336,7 @@ Partial Public Class FrmPurchaseInvoices
             Else
                 ' Net in the selected currency, e.g. 375 / 3.75 = 100, rounded to 2 places. A zero
                 ' rate is handled above and gives 0.
-                TxtNetCurr.Text = GetDis(Math.Round(Val(TxtNet.Text / TxtPriceTransfer.Text), 2))
+                TxtNetCurr.Text = Clsmain.GetDis(Math.Round(Val(TxtNet.Text / TxtPriceTransfer.Text), 2))
 
             End If
         Catch ex As Exception
@@ -467,7 +467,7 @@ Partial Public Class FrmPurchaseInvoices
         Try
             If Not TxtID.Text = "" Then
                 Dim F As New FrmQuotations
-                If Not GetSizeWForm("Quot") = "0" Then F.Width = GetSizeWForm("Quot")
+                If Not Clsmain.GetSizeWForm("Quot") = "0" Then F.Width = Clsmain.GetSizeWForm("Quot")
                 F.MdiParent = Me.MdiParent
                 F.GetOrderID(TxtID.Text)
                 F.Show()
@@ -480,7 +480,7 @@ Partial Public Class FrmPurchaseInvoices
         Try
             If Not TxtID.Text = "" Then
                 Dim F As New FrmSalesInvoices
-                If Not GetSizeWForm("Sales") = "0" Then F.Width = GetSizeWForm("Sales")
+                If Not Clsmain.GetSizeWForm("Sales") = "0" Then F.Width = Clsmain.GetSizeWForm("Sales")
                 F.MdiParent = Me.MdiParent
                 F.GetOrderID(TxtID.Text)
                 F.Show()
@@ -496,13 +496,13 @@ Partial Public Class FrmPurchaseInvoices
                 If Not TxtID.Text = "" Then
                     ' A branch transfer whose DeliveryID equals this invoice number already
                     ' exists. Its ID is shown and no second transfer is opened.
-                    tin = Val(GetEnter10("AllInvoices", "InvoiceID", "BranchID", BranchID, "TypeReturn", 4, "FrmValue", 5, "DeliveryID", TxtInvoiceNo.Text))
+                    tin = Val(Clsmain.GetEnter10("AllInvoices", "InvoiceID", "BranchID", BranchID, "TypeReturn", 4, "FrmValue", 5, "DeliveryID", TxtInvoiceNo.Text))
                     If tin <> "0" Then
-                        MessageBox.Show(GetMsg("PurchaseInvoiceNoAlreadyTransfer") & tin, GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button3)
+                        MessageBox.Show(Clsmain.GetMsg("PurchaseInvoiceNoAlreadyTransfer") & tin, Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button3)
                         Exit Function
                     End If
                     Dim F As New FrmTransferBranches
-                    If Not GetSizeWForm("TrRe") = "0" Then F.Width = GetSizeWForm("TrRe")
+                    If Not Clsmain.GetSizeWForm("TrRe") = "0" Then F.Width = Clsmain.GetSizeWForm("TrRe")
                     F.MdiParent = Me.MdiParent
                     F.GetOrderID(TxtID.Text)
                     F.Show()
@@ -516,7 +516,7 @@ Partial Public Class FrmPurchaseInvoices
         Try
             If Not TxtID.Text = "" Then
                 Dim F As New FrmSalemanIncomingStocks
-                If Not GetSizeWForm("TrRe") = "0" Then F.Width = GetSizeWForm("TrRe")
+                If Not Clsmain.GetSizeWForm("TrRe") = "0" Then F.Width = Clsmain.GetSizeWForm("TrRe")
                 F.MdiParent = Me.MdiParent
                 F.GetOrderID(TxtID.Text)
                 F.Show()
@@ -540,7 +540,7 @@ Partial Public Class FrmPurchaseInvoices
 
     Private Sub LblGaidNo_Click(sender As Object, e As EventArgs) Handles LblGaidNo.Click
         If Not LblGaidNo.Text = "0" Then
-            If HasPermission(PermissionString, Per.PER44) Then
+            If ClsPer.HasPermission(PermissionString, 44) Then
                 Dim CF As New FrmMovementsEntry
                 CF.DocNoR = LblGaidNo.Text
                 CF.MdiParent = Me.MdiParent
@@ -552,7 +552,7 @@ Partial Public Class FrmPurchaseInvoices
 
     Private Sub LblUserNo_Click(sender As Object, e As EventArgs) Handles LblUserNo.Click
         If Not LblUserNo.Text = "0" Then
-            If HasPermission(PermissionString, Per.PER477) Then
+            If ClsPer.HasPermission(PermissionString, 477) Then
                 Dim CF As New FrmReportOfAllTransUser
                 CF.FrmTypeID = 18
                 CF.FrmInINo = TxtInvoiceNo.Text
@@ -567,9 +567,9 @@ Partial Public Class FrmPurchaseInvoices
         ' The return number is refreshed before it is tested, so the label is current.
         GetReturnNo()
         If Not LblReturnInNo.Text = "0" Then
-            If HasPermission(PermissionString, Per.PER40) Then
+            If ClsPer.HasPermission(PermissionString, 40) Then
                 Dim CF As New FrmReturnPurchasesInvoices
-                If Not GetSizeWForm("RPurch") = "0" Then CF.Width = GetSizeWForm("RPurch")
+                If Not Clsmain.GetSizeWForm("RPurch") = "0" Then CF.Width = Clsmain.GetSizeWForm("RPurch")
                 CF.GetTypeAddj(0, LblReturnInNo.Text)
                 CF.MdiParent = Me.MdiParent
                 CF.Show()
@@ -583,7 +583,7 @@ Partial Public Class FrmPurchaseInvoices
 
     Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
         If TxtInvoiceNo.Text.Trim = "" Then
-            MessageBox.Show(GetMsg("SelectInvoiceReN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectInvoiceReN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Sub
         End If
         NEWRECORD1()

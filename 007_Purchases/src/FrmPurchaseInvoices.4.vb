@@ -1,3 +1,4 @@
+Imports Inventory_Stocks
 Imports System.Data.SqlClient
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
@@ -23,7 +24,7 @@ Partial Public Class FrmPurchaseInvoices
         'صلاحيات تحديدا إلغاء الترحيل
         If ClsPer.HasPermission(PermissionString, 342) = False Then 'إلغاء الترحيل
             'User Post Or UnPostـــــــــــــــــــــــــــــــــــــــــــــ
-            If DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, CStr(12)) <> 0 Then
+            If Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, CStr(12)) <> 0 Then
                 BtnEdit.Enabled = False
                 BtnDelete.Enabled = False
             End If
@@ -33,14 +34,14 @@ Partial Public Class FrmPurchaseInvoices
         ' The security level follows what is still allowed: Delete open means low, Edit only means
         ' medium, neither means high.
         If BtnDelete.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("LewSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("LewSe")
             LblSecurityInNo.BackColor = Color.Pink
         ElseIf BtnEdit.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("MidSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("MidSe")
             LblSecurityInNo.BackColor = Color.Khaki
 
         Else
-            LblSecurityInNo.Text = GetMsg("HiSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("HiSe")
             LblSecurityInNo.BackColor = Color.GreenYellow
 
         End If
@@ -54,12 +55,12 @@ Partial Public Class FrmPurchaseInvoices
             If TxtInvoiceNo.Text = "" Then
 
             Else
-                Dim X As String = DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, CStr(12))
+                Dim X As String = Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, CStr(12))
                 If X = 0 Then 'لايوجد ترحيل
-                    Me.Text = GetMsg("PurchaseInvoice") & " | " & GetMsg("NotPostInvoice") & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", CStr(UserIDR))
+                    Me.Text = Clsmain.GetMsg("PurchaseInvoice") & " | " & Clsmain.GetMsg("NotPostInvoice") & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", CStr(UserIDR))
                     BtnBrowseGaid.Enabled = False
                 Else
-                    Me.Text = GetMsg("PurchaseInvoice") & " | " & GetMsg("PostInvoice") & " : " & X & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", CStr(UserIDR))
+                    Me.Text = Clsmain.GetMsg("PurchaseInvoice") & " | " & Clsmain.GetMsg("PostInvoice") & " : " & X & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", CStr(UserIDR))
                     BtnBrowseGaid.Enabled = True
                 End If
 
@@ -76,7 +77,7 @@ Partial Public Class FrmPurchaseInvoices
     Function GetReturnNo()
         Dim MAXCODE As String = ""
         'reference no
-        LblReturnInNo.Text = MaxAccount("Select Max(InvoiceID) from AllInvoices where BranchID=" & BranchID & " and FinancialID=" & FinancialID & " and FrmValue=" & 13 & " and ReturnInvoiceID='" & TxtInvoiceNo.Text.Replace("'", "''") & "'")
+        LblReturnInNo.Text = Clsmain.MaxAccount("Select Max(InvoiceID) from AllInvoices where BranchID=" & BranchID & " and FinancialID=" & FinancialID & " and FrmValue=" & 13 & " and ReturnInvoiceID='" & TxtInvoiceNo.Text.Replace("'", "''") & "'")
         ' A result of "0" means no return exists and leaves the buttons as they are. Any other
         ' value locks editing and deletion.
         If LblReturnInNo.Text = "0" Then
@@ -150,7 +151,7 @@ Partial Public Class FrmPurchaseInvoices
                     TsPeriodProvider.Text = Val(ClsCust.CustomerPeriod)
                     TsMaxCreditProvider.Text = Val(ClsCust.CustomerMaxBal)
                     TxtPerCu.Text = ClsCust.CustomerPerDis
-                    If GetBalanceAcc(ClsCust.CustomerAccID, PermissionStringAcc) = True Then
+                    If Clsmain.GetBalanceAcc(ClsCust.CustomerAccID, PermissionStringAcc) = True Then
                         LblProviderBalance.ForeColor = Color.White
                     Else
                         LblProviderBalance.ForeColor = Color.Navy
@@ -225,7 +226,7 @@ Partial Public Class FrmPurchaseInvoices
 
                 ' SUM over no rows is NULL, which Val reads as 0. Rounded to 2 places, so 12.3456
                 ' shows as 12.35.
-                TxtExAmount.Text = GetDis(CStr(Math.Round(Val(Dr!D.ToString), 2)))
+                TxtExAmount.Text = Clsmain.GetDis(CStr(Math.Round(Val(Dr!D.ToString), 2)))
             End If
             Dr.Close()
             Cnnn.Close()
@@ -289,7 +290,7 @@ Partial Public Class FrmPurchaseInvoices
             ' SelectedIndex is zero-based, so the third of ten shows as 3 and 10. With no records
             ' both are 0 and the form is cleared.
             iCurrentRecord = LisNo.SelectedIndex + 1
-            RECORDSLABEL.Text = GetMsg("FromN") & iCurrentRecord.ToString & GetMsg("ToN") & iCount.ToString
+            RECORDSLABEL.Text = Clsmain.GetMsg("FromN") & iCurrentRecord.ToString & Clsmain.GetMsg("ToN") & iCount.ToString
             If LisNo.SelectedIndex > 0 Then
                 bMoveClick = True
             End If
@@ -357,7 +358,7 @@ Partial Public Class FrmPurchaseInvoices
             Dim dic As New Dictionary(Of String, Integer)
             Dim UnitID As Integer
             Dim qty As Decimal
-            For X = 0 To DGVINVOICE.Rows.Count - 1
+            For X As Integer = 0 To DGVINVOICE.Rows.Count - 1
                 UnitID = DGVINVOICE.Rows(X).Cells("UnitID").Value
                 qty = Val(DGVINVOICE.Rows(X).Cells("Quantity").Value)
                 If Not dic.ContainsKey(UnitID) Then
@@ -405,7 +406,7 @@ Partial Public Class FrmPurchaseInvoices
                 DeleteROW = ""
                 DeleteROW = e.RowIndex.ToString
                 If e.ColumnIndex = DGVINVOICE.Columns("Delete").Index Then
-                    Dim Asw As String = CStr(MessageBox.Show(GetMsg("DeleteN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign))
+                    Dim Asw As String = CStr(MessageBox.Show(Clsmain.GetMsg("DeleteN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign))
                     ' 6 is DialogResult.Yes.
                     If Asw = 6 Then
                         DGVINVOICE.Rows.RemoveAt(CInt(DeleteROW))
@@ -431,7 +432,7 @@ Partial Public Class FrmPurchaseInvoices
                     ' warehouse.
                     CmbWarehoseName.SelectedValue = DGVINVOICE.CurrentRow.Cells("WarehouseID").Value.ToString
 
-                    GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                    Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
 
                     CmbBatchNo.SelectedValue = DGVINVOICE.CurrentRow.Cells("BatchNo").Value.ToString
                     TxtQty.Text = DGVINVOICE.CurrentRow.Cells("Quantity").Value.ToString

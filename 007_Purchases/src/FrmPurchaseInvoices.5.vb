@@ -80,8 +80,8 @@ Partial Public Class FrmPurchaseInvoices
             TbD.Clear()
             ' TxtID takes the next code across all invoices, while TxtInvoiceNo is numbered per
             ' branch and financial year for form value 12.
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
-            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 12, "BranchID", BranchID, "FinancialID", FinancialID)
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 12, "BranchID", BranchID, "FinancialID", FinancialID)
             TxtTime.Text = Format(Now, "HH:mm")
             DTInvoice.Text = Format(Now, "yyyy/MM/dd")
             DtProvdDate.Text = Format(Now, "yyyy/MM/dd")
@@ -108,8 +108,8 @@ Partial Public Class FrmPurchaseInvoices
     Private Sub NEWRECORD1()
         Try
             X = False
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
-            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 12, "BranchID", BranchID, "FinancialID", FinancialID)
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 12, "BranchID", BranchID, "FinancialID", FinancialID)
             TxtTime.Text = Format(Now, "HH:mm")
             DTInvoice.Text = Format(Now, "yyyy/MM/dd")
             CmbUpdatePrice.SelectedIndex = 0
@@ -199,14 +199,14 @@ Partial Public Class FrmPurchaseInvoices
             ' gives 15.
             TxtTaxPer.Text = Math.Round((Val(TxtTaxTotal.Text) * 100) / Val(T1), 1)
         End If
-        LbLItemQty.Text = GetDis(Math.Round(Val(LbLItemQty.Text), 2))
+        LbLItemQty.Text = Clsmain.GetDis(Math.Round(Val(LbLItemQty.Text), 2))
         ' TxtBefNet is computed before TxtTotals and TxtDiscountAmount are reformatted, so Val
         ' still reads the raw sums.
-        TxtBefNet.Text = GetDis(Math.Round(Val(TxtTotals.Text) - Val(TxtDiscountAmount.Text), 2))
-        TxtTotals.Text = GetDis(Math.Round(Val(TxtTotals.Text), 2))
+        TxtBefNet.Text = Clsmain.GetDis(Math.Round(Val(TxtTotals.Text) - Val(TxtDiscountAmount.Text), 2))
+        TxtTotals.Text = Clsmain.GetDis(Math.Round(Val(TxtTotals.Text), 2))
         TxtDiscountAmount.Text = Math.Round(Val(TxtDiscountAmount.Text), 2)
-        TxtTaxTotal.Text = GetDis(Math.Round(Val(TxtTaxTotal.Text), 2))
-        TxtNet.Text = GetDis(Math.Round(Val(TxtNet.Text), 2))
+        TxtTaxTotal.Text = Clsmain.GetDis(Math.Round(Val(TxtTaxTotal.Text), 2))
+        TxtNet.Text = Clsmain.GetDis(Math.Round(Val(TxtNet.Text), 2))
     End Sub
     Public Function SumQtyNet()
         Try
@@ -270,13 +270,13 @@ Partial Public Class FrmPurchaseInvoices
                 If CmbTypeInvoice.SelectedIndex = 1 Then
                     Date1 = GetMinDateProvider()
                     Period = Val(TsPeriodProvider.Text)
-                    Credit = Val(GetDisNo(TsMaxCreditProvider.Text))
+                    Credit = Val(Clsmain.GetDisNo(TsMaxCreditProvider.Text))
                     If Val(Credit) <> 0 Then
                         ' The amount checked is this invoice's net minus the supplier balance.
                         ' With net 5000, balance 1000 and limit 3000, 4000 exceeds 3000 and the
                         ' message shows 1000 over. A limit of 0 means no check.
-                        If Val(GetDisNo(TxtNet.Text)) - Val(GetDisNo(LblProviderBalance.Text)) > Val(Credit) Then
-                            MessageBox.Show(GetMsg("DebitCredit") & vbNewLine & GetMsg("CreditDebitAmount") & " = " & Val(GetDisNo(TxtNet.Text)) - Val(GetDisNo(LblProviderBalance.Text)) - Val(Credit), GetMsg("HeaderRepN"))
+                        If Val(Clsmain.GetDisNo(TxtNet.Text)) - Val(Clsmain.GetDisNo(LblProviderBalance.Text)) > Val(Credit) Then
+                            MessageBox.Show(Clsmain.GetMsg("DebitCredit") & vbNewLine & Clsmain.GetMsg("CreditDebitAmount") & " = " & Val(Clsmain.GetDisNo(TxtNet.Text)) - Val(Clsmain.GetDisNo(LblProviderBalance.Text)) - Val(Credit), Clsmain.GetMsg("HeaderRepN"))
                             Exit Sub
                         End If
                     End If
@@ -286,8 +286,8 @@ Partial Public Class FrmPurchaseInvoices
                             ' credit invoice's date plus Period days. With Period 30 and the
                             ' oldest open invoice on day 10, any invoice dated after day 40 is
                             ' refused. A Period of 0 or no open invoice skips this check.
-                            If DTInvoice.Text > DateAdd("d", Period, Date1) Then
-                                MessageBox.Show(GetMsg("DebitPeriodLimit") & vbNewLine & GetMsg("CreditPeriod") & "=" & DateAdd("d", Period, Date1), GetMsg("CreditPeriod"))
+                            If DTInvoice.Text > DateAdd("d", CDbl(Period), Date1) Then
+                                MessageBox.Show(Clsmain.GetMsg("DebitPeriodLimit") & vbNewLine & Clsmain.GetMsg("CreditPeriod") & "=" & DateAdd("d", CDbl(Period), Date1), Clsmain.GetMsg("CreditPeriod"))
                                 Exit Sub
                             End If
                         End If
@@ -295,7 +295,7 @@ Partial Public Class FrmPurchaseInvoices
                 End If
                 SaveRecord()
             Else
-                MessageBox.Show(GetMsg("ENTREITEMN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ENTREITEMN"), Clsmain.GetMsg("HeaderRepN"))
             End If
         End If
     End Sub
@@ -306,7 +306,7 @@ Partial Public Class FrmPurchaseInvoices
         If BtnDelete.Enabled = True Then
             If TxtID.Text <> "" Then
 
-                Result = MessageBox.Show(GetMsg("DeleteDocN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+                Result = MessageBox.Show(Clsmain.GetMsg("DeleteDocN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
                 If Result = vbYes Then
                     ' Deletion is allowed only when the invoice has no expenses. Users without
                     ' permission 581 must pass the PIN dialog, and P = 0 cancels.
@@ -318,14 +318,14 @@ Partial Public Class FrmPurchaseInvoices
                         End If
                         DeleteRecord()
                     Else
-                        MessageBox.Show(GetMsg("SelectExpee"), GetMsg("HeaderRepN"))
+                        MessageBox.Show(Clsmain.GetMsg("SelectExpee"), Clsmain.GetMsg("HeaderRepN"))
                     End If
                 Else
                     Exit Sub
                 End If
 
             Else
-                MessageBox.Show(GetMsg("SelectDeleteDocN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectDeleteDocN"), Clsmain.GetMsg("HeaderRepN"))
             End If
         End If
     End Sub
@@ -354,9 +354,9 @@ Partial Public Class FrmPurchaseInvoices
     End Sub
     Private Sub DeleteRecord()
 
-        Dim MoveID As String = GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 12).ToString
+        Dim MoveID As String = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 12).ToString
 
-        Dim CountGaitvb As String = GetCountGaid(MoveID, BranchID, FinancialID, TxtInvoiceNo.Text, 12)
+        Dim CountGaitvb As String = Clsmain.GetCountGaid(MoveID, BranchID, FinancialID, TxtInvoiceNo.Text, 12)
         Dim Result As Integer
         Dim Transaction As SqlTransaction
 
@@ -415,10 +415,10 @@ Partial Public Class FrmPurchaseInvoices
                     ClsPoAcc.UPDATERECORDGAIDDEBITORCREDIT(MoveID)
                 End If
             End If
-            SaveAllTransferDoc("حذف فاتوره مشتريات", 18, 2, TxtInvoiceNo.Text, BranchID, GetDisNo(TxtNet.Text), 0, DGVINVOICE.Rows.Count, 0, DTInvoice.Text, "")
+            Clsmain.SaveAllTransferDoc("حذف فاتوره مشتريات", 18, 2, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(TxtNet.Text), 0, DGVINVOICE.Rows.Count, 0, DTInvoice.Text, "")
 
             'FillCombBox
-            FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "12", LisNo, "", PermissionString)
+            Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "12", LisNo, "", PermissionString)
 
             'Move Last Record
 

@@ -44,7 +44,7 @@ Partial Public Class FrmPurchaseInvoices
             ' The edit path removes the existing invoice first. It then jumps past numbering so
             ' the current TxtID and TxtInvoiceNo are reused. Because the delete sits inside the
             ' transaction, a later failure restores the old invoice.
-            If IsAddNew = False Then
+            If X = True Then
                 cmd.CommandText = "Delete_AllInvioces"
                 cmd.Parameters.Add("@InvoiceCode", SqlDbType.Int).Direction = ParameterDirection.Input
                 cmd.Parameters(0).Value = CInt(TxtID.Text)
@@ -54,16 +54,16 @@ Partial Public Class FrmPurchaseInvoices
 
             End If
 
-            If IsAddNew Then
+            If X = False Then
 ' Retry target. A fresh code and number are fetched on every pass, so a number taken since the
 ' last pass is not reused.
 again:
-                TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+                TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
 
                 ' The invoice number is generated only while the field is read-only. When the user
                 ' may type a number, their value is kept as entered.
                 If TxtInvoiceNo.ReadOnly = True Then
-                    TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 12, "BranchID", BranchID, "FinancialID", FinancialID)
+                    TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 12, "BranchID", BranchID, "FinancialID", FinancialID)
                 End If
             End If
 
@@ -98,7 +98,7 @@ Compleate4:
             cmd.Parameters.Add("@UserID", SqlDbType.Int).Direction = ParameterDirection.Input
             ' A new invoice always records the logged-in user. An edit keeps the previous user
             ' only when ChangeUserNo is the exact string "True".
-            If IsAddNew = True Then
+            If X = False Then
                 cmd.Parameters(5).Value = UserLoginID
             Else
                 If ChangeUserNo = "True" Then
@@ -124,17 +124,17 @@ Compleate4:
             cmd.Parameters(10).Value = DTInvoice.Text
             cmd.Parameters.Add("@DateHi", SqlDbType.NVarChar, 50).Direction = ParameterDirection.Input
             If CalnderID = 0 Then
-                cmd.Parameters(11).Value = ConvertDateCalendarH(DTInvoice.Text)
+                cmd.Parameters(11).Value = Clsmain.ConvertDateCalendarH(DTInvoice.Text)
             Else
-                cmd.Parameters(11).Value = ConvertDateCalendarG(DTInvoice.Text)
+                cmd.Parameters(11).Value = Clsmain.ConvertDateCalendarG(DTInvoice.Text)
             End If
 
             cmd.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            cmd.Parameters(12).Value = GetDisNo(TxtTotals.Text)
+            cmd.Parameters(12).Value = Clsmain.GetDisNo(TxtTotals.Text)
             cmd.Parameters.Add("@DiscountInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            cmd.Parameters(13).Value = GetDisNo(TxtDiscountAmount.Text)
+            cmd.Parameters(13).Value = Clsmain.GetDisNo(TxtDiscountAmount.Text)
             cmd.Parameters.Add("@NetInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            cmd.Parameters(14).Value = GetDisNo(TxtNet.Text)
+            cmd.Parameters(14).Value = Clsmain.GetDisNo(TxtNet.Text)
             cmd.Parameters.Add("@Note", SqlDbType.NText).Direction = ParameterDirection.Input
             cmd.Parameters(15).Value = TxtNote.Text
             cmd.Parameters.Add("@Done", SqlDbType.Bit).Direction = ParameterDirection.Input
@@ -202,7 +202,7 @@ Compleate4:
             cmd.Parameters.Add("@BookingID", SqlDbType.Int).Direction = ParameterDirection.Input
             cmd.Parameters(45).Value = 0
             cmd.Parameters.Add("@TaxAmount", SqlDbType.Money).Direction = ParameterDirection.Input
-            cmd.Parameters(46).Value = GetDisNo(TxtTaxTotal.Text)
+            cmd.Parameters(46).Value = Clsmain.GetDisNo(TxtTaxTotal.Text)
             cmd.Parameters.Add("@PerTaxAmount", SqlDbType.Float).Direction = ParameterDirection.Input
             cmd.Parameters(47).Value = 0
             cmd.Parameters.Add("@PCTaxNo", SqlDbType.NVarChar, 50).Direction = ParameterDirection.Input
@@ -302,7 +302,7 @@ Compleate4:
             If r > 0 Then
                 GoTo compCom6
             Else
-                If IsAddNew = True Then
+                If X = False Then
                     If TxtInvoiceNo.ReadOnly = True Then
 
                         GoTo again
@@ -426,12 +426,12 @@ compCom6:
                 ' saved net amount. Otherwise it is posted again only if GetEnter10 finds an
                 ' existing movement for this invoice number in the branch and financial year. That
                 ' keeps an earlier posted entry in step with the edited amount.
-                If GetPostDoc("12") Then
-                    ValdationPostDoc("12", TxtID.Text, GetDisNo(TxtNet.Text))
+                If Clsmain.GetPostDoc("12") Then
+                    ClsPoAcc.ValdationPostDoc("12", TxtID.Text, Clsmain.GetDisNo(TxtNet.Text))
 
                 Else
-                    If GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 12).ToString <> "" Then
-                        ValdationPostDoc("12", TxtID.Text, GetDisNo(TxtNet.Text))
+                    If Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 12).ToString <> "" Then
+                        ClsPoAcc.ValdationPostDoc("12", TxtID.Text, Clsmain.GetDisNo(TxtNet.Text))
                     End If
                 End If
 
@@ -444,13 +444,13 @@ compCom6:
                 ' A new invoice is logged, the number list is refilled and the form moves to the
                 ' last record. An edit instead logs the before and after amount, record, line
                 ' count and date captured when editing began.
-                If IsAddNew = True Then
-                    SaveAllTransfer("إضافة فاتوره مشتريات", 18, 0, TxtInvoiceNo.Text, BranchID)
-                    FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "12", LisNo, TxtInvoiceNo.Text, PermissionString)
+                If X = False Then
+                    Clsmain.SaveAllTransfer("إضافة فاتوره مشتريات", 18, 0, TxtInvoiceNo.Text, BranchID)
+                    Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "12", LisNo, TxtInvoiceNo.Text, PermissionString)
                     BTNLASTRECORD()
                     Beep()
                 Else
-                    SaveAllTransferDoc("تعديل فاتوره مشتريات", 18, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtNet.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                    Clsmain.SaveAllTransferDoc("تعديل فاتوره مشتريات", 18, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtNet.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                     LisNo.Text = TxtInvoiceNo.Text
                     ListNoShow()
 

@@ -1,3 +1,4 @@
+Imports Inventory_Stocks
 Partial Public Class FrmPurchaseInvoices
     Inherits System.Windows.Forms.Form
 

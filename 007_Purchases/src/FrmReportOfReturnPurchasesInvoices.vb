@@ -30,7 +30,7 @@ Public Class FrmReportOfReturnPurchasesInvoices
         CmbUserName.SelectedValue = 0
         ' Users without this permission are locked to their own ID, so the UserID filter always
         ' applies to them.
-        If Not ClsPer.HasPermission(PermissionString, Permission.AdminForAllData) Then
+        If Not ClsPer.HasPermission(PermissionString, 134) Then
             CmbUserName.Enabled = False
             CmbUserName.SelectedValue = UserLoginID
         End If
@@ -44,8 +44,8 @@ Public Class FrmReportOfReturnPurchasesInvoices
         End If
     End Sub
     Private Sub SetThisFormPermissions()
-        BtnShow.Enabled = ClsPer.HasPermission(PermissionString, Permission.ReportReturnPurchasesInvoivesSearch)
-        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, Permission.ReportReturnPurchasesInvoivesPrint)
+        BtnShow.Enabled = ClsPer.HasPermission(PermissionString, 254)
+        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, 255)
     End Sub
     ''' <summary>
     ''' When the search form returns "0", nothing was chosen and the current selection stays.

@@ -20,7 +20,7 @@ Partial Public Class FrmReturnPurchasesInvoices
             FldNameD = "ItemNameEng"
         End If
         Dim MyDr As String
-        MyDr = MessageBox.Show(GetMsg("ReturnAllItems"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+        MyDr = MessageBox.Show(Clsmain.GetMsg("ReturnAllItems"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
         If MyDr = vbYes Then
             ' Quantity already returned for the same item, unit, warehouse and batch by other
             ' return documents (FrmValue 13) against this invoice. The current return's own
@@ -62,7 +62,7 @@ Partial Public Class FrmReturnPurchasesInvoices
             ' No rows left means every item on the invoice has already been returned, so the
             ' invoice number is cleared for another entry.
             If TbD.Rows.Count = 0 Then
-                MessageBox.Show(GetMsg("ReturnAllItemsDone"), GetMsg("HeaderRepN")) : TxtInvoiceSalesNo.Text = "" : TxtInvoiceSalesNo.Focus() : TbD.Clear()
+                MessageBox.Show(Clsmain.GetMsg("ReturnAllItemsDone"), Clsmain.GetMsg("HeaderRepN")) : TxtInvoiceSalesNo.Text = "" : TxtInvoiceSalesNo.Focus() : TbD.Clear()
             End If
         Else
             ' Plain, ungrouped detail columns for invoice code 0 and the branch. They are bound
@@ -83,7 +83,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                 ' rejected and cleared.
                 If CmbTypeInvoice.SelectedIndex = 1 Then
                     If CmbNameProvider.SelectedValue Is Nothing Then
-                        MessageBox.Show(GetMsg("ProviderFoundN"), GetMsg("HeaderRepN")) : CmbNameProvider.Text = "" : CmbNameProvider.Focus()
+                        MessageBox.Show(Clsmain.GetMsg("ProviderFoundN"), Clsmain.GetMsg("HeaderRepN")) : CmbNameProvider.Text = "" : CmbNameProvider.Focus()
                     End If
                 End If
                 If CmbNameProvider.SelectedValue IsNot Nothing Then
@@ -93,13 +93,13 @@ Partial Public Class FrmReturnPurchasesInvoices
                         ' When ProTax is 0, TaxTypeAmount clears line tax. Every path with no
                         ' active supplier sets "1", so lines keep their item tax rates.
                         ProTax = ClsCust.CustomerTypeTax
-                        If GetBalanceAcc(ClsCust.CustomerAccID, PermissionStringAcc) Then
+                        If Clsmain.GetBalanceAcc(ClsCust.CustomerAccID, PermissionStringAcc) Then
                             LblProviderBalance.ForeColor = Color.White
                         Else
                             LblProviderBalance.ForeColor = Color.Navy
                         End If
                     Else
-                        MessageBox.Show(GetMsg("ProviderNotActive"), GetMsg("HeaderRepN")) : CmbNameProvider.Focus() : LblProviderBalance.Text = 0 : ProTax = "1"
+                        MessageBox.Show(Clsmain.GetMsg("ProviderNotActive"), Clsmain.GetMsg("HeaderRepN")) : CmbNameProvider.Focus() : LblProviderBalance.Text = 0 : ProTax = "1"
                     End If
                 Else
                     LblProviderBalance.Text = 0 : ProTax = "1"
@@ -179,7 +179,7 @@ Partial Public Class FrmReturnPurchasesInvoices
     Private Sub CmbWarehoseName_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CmbWarehoseName.SelectionChangeCommitted
         ' Reloads the batch list for the chosen item and warehouse. The Enter handler above
         ' decides on its item count.
-        Call GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+        Call Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
     End Sub
     Private Sub BtnAddItem_KeyUp(sender As Object, e As KeyEventArgs) Handles BtnAddItem.KeyUp
         On Error Resume Next
@@ -202,9 +202,9 @@ Partial Public Class FrmReturnPurchasesInvoices
                 ' back afterwards.
                 Dim TyMDC As Integer = CmbFund.SelectedValue
                 If currentLanguage = "ar-Sa" Then
-                    FILLCOMBOBOX8("MainData", "MName", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
+                    Clsmain.FILLCOMBOBOX8("MainData", "MName", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
                 ElseIf currentLanguage = "en-Us" Then
-                    FILLCOMBOBOX8("MainData", "MNameEng", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
+                    Clsmain.FILLCOMBOBOX8("MainData", "MNameEng", "MDCode", "MFrmValue", "0", "MBranchID", BranchID, CmbFund)
                 End If
                 CmbFund.SelectedValue = TyMDC
             Case Else
@@ -364,7 +364,7 @@ Partial Public Class FrmReturnPurchasesInvoices
         On Error Resume Next
         Select Case e.KeyCode
             Case Keys.Enter
-                If GetUnitBarcode(CmbItemNo.Text) = 1 Then
+                If Clsmain.GetUnitBarcode(CmbItemNo.Text) = 1 Then
                     CmbUnitName.Focus()
                 Else
                     If CmbItemNo.Text.Trim = "" Then
@@ -427,7 +427,7 @@ Partial Public Class FrmReturnPurchasesInvoices
     Private Sub TxtDiscountPer_Leave(sender As Object, e As EventArgs) Handles TxtDiscountPer.Leave
         ' Example: if GetDisNo returns 1000 for the totals and the percentage is 5, the discount
         ' amount is 50.
-        TxtDiscountAmount.Text = Math.Round(Val(GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 4)
+        TxtDiscountAmount.Text = Math.Round(Val(Clsmain.GetDisNo(TxtTotals.Text)) * Val(TxtDiscountPer.Text) * 0.01, 4)
         Call GetDiscountAmount()
     End Sub
     Private Sub TxtDiscountAmount_Leave(sender As Object, e As EventArgs) Handles TxtDiscountAmount.Leave

@@ -65,7 +65,7 @@ Partial Public Class FrmReturnPurchasesInvoices
             TotalRecords = LisNo.Items.Count
             CurrentIndex = LisNo.SelectedIndex + 1
             ' With an empty list SelectedIndex is -1, so the label shows 0 of 0.
-            RECORDSLABEL.Text = GetMsg("FromN") & CurrentIndex.ToString() & GetMsg("ToN") & TotalRecords.ToString()
+            RECORDSLABEL.Text = Clsmain.GetMsg("FromN") & CurrentIndex.ToString() & Clsmain.GetMsg("ToN") & TotalRecords.ToString()
             If LisNo.SelectedIndex > 0 Then
                 bEnableFirst = True
             End If
@@ -140,7 +140,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                 DeleteROW = e.RowIndex.ToString
 
                 If e.ColumnIndex = DGVINVOICE.Columns.Item("Delete").Index Then
-                    Dim result As String = MessageBox.Show(GetMsg("DeleteN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+                    Dim result As String = MessageBox.Show(Clsmain.GetMsg("DeleteN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
                     If result = vbYes Then
                         DGVINVOICE.Rows.RemoveAt(DeleteROW)
                         SUMTotal()
@@ -164,7 +164,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                     CmbWarehoseName.SelectedValue = DGVINVOICE.CurrentRow.Cells.Item("WarehouseID").Value.ToString()
                     ' The batch list depends on item and warehouse, so it is reloaded before the
                     ' batch is selected.
-                    GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                    Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
                     CmbBatchNo.SelectedValue = DGVINVOICE.CurrentRow.Cells.Item("BatchNo").Value.ToString()
                     TxtQty.Text = DGVINVOICE.CurrentRow.Cells.Item("Quantity").Value.ToString()
                     TxtBounsQty.Text = DGVINVOICE.CurrentRow.Cells.Item("QuantityBouns").Value.ToString()
@@ -419,8 +419,8 @@ Partial Public Class FrmReturnPurchasesInvoices
             TbD.Clear()
             ' The invoice number is counted per BranchID and FinancialID, separately from the
             ' InvoiceCode key.
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
-            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 13, "BranchID", BranchID, "FinancialID", FinancialID)
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 13, "BranchID", BranchID, "FinancialID", FinancialID)
             CmbTypeInvoice.SelectedIndex = 0
             CmbTypeReturn.SelectedIndex = 0
             CmbWhyRet.SelectedValue = 0
@@ -502,13 +502,13 @@ Partial Public Class FrmReturnPurchasesInvoices
             ' on T1 900 gives 15.0.
             TxtTaxPer.Text = Math.Round((Val(TxtTaxTotal.Text) * 100) / Val(T1), 1)
         End If
-        LbLItemQty.Text = GetDis(Math.Round(Val(LbLItemQty.Text), 2))
+        LbLItemQty.Text = Clsmain.GetDis(Math.Round(Val(LbLItemQty.Text), 2))
         ' This must run before TxtTotals is replaced by its rounded, formatted form below.
-        TxtBefNet.Text = GetDis(Math.Round(Val(TxtTotals.Text) - Val(TxtDiscountAmount.Text), 2))
-        TxtTotals.Text = GetDis(Math.Round(Val(TxtTotals.Text), 2))
+        TxtBefNet.Text = Clsmain.GetDis(Math.Round(Val(TxtTotals.Text) - Val(TxtDiscountAmount.Text), 2))
+        TxtTotals.Text = Clsmain.GetDis(Math.Round(Val(TxtTotals.Text), 2))
         TxtDiscountAmount.Text = Math.Round(Val(TxtDiscountAmount.Text), 2)
-        TxtTaxTotal.Text = GetDis(Math.Round(Val(TxtTaxTotal.Text), 2))
-        TxtNet.Text = GetDis(Math.Round(Val(TxtNet.Text), 2))
+        TxtTaxTotal.Text = Clsmain.GetDis(Math.Round(Val(TxtTaxTotal.Text), 2))
+        TxtNet.Text = Clsmain.GetDis(Math.Round(Val(TxtNet.Text), 2))
     End Sub
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         BTNSAVEANDUPDATERECORD()
@@ -519,7 +519,7 @@ Partial Public Class FrmReturnPurchasesInvoices
             If DGVINVOICE.Rows.Count > 0 Then
                 SaveRecord()
             Else
-                MessageBox.Show(GetMsg("ENTREITEMN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ENTREITEMN"), Clsmain.GetMsg("HeaderRepN"))
             End If
         End If
     End Sub

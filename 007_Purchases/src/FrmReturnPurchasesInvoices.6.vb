@@ -50,9 +50,9 @@ ssss:
                     ' A new invoice gets its InvoiceCode from MaxRecord2 over AllInvoices. The
                     ' visible number is only regenerated when the box is read-only, and is then
                     ' scoped to form value 13, the branch and the financial year.
-                    TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+                    TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
                     If TxtInvoiceNo.ReadOnly = True Then
-                        TxtInvoiceNo.Text = CStr(MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 13, "BranchID", BranchID, "FinancialID", FinancialID))
+                        TxtInvoiceNo.Text = CStr(Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 13, "BranchID", BranchID, "FinancialID", FinancialID))
                     End If
                     Exit Do
                 Loop
@@ -122,21 +122,21 @@ ssss:
             ' CDate throws on text it cannot parse as a date, and that ends in rollback. CalnderID
             ' picks which conversion fills the second date column.
             If CalnderID = 0 Then
-                gcm.Parameters(11).Value = ConvertDateCalendarH(CDate(DTInvoice.Text))
+                gcm.Parameters(11).Value = Clsmain.ConvertDateCalendarH(CDate(DTInvoice.Text))
             Else
-                gcm.Parameters(11).Value = ConvertDateCalendarG(CDate(DTInvoice.Text))
+                gcm.Parameters(11).Value = Clsmain.ConvertDateCalendarG(CDate(DTInvoice.Text))
             End If
 
             gcm.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
             ' Header totals are parsed from the text boxes, not summed from the grid rows. Those
             ' boxes must already be recalculated before saving.
-            gcm.Parameters(12).Value = GetDisNo(TxtTotals.Text)
+            gcm.Parameters(12).Value = Clsmain.GetDisNo(TxtTotals.Text)
 
             gcm.Parameters.Add("@DiscountInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            gcm.Parameters(13).Value = GetDisNo(TxtDiscountAmount.Text)
+            gcm.Parameters(13).Value = Clsmain.GetDisNo(TxtDiscountAmount.Text)
 
             gcm.Parameters.Add("@NetInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            gcm.Parameters(14).Value = GetDisNo(TxtNet.Text)
+            gcm.Parameters(14).Value = Clsmain.GetDisNo(TxtNet.Text)
 
             gcm.Parameters.Add("@Note", SqlDbType.NText).Direction = ParameterDirection.Input
             gcm.Parameters(15).Value = TxtNote.Text
@@ -236,7 +236,7 @@ ssss:
             gcm.Parameters(45).Value = 0
 
             gcm.Parameters.Add("@TaxAmount", SqlDbType.Money).Direction = ParameterDirection.Input
-            gcm.Parameters(46).Value = GetDisNo(TxtTaxTotal.Text)
+            gcm.Parameters(46).Value = Clsmain.GetDisNo(TxtTaxTotal.Text)
 
             gcm.Parameters.Add("@PerTaxAmount", SqlDbType.Float).Direction = ParameterDirection.Input
             gcm.Parameters(47).Value = 0
@@ -485,12 +485,12 @@ ssss:
                 ' If posting is enabled for document 13, the entry is always posted. Otherwise it
                 ' is only reposted when a movement entry already exists for this invoice number in
                 ' this branch and financial year.
-                If GetPostDoc("13") Then
-                    ClsPoAcc.ValdationPostDoc(13, TxtID.Text, GetDisNo(TxtNet.Text))
+                If Clsmain.GetPostDoc("13") Then
+                    ClsPoAcc.ValdationPostDoc(13, TxtID.Text, Clsmain.GetDisNo(TxtNet.Text))
 
                 Else
-                    If GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 13).ToString <> "" Then
-                        ClsPoAcc.ValdationPostDoc(13, TxtID.Text, GetDisNo(TxtNet.Text))
+                    If Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 13).ToString <> "" Then
+                        ClsPoAcc.ValdationPostDoc(13, TxtID.Text, Clsmain.GetDisNo(TxtNet.Text))
                     End If
 
                 End If
@@ -501,8 +501,8 @@ ssss:
                 If X = False Then
                     ' A new invoice is logged with action 0 and its number only. An edit is logged
                     ' with action 1 plus the amounts, record and date from before and after.
-                    SaveAllTransfer("إضافة فاتوره مردود مشتريات", 19, 0, TxtInvoiceNo.Text, BranchID)
-                    FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "13", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    Clsmain.SaveAllTransfer("إضافة فاتوره مردود مشتريات", 19, 0, TxtInvoiceNo.Text, BranchID)
+                    Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "13", LisNo, TxtInvoiceNo.Text, PermissionString)
 
                     BTNLASTRECORD()
 
@@ -511,7 +511,7 @@ ssss:
                 ElseIf X = True Then
                     ' DGVINVOICE.Rows.Count includes the placeholder new row when the grid shows
                     ' one.
-                    SaveAllTransferDoc("تعديل فاتوره مردود مشتريات", 19, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtNet.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                    Clsmain.SaveAllTransferDoc("تعديل فاتوره مردود مشتريات", 19, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtNet.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                     ' After an edit, the list is pointed at this invoice number and reshown,
                     ' instead of refilling the list and moving to the last record.
                     LisNo.Text = TxtInvoiceNo.Text

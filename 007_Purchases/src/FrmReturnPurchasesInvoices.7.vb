@@ -8,7 +8,7 @@ Partial Public Class FrmReturnPurchasesInvoices
     Private Sub LblGaidNo_Click(sender As Object, e As EventArgs) Handles LblGaidNo.Click
         ' "0" means no journal entry is linked, so no form is opened.
         If LblGaidNo.Text <> "0" Then
-            If HasPermission(PermissionString, 44) Then
+            If ClsPer.HasPermission(PermissionString, 44) Then
 
                 Dim FrmE As New FrmMovementsEntry
                 FrmE.DocNoR = LblGaidNo.Text
@@ -21,7 +21,7 @@ Partial Public Class FrmReturnPurchasesInvoices
     Private Sub LblUserNo_Click(sender As Object, e As EventArgs) Handles LblUserNo.Click
         ' "0" means no user is recorded, so the report is not opened.
         If LblUserNo.Text <> "0" Then
-            If HasPermission(PermissionString, 477) Then
+            If ClsPer.HasPermission(PermissionString, 477) Then
                 Dim FrmE As New FrmReportOfAllTransUser
                 FrmE.FrmTypeID = 19
                 FrmE.FrmInINo = TxtInvoiceNo.Text
@@ -38,11 +38,11 @@ Partial Public Class FrmReturnPurchasesInvoices
             ' When X is False the add setting is read, otherwise the update setting. A stored
             ' "False" turns automatic email off for this form.
             If X = False Then
-                If GetEnter4("MainDataDefault", "AddEmailAuto", "MDDCode", Frm) = "False" Then
+                If Clsmain.GetEnter4("MainDataDefault", "AddEmailAuto", "MDDCode", Frm) = "False" Then
                     Exit Function
                 End If
             ElseIf X = True Then
-                If GetEnter4("MainDataDefault", "UpdateEmailAuto", "MDDCode", Frm) = "False" Then
+                If Clsmain.GetEnter4("MainDataDefault", "UpdateEmailAuto", "MDDCode", Frm) = "False" Then
                     Exit Function
                 End If
             End If
@@ -59,7 +59,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                       "<tr> <th align=Center  > نوع المستند </th>" +
                       "<th align=Center > مرتجع فاتورة مشتريات </th></tr>"
             ' Values are inserted into the HTML as they are, without encoding.
-            HtmlStr += "<tr><td align=Center> اسم الفرع </td><td align=Center>" & GetEnter4("BranchsAndWarehouse", "BWBrWaName", "BWCode", BranchID) & "</td>"
+            HtmlStr += "<tr><td align=Center> اسم الفرع </td><td align=Center>" & Clsmain.GetEnter4("BranchsAndWarehouse", "BWBrWaName", "BWCode", BranchID) & "</td>"
             HtmlStr += "<tr><td align=Center> رقم الفاتورة </td><td align=Center>" + TxtInvoiceNo.Text + "</td>"
             HtmlStr += "<tr><td align=Center> تاريخ الفاتورة </td><td align=Center>" + DTInvoice.Text + "  " + TxtTime.Text + "</td>"
             HtmlStr += "<tr><td align=Center> نوع الفاتورة </td><td align=Center>" + CmbTypeInvoice.Text + "</td>"
@@ -79,7 +79,7 @@ Partial Public Class FrmReturnPurchasesInvoices
             msg.AlternateViews.Add(html)
             ' Any exception is caught and ignored, so a failed email does not interrupt the
             ' caller.
-            SendGoogleEmail(msg, "")
+            Clsmain.SendGoogleEmail(msg, "")
             html.Dispose()
         Catch ex As Exception
         End Try
@@ -95,16 +95,16 @@ Partial Public Class FrmReturnPurchasesInvoices
             Dim CustomerMobile As String = ""
 
             If X = False Then
-                SmsCount = GetCount5("MainDataDefault", "AddSMSAuto", "True", "MDDCode", Frm)
+                SmsCount = Clsmain.GetCount5("MainDataDefault", "AddSMSAuto", "True", "MDDCode", Frm)
             ElseIf X = True Then
-                SmsCount = GetCount5("MainDataDefault", "UpdateSMSAuto", "True", "MDDCode", Frm)
+                SmsCount = Clsmain.GetCount5("MainDataDefault", "UpdateSMSAuto", "True", "MDDCode", Frm)
 
             End If
             ' Val of an empty or non-numeric count is 0, so no SMS is sent when no setting row is
             ' "True".
             If Val(SmsCount) = 0 Then Exit Function
             ' The mobile number comes from the branch record. If it is empty, no SMS is sent.
-            CustomerMobile = GetEnter6("BranchsAndWarehouse", "BWMobile", "BWType", "0", "BWCode", BranchID)
+            CustomerMobile = Clsmain.GetEnter6("BranchsAndWarehouse", "BWMobile", "BWType", "0", "BWCode", BranchID)
             If CustomerMobile <> "" Then
                 ' Index 0 builds the cash-return text and any other index the credit-return text.
                 ' The add or edit wording follows X.
@@ -121,7 +121,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                         SmsMessage = "تعديل مرتجع مشتريات آجلة : " + vbCrLf + CmbNameProvider.Text + vbCrLf + " مبلغ الفاتورة " + TxtNet.Text + " " + CurrCode + vbCrLf + " مبلغ الضريبة " + TxtTaxTotal.Text + " " + CurrCode
                     End If
                 End If
-                Clsmain.SendMobile(CheckMobileCustomer(CustomerMobile), SmsMessage, "C")
+                Clsmain.SendMobile(Clsmain.CheckMobileCustomer(CustomerMobile), SmsMessage, "C")
             End If
 
         Catch ex As Exception
@@ -142,12 +142,12 @@ Partial Public Class FrmReturnPurchasesInvoices
     Private Sub BTNEDITRECORD()
         ' An empty invoice number means no record is loaded, so there is nothing to edit.
         If TxtInvoiceNo.Text = "" Then
-            MessageBox.Show(GetMsg("SelectEditDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectEditDocN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Sub
         End If
         ' Users without permission 581 must pass the PIN dialog. A P of 0 cancels the edit before
         ' anything is cleared.
-        If HasPermission(PermissionString, 581) = False Then
+        If ClsPer.HasPermission(PermissionString, 581) = False Then
             Dim FrmPin As FrmConfimPasswordPIN
             FrmPin = New FrmConfimPasswordPIN()
             FrmPin.ShowDialog()
@@ -168,12 +168,12 @@ Partial Public Class FrmReturnPurchasesInvoices
     Public Function Validations() As Boolean
         Validations = True
         If Not IsNumeric(TxtInvoiceNo.Text) Then
-            MessageBox.Show(GetMsg("SelectDocNoN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectDocNoN"), Clsmain.GetMsg("HeaderRepN"))
             TxtInvoiceNo.Focus()
             Return False
         End If
         If CmbNameProvider.Text.Trim = "" Then
-            MessageBox.Show(GetMsg("SelectProviderN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectProviderN"), Clsmain.GetMsg("HeaderRepN"))
             CmbNameProvider.Focus()
             Return False
         End If
@@ -181,7 +181,7 @@ Partial Public Class FrmReturnPurchasesInvoices
         ' list, not just typed text.
         If CmbTypeInvoice.SelectedIndex = 1 Then
             If CmbNameProvider.SelectedValue Is Nothing Or CmbNameProvider.Text.Trim = "" Then
-                MessageBox.Show(GetMsg("ProviderFoundN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ProviderFoundN"), Clsmain.GetMsg("HeaderRepN"))
                 CmbNameProvider.Text = ""
                 CmbNameProvider.Focus()
                 Validations = False
@@ -190,7 +190,7 @@ Partial Public Class FrmReturnPurchasesInvoices
         End If
         ' Index 0 is the cash type and needs a fund.
         If CmbFund.Text.Trim = "" And CmbTypeInvoice.SelectedIndex = 0 Then
-            MessageBox.Show(GetMsg("CashFundN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CashFundN"), Clsmain.GetMsg("HeaderRepN"))
             CmbFund.Focus()
             Return False
         End If
@@ -198,16 +198,16 @@ Partial Public Class FrmReturnPurchasesInvoices
         If CmbTypeInvoice.SelectedIndex = 0 Then
             ' A cash return needs posting account "6" and an account on the chosen fund. A "0"
             ' from either lookup blocks the save.
-            If GetAccountPost("6") = "0" Or GetEnter8("MainData", "MAccID", "MDCode", CmbFund.SelectedValue, "MFrmValue", "0", "MBranchID", BranchID) = "0" Then
+            If Clsmain.GetAccountPost("6") = "0" Or Clsmain.GetEnter8("MainData", "MAccID", "MDCode", CmbFund.SelectedValue, "MFrmValue", "0", "MBranchID", BranchID) = "0" Then
                 Validations = False
-                MessageBox.Show(GetMsg("RePurchasesCashN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("RePurchasesCashN"), Clsmain.GetMsg("HeaderRepN"))
                 Exit Function
             End If
         Else
             ' A credit return needs posting account "7" and the provider's account instead.
-            If GetAccountPost("7") = "0" Or ClsCust.CustomerAccID = "0" Then
+            If Clsmain.GetAccountPost("7") = "0" Or ClsCust.CustomerAccID = "0" Then
                 Validations = False
-                MessageBox.Show(GetMsg("RPurchasesCreditN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("RPurchasesCreditN"), Clsmain.GetMsg("HeaderRepN"))
                 Exit Function
             End If
         End If
@@ -220,7 +220,7 @@ Partial Public Class FrmReturnPurchasesInvoices
         ' compared below.
         CLsYear.GetFinancialYear(FinancialID)
         If DTInvoice.Text > CLsYear.DateEndYear Or DTInvoice.Text < CLsYear.DateStartYear Then
-            MessageBox.Show(GetMsg("DateNotInYearN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("DateNotInYearN"), Clsmain.GetMsg("HeaderRepN"))
             DTInvoice.Focus()
             Return False
         End If
@@ -228,7 +228,7 @@ Partial Public Class FrmReturnPurchasesInvoices
         ' instead.
         If CmbTypeReturn.SelectedIndex = 0 Then
             If Val(TxtInvoiceSalesNo.Text) = 0 Then
-                MessageBox.Show(GetMsg("SelectInvoicesNo"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectInvoicesNo"), Clsmain.GetMsg("HeaderRepN"))
                 TxtInvoiceSalesNo.Focus()
                 Return False
             End If
@@ -236,33 +236,33 @@ Partial Public Class FrmReturnPurchasesInvoices
         ' Uniqueness is checked only while the invoice number is editable. An existing row with
         ' the same FrmValue, branch, financial year and number blocks the save.
         If TxtInvoiceNo.ReadOnly = False Then
-            If GetCount9("AllInvoices", "FrmValue", "13", "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
-                MessageBox.Show(GetMsg("NoFoundDocN"), GetMsg("HeaderRepN"))
+            If Clsmain.GetCount9("AllInvoices", "FrmValue", "13", "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
+                MessageBox.Show(Clsmain.GetMsg("NoFoundDocN"), Clsmain.GetMsg("HeaderRepN"))
                 TxtInvoiceNo.Focus()
                 Return False
             End If
         End If
         If CmbTypeReturn.SelectedIndex = 1 Then
             If TxtRefNo.Text.Trim = "" Then
-                MessageBox.Show(GetMsg("SelectRefNo"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectRefNo"), Clsmain.GetMsg("HeaderRepN"))
                 TxtRefNo.Focus()
                 Return False
             End If
         Else
             If Val(TxtInvoiceSalesNo.Text) = 0 Then
-                MessageBox.Show(GetMsg("SelectInvoicesNo"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectInvoicesNo"), Clsmain.GetMsg("HeaderRepN"))
                 TxtInvoiceSalesNo.Focus()
                 Return False
             End If
         End If
         If CmbWhyRet.SelectedValue = 0 Then
-            MessageBox.Show(GetMsg("WhyReturn"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("WhyReturn"), Clsmain.GetMsg("HeaderRepN"))
             CmbWhyRet.Focus()
             Return False
         End If
 
         If SelectCostCenterID = "True" And CmbCostCenter.SelectedValue = "0" Then
-            MessageBox.Show(GetMsg("SelectCostCenter"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectCostCenter"), Clsmain.GetMsg("HeaderRepN"))
             CmbCostCenter.Focus()
             Return False
         Else
@@ -273,7 +273,7 @@ Partial Public Class FrmReturnPurchasesInvoices
     End Sub
     Private Sub BTNUNDORECORD()
         Dim UndoINT As String
-        UndoINT = MessageBox.Show(GetMsg("UndoDocNo"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+        UndoINT = MessageBox.Show(Clsmain.GetMsg("UndoDocNo"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
         ' MessageBox.Show returns a DialogResult, and 6 is DialogResult.Yes. Any other answer
         ' leaves the form in its current mode.
         If UndoINT = 6 Then
@@ -379,64 +379,64 @@ Partial Public Class FrmReturnPurchasesInvoices
         ValidationsData = True
         If CmbTypeReturn.SelectedIndex = 0 Then
             If TxtInvoiceSalesNo.Text.Trim = "" Then
-                MessageBox.Show(GetMsg("SelectInvoicesNo"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectInvoicesNo"), Clsmain.GetMsg("HeaderRepN"))
                 TxtInvoiceSalesNo.Focus()
                 Return False
             End If
         End If
         ' This lookup fills ItemCodeID, ItemStats and the item data used below. An empty
         ' ItemCodeID means the item was not found.
-        GetItemsUintPrice(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "0", "5")
+        ClsItem.GetItemsUintPrice(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "0", "5")
         ' The typed text is replaced by the resolved code, so later checks use the canonical code.
-        CmbItemNo.Text = ItemCodeID
+        CmbItemNo.Text = ClsItem.ItemCodeID
         ValidationsData = True
-        If ItemCodeID = "" Then
-            MessageBox.Show(GetMsg("CmbItemNameNotN"), GetMsg("HeaderRepN"))
+        If ClsItem.ItemCodeID = "" Then
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameNotN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         End If
         ' ItemStats "1" marks an inactive item.
-        If ItemStats = "1" Then
-            MessageBox.Show(GetMsg("NotActive"), GetMsg("HeaderRepN"))
+        If ClsItem.ItemStats = "1" Then
+            MessageBox.Show(Clsmain.GetMsg("NotActive"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Len(CmbItemName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbItemNameN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemName.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Len(CmbUnitName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbUnitN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbUnitN"), Clsmain.GetMsg("HeaderRepN"))
             CmbUnitName.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Len(CmbWarehoseName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbWareN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbWareN"), Clsmain.GetMsg("HeaderRepN"))
             CmbWarehoseName.Focus()
             ValidationsData = False
             Exit Function
         End If
         ' The item can also be stopped for one warehouse and batch, even when it is active
         ' overall.
-        If GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
-            MessageBox.Show(GetMsg("ItemStop"), GetMsg("HeaderRepN"))
+        If Clsmain.GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
+            MessageBox.Show(Clsmain.GetMsg("ItemStop"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Val(TxtQty.Text) = 0 Then
-            MessageBox.Show(GetMsg("EnterQunatityN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("EnterQunatityN"), Clsmain.GetMsg("HeaderRepN"))
             CmbWarehoseName.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Val(TxtQtyFill.Text) = 0 Then
-            MessageBox.Show(GetMsg("NotAddQuelZeroN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("NotAddQuelZeroN"), Clsmain.GetMsg("HeaderRepN"))
             TxtQtyFill.Focus()
             ValidationsData = False
             Exit Function
@@ -446,7 +446,7 @@ Partial Public Class FrmReturnPurchasesInvoices
         If ProTax = "1" Then
             If TxtTaxPerItem.Enabled Then
                 If Val(TxtTaxPerItem.Text) <= 0 And ClsItem.ItemTaxCode = "S" Then
-                    MessageBox.Show(GetMsg("PerTaxItem"), GetMsg("HeaderRepN"))
+                    MessageBox.Show(Clsmain.GetMsg("PerTaxItem"), Clsmain.GetMsg("HeaderRepN"))
                     TxtTaxPerItem.Focus()
                     ValidationsData = False
                     Exit Function
@@ -470,13 +470,13 @@ Partial Public Class FrmReturnPurchasesInvoices
         End If
         ' The price must be positive, while a zero net total for the line is still accepted.
         If Val(TxtPrice.Text) <= 0 Then
-            MessageBox.Show(GetMsg("EnterPriceItemN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("EnterPriceItemN"), Clsmain.GetMsg("HeaderRepN"))
             TxtQty.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Val(TxtNetItems.Text) < 0 Then
-            MessageBox.Show(GetMsg("ItemTotalLessThanZero"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("ItemTotalLessThanZero"), Clsmain.GetMsg("HeaderRepN"))
             TxtNetItems.Focus()
             ValidationsData = False
             Exit Function

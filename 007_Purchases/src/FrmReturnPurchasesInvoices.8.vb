@@ -1,3 +1,4 @@
+Imports Inventory_Stocks
 Imports System.Data.SqlClient
 Imports System.Math
 Imports System.Resources
@@ -81,7 +82,7 @@ Partial Public Class FrmReturnPurchasesInvoices
         Try
             ' The serial-number dialog opens before validation, for items flagged with
             ' StatusSerialNo.
-            If GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
+            If Clsmain.GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
                 Dim frmInvoiceSerialNo As New FrmInvoiceSerialNo
                 frmInvoiceSerialNo.ShowDialog()
             End If
@@ -135,7 +136,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                         ' separate row. With one, duplicates are always merged into the existing
                         ' line.
                         If Val(TxtInvoiceSalesNo.Text) = 0 Then
-                            Dim Result As String = MessageBox.Show(GetMsg("ItemRepetN") & vbNewLine & GetMsg("AddItemsN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                            Dim Result As String = MessageBox.Show(Clsmain.GetMsg("ItemRepetN") & vbNewLine & Clsmain.GetMsg("AddItemsN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                             If Result = DialogResult.Yes Then
                                 Dim Row As DataRow = TbD.NewRow
                                 Row("ItemID") = CmbItemNo.Text
@@ -228,8 +229,8 @@ Partial Public Class FrmReturnPurchasesInvoices
 
 
         ' Users without permission 342 also lose edit and delete once the document is posted.
-        If Not HasPermission(PermissionString, 342) Then
-            If DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 13) <> 0 Then
+        If Not ClsPer.HasPermission(PermissionString, 342) Then
+            If Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 13) <> 0 Then
                 BtnEdit.Enabled = False
                 BtnDelete.Enabled = False
             End If
@@ -238,13 +239,13 @@ Partial Public Class FrmReturnPurchasesInvoices
         ' The label shows the lock level: pink while delete is allowed, khaki when only edit is
         ' allowed, and green yellow when both are locked.
         If BtnDelete.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("LewSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("LewSe")
             LblSecurityInNo.BackColor = Color.Pink
         ElseIf BtnEdit.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("MidSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("MidSe")
             LblSecurityInNo.BackColor = Color.Khaki
         Else
-            LblSecurityInNo.Text = GetMsg("HiSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("HiSe")
             LblSecurityInNo.BackColor = Color.GreenYellow
         End If
     End Sub
@@ -322,25 +323,25 @@ Partial Public Class FrmReturnPurchasesInvoices
 
             ' The copy value passed to the report depends on the ChprintRePurchases registry
             ' setting.
-            If GetRegValue(GetApplicationName, "ChprintRePurchases") = "True" Then
+            If Clsmain.GetRegValue(Clsmain.GetApplicationName, "ChprintRePurchases") = "True" Then
                 NumberCopy = "2"
             Else
                 NumberCopy = "14"
             End If
             If currentLanguage = "ar-Sa" Then
                 ' The net total is also printed in words, in the current language.
-                ObjFrm2.GetValue(NumberCopy, tafketArb(GetDis(TxtNet.Text), CurrName, PartCurr), "", "", "")
+                ObjFrm2.GetValue(NumberCopy, Clsmain.tafketArb(Clsmain.GetDis(TxtNet.Text), CurrName, PartCurr), "", "", "")
             ElseIf currentLanguage = "en-Us" Then
-                ObjFrm2.GetValue(NumberCopy, tafketEng(GetDis(TxtNet.Text), CurrName, PartCurr), "", "", "")
+                ObjFrm2.GetValue(NumberCopy, Clsmain.tafketEng(Clsmain.GetDis(TxtNet.Text), CurrName, PartCurr), "", "", "")
             End If
 
 
             ObjFrm2.Show()
-            UpdateCopayInNo(TxtInvoiceNo.Text, ModPurchasesvb.BranchID, 13)
+            Clsmain.UpdateCopayInNo(TxtInvoiceNo.Text, ModPurchasesvb.BranchID, 13)
 
             BtnPrint.Enabled = True
             ' The counter is at least 1 by now, so users without permission 786 cannot reprint.
-            If Not HasPermission(PermissionString, 786) Then
+            If Not ClsPer.HasPermission(PermissionString, 786) Then
                 If Val(LblCopyNo.Text) > 0 Then
                     BtnPrint.Enabled = False
                 End If
@@ -362,7 +363,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                 ' Remaining returnable quantity in base units: the quantity bought on the linked
                 ' invoice (type 12), minus what other returns already took (type 13), minus what
                 ' this grid already holds for the same item, warehouse, batch and unit.
-                ReturnQuantity = GetQuantityReturn(CmbItemNo.Text, CmbUnitName.SelectedValue, CmbWarehoseName.SelectedValue, BranchID, TxtInvoiceSalesNo.Text, FinancialID, 12, CmbBatchNo.SelectedValue) - GetQuantityReturnR(CmbItemNo.Text, CmbUnitName.SelectedValue, CmbWarehoseName.SelectedValue, BranchID, TxtInvoiceSalesNo.Text, FinancialID, 13, CmbBatchNo.SelectedValue, TxtID.Text) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue, CmbUnitName.SelectedValue))
+                ReturnQuantity = Clsmain.GetQuantityReturn(CmbItemNo.Text, CmbUnitName.SelectedValue, CmbWarehoseName.SelectedValue, BranchID, TxtInvoiceSalesNo.Text, FinancialID, 12, CmbBatchNo.SelectedValue) - Clsmain.GetQuantityReturnR(CmbItemNo.Text, CmbUnitName.SelectedValue, CmbWarehoseName.SelectedValue, BranchID, TxtInvoiceSalesNo.Text, FinancialID, 13, CmbBatchNo.SelectedValue, TxtID.Text) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue, CmbUnitName.SelectedValue))
 
                 Try
                     If Val(TxtQtyFill.Text) = "0" Then
@@ -378,7 +379,7 @@ Partial Public Class FrmReturnPurchasesInvoices
                     ' False means the entered quantity was within range, or this return type is
                     ' not checked.
                     If Val(TxtQty.Text) > Val(QuantityTotalS) Then
-                        MessageBox.Show(GetMsg("QrtChekPurch") & vbNewLine & GetMsg("AtualQtyN") & QuantityTotalS, GetMsg("HeaderRepN"))
+                        MessageBox.Show(Clsmain.GetMsg("QrtChekPurch") & vbNewLine & Clsmain.GetMsg("AtualQtyN") & QuantityTotalS, Clsmain.GetMsg("HeaderRepN"))
                         TxtQty.Text = QuantityTotalS
                         CheckQty = True
                     End If

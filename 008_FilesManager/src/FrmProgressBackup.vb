@@ -29,6 +29,9 @@ Public Class FrmProgressBackup
     Public SP As String = ""
     Public CO As String = ""
     Public PathBackup As String = ""
+    ''' <summary>First and last day of the new financial year, which TransferData writes into its FinancialYear row.</summary>
+    Public DFN As String = ""
+    Public DTN As String = ""
     Private Sub FrmProgressBackup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' PathBackup means different things depending on TR. For "_" it is the backup folder; for
         ' the other jobs it becomes DBN, the name of the database to create or fill. DBO captures

@@ -16,7 +16,7 @@ Partial Public Class FrmEditAdjustment
                 DeleteROW = e.RowIndex.ToString()
                 If e.ColumnIndex = DGVINVOICE.Columns.Item("Delete").Index Then
 
-                    Dim MSGRESULT As String = MessageBox.Show(GetMsg("DeleteN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, Windows.Forms.MessageBoxOptions.RightAlign)
+                    Dim MSGRESULT As String = MessageBox.Show(Clsmain.GetMsg("DeleteN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, Windows.Forms.MessageBoxOptions.RightAlign)
                     If MSGRESULT = vbYes Then
                         ' DeleteROW holds the row index as a string and is converted implicitly
                         ' here.
@@ -41,7 +41,7 @@ Partial Public Class FrmEditAdjustment
                     ' The batch list depends on item, branch and warehouse. It must be refilled
                     ' after the warehouse is set and before BatchNo is selected, or the selection
                     ' finds no match.
-                    GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                    Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
                     CmbBatchNo.SelectedValue = DGVINVOICE.CurrentRow.Cells("BatchNo").Value.ToString()
                     TxtQty.Text = DGVINVOICE.CurrentRow.Cells("Quantity").Value.ToString()
                     TxtPrice.Text = Math.Round(Val(DGVINVOICE.CurrentRow.Cells("Price").Value.ToString()), 4)
@@ -275,23 +275,23 @@ Partial Public Class FrmEditAdjustment
                 ' Compares adjuR numerically here, while other methods compare it as the strings
                 ' "0" and "1".
                 If adjuR = 0 Then
-                    Dim MaxCr As String = CStr(DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 1))
+                    Dim MaxCr As String = CStr(Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 1))
                     If MaxCr <> 0 Then
-                        Me.Text = GetMsg("EditMax") & " | " & GetMsg("PostInvoice") & " : " & MaxCr & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                        Me.Text = Clsmain.GetMsg("EditMax") & " | " & Clsmain.GetMsg("PostInvoice") & " : " & MaxCr & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
                         BtnBrowseGaid.Enabled = True
                     Else
-                        Me.Text = GetMsg("EditMax") & " | " & GetMsg("NotPostInvoice") & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                        Me.Text = Clsmain.GetMsg("EditMax") & " | " & Clsmain.GetMsg("NotPostInvoice") & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
                         BtnBrowseGaid.Enabled = False
                     End If
                     LblGaidNo.Text = MaxCr
                     LblUserNo.Text = UserIDR
                 ElseIf adjuR = 1 Then
-                    Dim MaxCr As String = CStr(DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 2))
+                    Dim MaxCr As String = CStr(Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 2))
                     If MaxCr <> 0 Then
-                        Me.Text = GetMsg("EditMin") & " | " & GetMsg("PostInvoice") & " : " & MaxCr & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                        Me.Text = Clsmain.GetMsg("EditMin") & " | " & Clsmain.GetMsg("PostInvoice") & " : " & MaxCr & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
                         BtnBrowseGaid.Enabled = True
                     Else
-                        Me.Text = GetMsg("EditMin") & " | " & GetMsg("NotPostInvoice") & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                        Me.Text = Clsmain.GetMsg("EditMin") & " | " & Clsmain.GetMsg("NotPostInvoice") & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
                         BtnBrowseGaid.Enabled = False
                     End If
                     LblGaidNo.Text = MaxCr
@@ -312,11 +312,11 @@ Partial Public Class FrmEditAdjustment
             CLEARDATA()
             Tb.Clear()
             ' InvoiceCode is numbered across all documents, unlike InvoiceID.
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
             If adjuR = "0" Then
-                TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", "1", "BranchID", BranchID, "FinancialID", FinancialID)
+                TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", "1", "BranchID", BranchID, "FinancialID", FinancialID)
             ElseIf adjuR = "1" Then
-                TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", "2", "BranchID", BranchID, "FinancialID", FinancialID)
+                TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", "2", "BranchID", BranchID, "FinancialID", FinancialID)
             End If
             TxtInvoiceNo.ReadOnly = False
             TxtTime.Text = Format(Now, "HH:mm")
@@ -363,8 +363,8 @@ Partial Public Class FrmEditAdjustment
             TxtTotal.Text = Val(row.Cells("Quantity").Value) * Val(row.Cells("Price").Value) + Val(TxtTotal.Text)
             LbLItemQty.Text = Val(row.Cells("Quantity").Value) + Val(LbLItemQty.Text)
         Next
-        LbLItemQty.Text = GetDis(Math.Round(Val(LbLItemQty.Text), 2))
-        TxtTotal.Text = GetDis(Math.Round(Val(TxtTotal.Text), 2))
+        LbLItemQty.Text = Clsmain.GetDis(Math.Round(Val(LbLItemQty.Text), 2))
+        TxtTotal.Text = Clsmain.GetDis(Math.Round(Val(TxtTotal.Text), 2))
         FillGridUnit()
     End Sub
     ''' <summary>
@@ -391,7 +391,7 @@ Partial Public Class FrmEditAdjustment
             If DGVINVOICE.Rows.Count > 0 Then
                 SaveRecord()
             Else
-                MessageBox.Show(GetMsg("ENTREITEMN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ENTREITEMN"), Clsmain.GetMsg("HeaderRepN"))
             End If
         End If
     End Sub
@@ -400,7 +400,7 @@ Partial Public Class FrmEditAdjustment
 #Region "DeleteRecord"
     Private Sub DELETERECORDmESSGE()
         If TxtID.Text <> "" Then
-            Dim MSGRESULT As String = MessageBox.Show(GetMsg("DeleteDocN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, Windows.Forms.MessageBoxOptions.RightAlign)
+            Dim MSGRESULT As String = MessageBox.Show(Clsmain.GetMsg("DeleteDocN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, Windows.Forms.MessageBoxOptions.RightAlign)
             If MSGRESULT = vbYes Then
                 ' Without permission 581 a PIN confirmation is required. P = 0 from the dialog
                 ' cancels the delete.
@@ -416,7 +416,7 @@ Partial Public Class FrmEditAdjustment
                 Exit Sub
             End If
         Else
-            MessageBox.Show(GetMsg("SelectDeleteDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectDeleteDocN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Sub
         End If
     End Sub
@@ -433,12 +433,12 @@ Partial Public Class FrmEditAdjustment
         Dim CountGaid As String = ""
 
         If adjuR = "0" Then
-            MoveID = GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 1).ToString()
-            CountGaid = CStr(GetCountGaid(MoveID, BranchID, FinancialID, TxtInvoiceNo.Text, 1))
+            MoveID = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 1).ToString()
+            CountGaid = CStr(Clsmain.GetCountGaid(MoveID, BranchID, FinancialID, TxtInvoiceNo.Text, 1))
 
         ElseIf adjuR = "1" Then
-            MoveID = GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 2).ToString()
-            CountGaid = CStr(GetCountGaid(MoveID, BranchID, FinancialID, TxtInvoiceNo.Text, 2))
+            MoveID = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 2).ToString()
+            CountGaid = CStr(Clsmain.GetCountGaid(MoveID, BranchID, FinancialID, TxtInvoiceNo.Text, 2))
 
         End If
         Dim canexe As Integer
@@ -512,12 +512,12 @@ Partial Public Class FrmEditAdjustment
             ' before BTNLASTRECORD loads another record.
             If adjuR = "0" Then
 
-                SaveAllTransferDoc("حذف تعديل بالزياده", 29, 2, TxtInvoiceNo.Text, BranchID, GetDisNo(TxtTotal.Text), CStr(0), CStr(DGVINVOICE.Rows.Count), CStr(0), DTInvoice.Text, "")
-                FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "1", LisNo, "", PermissionString)
+                Clsmain.SaveAllTransferDoc("حذف تعديل بالزياده", 29, 2, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(TxtTotal.Text), CStr(0), CStr(DGVINVOICE.Rows.Count), CStr(0), DTInvoice.Text, "")
+                Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "1", LisNo, "", PermissionString)
 
             ElseIf adjuR = "1" Then
-                SaveAllTransferDoc("حذف تعديل بالنقصان", 30, 2, TxtInvoiceNo.Text, BranchID, GetDisNo(TxtTotal.Text), CStr(0), CStr(DGVINVOICE.Rows.Count), CStr(0), DTInvoice.Text, "")
-                FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "2", LisNo, "", PermissionString)
+                Clsmain.SaveAllTransferDoc("حذف تعديل بالنقصان", 30, 2, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(TxtTotal.Text), CStr(0), CStr(DGVINVOICE.Rows.Count), CStr(0), DTInvoice.Text, "")
+                Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "2", LisNo, "", PermissionString)
             End If
 
             BTNLASTRECORD()

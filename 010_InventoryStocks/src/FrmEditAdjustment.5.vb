@@ -37,7 +37,7 @@ Partial Public Class FrmEditAdjustment
 
             ' On edit, the stored document is deleted and then re-inserted under the same TxtID
             ' code. Both steps share the transaction, so a rollback brings back the old rows.
-            If GbInvoiceEdit = True Then
+            If X = True Then
                 Command.CommandText = "Delete_AllInvioces"
                 Command.Parameters.Add("@InvoiceCode", SqlDbType.Int).Direction = ParameterDirection.Input
                 ' CInt throws if TxtID is not numeric. The Catch then rolls back before anything
@@ -47,11 +47,11 @@ Partial Public Class FrmEditAdjustment
 
             Else
 
-                If GbInvoiceEdit = False Then
+                If X = False Then
 ' Retry point. Each pass reads fresh maxima for InvoiceCode and, when auto-numbered, for
 ' InvoiceID, so a repeated insert uses new numbers.
 Regein:
-                    TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+                    TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
 
                     ' A number is generated only when the box is read-only. A number the user
                     ' typed is kept as entered.
@@ -60,10 +60,10 @@ Regein:
                         ' financial year. adjuR "0" counts under FrmValue 1 and "1" under FrmValue
                         ' 2, matching the FrmValue sent with the header.
                         If adjuR = "0" Then
-                            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 1, "BranchID", BranchID, "FinancialID", FinancialID)
+                            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 1, "BranchID", BranchID, "FinancialID", FinancialID)
 
                         ElseIf adjuR = "1" Then
-                            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 2, "BranchID", BranchID, "FinancialID", FinancialID)
+                            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 2, "BranchID", BranchID, "FinancialID", FinancialID)
 
                         End If
 
@@ -98,7 +98,7 @@ Regein:
 
             ' A new document records the logged-in user. An edit keeps UserOldNo only when
             ' ChangeUserNo is the string "True"; any other text records the current user.
-            If GbInvoiceEdit = False Then
+            If X = False Then
                 Command.Parameters(5).Value = UserLoginID
             Else
                 If ChangeUserNo = "True" Then
@@ -128,9 +128,9 @@ Regein:
             ' CalnderID 0 fills DateHi through ConvertDateCalendarH, and any other value uses
             ' ConvertDateCalendarG. Both read the same DTInvoice text as DateGr.
             If CalnderID = 0 Then
-                Command.Parameters(11).Value = ConvertDateCalendarH(DTInvoice.Text)
+                Command.Parameters(11).Value = Clsmain.ConvertDateCalendarH(DTInvoice.Text)
             Else
-                Command.Parameters(11).Value = ConvertDateCalendarG(DTInvoice.Text)
+                Command.Parameters(11).Value = Clsmain.ConvertDateCalendarG(DTInvoice.Text)
             End If
 
             Command.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
@@ -376,7 +376,7 @@ Regein:
             ' does not branch and continues to the lines.
             If Rows <= 0 Then
 
-                If GbInvoiceEdit = False Then
+                If X = False Then
 
                     If TxtInvoiceNo.ReadOnly = True Then
                         GoTo Regein
@@ -512,45 +512,45 @@ Regein:
                     ' Posts when posting is enabled for this document type. Otherwise it re-posts
                     ' only if ViewMovementsEntry already holds an entry for this DocNo, branch,
                     ' year and type 1, so an existing entry follows the edited total.
-                    If GetPostDoc("1") = True Then
-                        ValdationPostDoc(1, TxtID.Text, TotalLast)
+                    If Clsmain.GetPostDoc("1") = True Then
+                        ClsPoAcc.ValdationPostDoc(1, TxtID.Text, TotalLast)
                     Else
-                        If GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 1).ToString = "" Then
+                        If Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 1).ToString = "" Then
                         Else
-                            ValdationPostDoc(1, TxtID.Text, TotalLast)
+                            ClsPoAcc.ValdationPostDoc(1, TxtID.Text, TotalLast)
                         End If
                     End If
                     ' A new document is logged, the number list is refilled for FrmValue "1", and
                     ' the form moves to the last record. An edit is logged with the earlier
                     ' amount, row count and date next to the current ones.
-                    If GbInvoiceEdit = False Then
-                        SaveAllTransfer("إضافة تعديل بالزياده", 29, 0, TxtInvoiceNo.Text, BranchID)
-                        FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "1", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    If X = False Then
+                        Clsmain.SaveAllTransfer("إضافة تعديل بالزياده", 29, 0, TxtInvoiceNo.Text, BranchID)
+                        Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "1", LisNo, TxtInvoiceNo.Text, PermissionString)
                         BTNLASTRECORD()
                     Else
-                        SaveAllTransferDoc("تعديل تعديل بالزياده", 29, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                        Clsmain.SaveAllTransferDoc("تعديل تعديل بالزياده", 29, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                     End If
 
                 ElseIf adjuR = "1" Then
                     ' Same rule as the other branch, using posting type 2 and GaneralType 2 to
                     ' find an existing entry.
-                    If GetPostDoc("2") = True Then
-                        ValdationPostDoc(2, TxtID.Text, TotalLast)
+                    If Clsmain.GetPostDoc("2") = True Then
+                        ClsPoAcc.ValdationPostDoc(2, TxtID.Text, TotalLast)
                     Else
-                        If GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 2).ToString = "" Then
+                        If Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 2).ToString = "" Then
                         Else
-                            ValdationPostDoc(2, TxtID.Text, TotalLast)
+                            ClsPoAcc.ValdationPostDoc(2, TxtID.Text, TotalLast)
                         End If
                     End If
 
                     ' Same flow as the other branch, with log code 30 and the number list for
                     ' FrmValue "2".
-                    If GbInvoiceEdit = False Then
-                        SaveAllTransfer("إضافة تعديل بالنقصان", 30, 0, TxtInvoiceNo.Text, BranchID)
-                        FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "2", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    If X = False Then
+                        Clsmain.SaveAllTransfer("إضافة تعديل بالنقصان", 30, 0, TxtInvoiceNo.Text, BranchID)
+                        Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "2", LisNo, TxtInvoiceNo.Text, PermissionString)
                         BTNLASTRECORD()
                     Else
-                        SaveAllTransferDoc("تعديل تعديل بالنقصان", 30, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                        Clsmain.SaveAllTransferDoc("تعديل تعديل بالنقصان", 30, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                     End If
 
                 End If

@@ -48,7 +48,7 @@ Partial Public Class FrmEditAdjustment
     End Sub
     Private Sub BTNEDITRECORD()
         If TxtInvoiceNo.Text = "" Then
-            MessageBox.Show(GetMsg("SelectEditDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectEditDocN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Sub
         End If
 
@@ -72,15 +72,15 @@ Partial Public Class FrmEditAdjustment
     Function Validations() As Boolean
         Validations = True
         If Not IsNumeric(TxtInvoiceNo.Text) Then
-            MessageBox.Show(GetMsg("SelectDocNoN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectDocNoN"), Clsmain.GetMsg("HeaderRepN"))
             TxtInvoiceNo.Focus()
             Validations = False
             Exit Function
         End If
         ' Both account settings 11 and 12 must be configured before a document can be saved.
-        If GetAccountPost(11) = "0" Or GetAccountPost(12) = "0" Then
+        If Clsmain.GetAccountPost(11) = "0" Or Clsmain.GetAccountPost(12) = "0" Then
             Validations = False
-            MessageBox.Show(GetMsg("FormEditAddSubAccN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("FormEditAddSubAccN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Function
         End If
         If Not IsDate(DTInvoice.Text) Then
@@ -91,8 +91,8 @@ Partial Public Class FrmEditAdjustment
 
         ' Dates outside the current financial year's beginning and ending dates are rejected, with
         ' both ends inclusive.
-        If DTInvoice.Text > GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
-            MessageBox.Show(GetMsg("DateNotInYearN"), GetMsg("HeaderRepN"))
+        If DTInvoice.Text > Clsmain.GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < Clsmain.GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
+            MessageBox.Show(Clsmain.GetMsg("DateNotInYearN"), Clsmain.GetMsg("HeaderRepN"))
             DTInvoice.Focus()
             Validations = False
             Exit Function
@@ -102,15 +102,15 @@ Partial Public Class FrmEditAdjustment
         ' FrmValue 1 and adjuR 1 checks FrmValue 2. Any other value skips it.
         If (TxtInvoiceNo.ReadOnly = False) Then
             If adjuR = "0" Then
-                If GetCount9("AllInvoices", "FrmValue", 1, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
-                    MessageBox.Show(GetMsg("NoFoundDocN"), GetMsg("HeaderRepN"))
+                If Clsmain.GetCount9("AllInvoices", "FrmValue", 1, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
+                    MessageBox.Show(Clsmain.GetMsg("NoFoundDocN"), Clsmain.GetMsg("HeaderRepN"))
                     TxtInvoiceNo.Focus()
                     Validations = False
                     Exit Function
                 End If
             ElseIf adjuR = "1" Then
-                If GetCount9("AllInvoices", "FrmValue", 2, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
-                    MessageBox.Show(GetMsg("NoFoundDocN"), GetMsg("HeaderRepN"))
+                If Clsmain.GetCount9("AllInvoices", "FrmValue", 2, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
+                    MessageBox.Show(Clsmain.GetMsg("NoFoundDocN"), Clsmain.GetMsg("HeaderRepN"))
                     TxtInvoiceNo.Focus()
                     Validations = False
                     Exit Function
@@ -120,7 +120,7 @@ Partial Public Class FrmEditAdjustment
 
         ' A cost centre is mandatory only when SelectCostCenterID is "True".
         If SelectCostCenterID = "True" And CmbCostCenter.SelectedValue = "0" Then
-            MessageBox.Show(GetMsg("SelectCostCenter"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectCostCenter"), Clsmain.GetMsg("HeaderRepN"))
             CmbCostCenter.Focus()
             Validations = False
             Exit Function
@@ -134,7 +134,7 @@ Partial Public Class FrmEditAdjustment
     Private Sub BTNUNDORECORD()
 
         Dim result As String
-        result = MessageBox.Show(GetMsg("UndoDocNo"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+        result = MessageBox.Show(Clsmain.GetMsg("UndoDocNo"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
 
         ' Only a Yes answer leaves edit mode and reloads the last record.
         If result = vbYes Then
@@ -196,13 +196,13 @@ Partial Public Class FrmEditAdjustment
         ValidationsData = True
         ' An empty resolved code means the item was not found for this unit and branch.
         If ClsItem.ItemCodeID = "" Then
-            MessageBox.Show(GetMsg("CmbItemNameNotN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameNotN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemName.Focus()
             ValidationsData = False
             Exit Function
         End If
         If ClsItem.ItemStats = "1" Then
-            MessageBox.Show(GetMsg("NotActive"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("NotActive"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
@@ -210,44 +210,44 @@ Partial Public Class FrmEditAdjustment
 
         ' Item types 1 and 6 cannot be added to an adjustment.
         If (ClsItem.ItemType = 1 Or ClsItem.ItemType = 6) Then
-            MessageBox.Show(GetMsg("NotAddItemsGood"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("NotAddItemsGood"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Len(CmbItemName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbItemNameN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemName.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Len(CmbUnitName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbUnitN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbUnitN"), Clsmain.GetMsg("HeaderRepN"))
             CmbUnitName.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Len(CmbWarehoseName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbWareN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbWareN"), Clsmain.GetMsg("HeaderRepN"))
             CmbWarehoseName.Focus()
             ValidationsData = False
             Exit Function
         End If
-        If GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
-            MessageBox.Show(GetMsg("ItemStop"), GetMsg("HeaderRepN"))
+        If Clsmain.GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
+            MessageBox.Show(Clsmain.GetMsg("ItemStop"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Val(TxtQty.Text) <= 0 Then
-            MessageBox.Show(GetMsg("EnterQunatityN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("EnterQunatityN"), Clsmain.GetMsg("HeaderRepN"))
             TxtQty.Focus()
             ValidationsData = False
             Exit Function
         End If
         ' A zero unit factor would make every quantity conversion zero, so it is rejected.
         If Val(TxtQtyFill.Text) = 0 Then
-            MessageBox.Show(GetMsg("NotAddQuelZeroN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("NotAddQuelZeroN"), Clsmain.GetMsg("HeaderRepN"))
             TxtQtyFill.Focus()
             ValidationsData = False
             Exit Function
@@ -309,7 +309,7 @@ Partial Public Class FrmEditAdjustment
                 DGVINVOICE.Rows(ROW).Cells("TotalDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("NetDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("QuantityFull").Value = Val(TxtQtyFill.Text)
-                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "2")), 4)
+                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "2")), 4)
                 DGVINVOICE.Rows(ROW).Cells("SerialNo").Value = SerialNoR
                 DGVINVOICE.Rows(ROW).Cells("NotesItem").Value = NotesItemR
 
@@ -332,7 +332,7 @@ Partial Public Class FrmEditAdjustment
                 DGVINVOICE.Rows(ROW).Cells("TotalDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("NetDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("QuantityFull").Value = Val(TxtQtyFill.Text)
-                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "2")), 4)
+                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "2")), 4)
                 DGVINVOICE.Rows(ROW).Cells("SerialNo").Value = SerialNoR
                 DGVINVOICE.Rows(ROW).Cells("NotesItem").Value = NotesItemR
             End If
@@ -355,7 +355,7 @@ Partial Public Class FrmEditAdjustment
 
             ' Items tracked by serial number open the serial dialog before validation, so its
             ' values can be stored on the line.
-            If GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
+            If Clsmain.GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
                 Dim _FrmInvoiceSerialNo As New FrmInvoiceSerialNo
                 _FrmInvoiceSerialNo.ShowDialog()
             End If
@@ -389,7 +389,7 @@ Partial Public Class FrmEditAdjustment
                         I("QuantityFull") = Val(TxtQtyFill.Text)
                         ' The cost price comes from a price lookup of type "2", rounded to 4
                         ' decimals.
-                        I("CostPrice") = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "2")), 4)
+                        I("CostPrice") = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, "2")), 4)
                         I("OfferItem") = 0
                         I("ProductItem") = 0
                         I("SerialNo") = SerialNoR

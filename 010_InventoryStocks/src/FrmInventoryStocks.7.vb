@@ -42,7 +42,7 @@ Partial Public Class FrmInventoryStocks
             ElseIf X = False Then
                 ' The new code is written into TxtID because the header insert, every detail row
                 ' and the posting call all read it from there.
-                TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+                TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
             End If
 
 
@@ -88,9 +88,9 @@ Partial Public Class FrmInventoryStocks
             If CalnderID = 0 Then
                 ' CDate parses the date text with the current culture; a parse failure lands in
                 ' the Catch and rolls back.
-                Cmd.Parameters(11).Value = ConvertDateCalendarH(CDate(DTInvoice.Text))
+                Cmd.Parameters(11).Value = Clsmain.ConvertDateCalendarH(CDate(DTInvoice.Text))
             Else
-                Cmd.Parameters(11).Value = ConvertDateCalendarG(CDate(DTInvoice.Text))
+                Cmd.Parameters(11).Value = Clsmain.ConvertDateCalendarG(CDate(DTInvoice.Text))
             End If
 
             Cmd.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
@@ -360,12 +360,12 @@ Partial Public Class FrmInventoryStocks
                 ' With PostType on, every save is posted. Otherwise the save is posted only when a
                 ' movement entry already exists for this document number, branch, financial year
                 ' and type 7, so that an entry posted earlier is kept in line with the edit.
-                If GetEnter2("SettingSystem", "PostType") = True Then
-                    ValdationPostDoc(CStr(7), TxtID.Text, CStr(SerSave))
+                If Clsmain.GetEnter2("SettingSystem", "PostType") = True Then
+                    ClsPoAcc.ValdationPostDoc(CStr(7), TxtID.Text, CStr(SerSave))
                 Else
-                    Dim CheckDocNo = GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", CType(TxtInvoiceNo.Text, String), "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", CStr(7))
+                    Dim CheckDocNo = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", CType(TxtInvoiceNo.Text, String), "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", CStr(7))
                     If CheckDocNo.ToString <> "" Then
-                        ValdationPostDoc(CStr(7), TxtID.Text, CStr(SerSave))
+                        ClsPoAcc.ValdationPostDoc(CStr(7), TxtID.Text, CStr(SerSave))
                     End If
                 End If
 
@@ -377,7 +377,7 @@ Partial Public Class FrmInventoryStocks
                 Dim Cash2 As String
                 ' The price update runs only on Yes and is not covered by the committed
                 ' transaction.
-                Cash2 = MessageBox.Show(GetMsg("UpdatePriceItemsStock"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                Cash2 = MessageBox.Show(Clsmain.GetMsg("UpdatePriceItemsStock"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If Cash2 = vbYes Then
                     UPDATARECORDBALANCECARDACCOUNT()
                 End If
@@ -386,14 +386,14 @@ Partial Public Class FrmInventoryStocks
                     ' A new document is logged under form code 15 with action 0. The combo is then
                     ' refilled and the screen moves to the last record, which brings the new
                     ' document into view.
-                    SaveAllTransfer("إضافة جرد مخزني", 15, 0, TxtInvoiceNo.Text, BranchID)
-                    FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "7", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    Clsmain.SaveAllTransfer("إضافة جرد مخزني", 15, 0, TxtInvoiceNo.Text, BranchID)
+                    Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "7", LisNo, TxtInvoiceNo.Text, PermissionString)
                     BTNLASTRECORD()
                 ElseIf X = True Then
                     ' An edit is logged with before and after values for amount, row count and
                     ' date. Rows.Count includes the blank entry row when the grid allows adding
                     ' rows, so five items are logged as 6.
-                    SaveAllTransferDoc("تعديل جرد مخزني", 15, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtTotalInventory.Text), CType(RecordBefer, String), CStr(DGVINVOICE.Rows.Count), DateBefer, DTInvoice.Text)
+                    Clsmain.SaveAllTransferDoc("تعديل جرد مخزني", 15, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtTotalInventory.Text), CType(RecordBefer, String), CStr(DGVINVOICE.Rows.Count), DateBefer, DTInvoice.Text)
 
                 End If
 
@@ -422,7 +422,7 @@ Partial Public Class FrmInventoryStocks
         If LblGaidNo.Text <> "0" Then
             ' Permission 44 is required to open the journal-entry screen; without it the click is
             ' ignored silently.
-            If HasPermission(PermissionString, 44) Then
+            If ClsPer.HasPermission(PermissionString, 44) Then
                 Dim Frm As New Accounting.FrmMovementsEntry
                 ' DocNoR must be set before Show so the form opens on this entry.
                 Frm.DocNoR = LblGaidNo.Text
@@ -437,7 +437,7 @@ Partial Public Class FrmInventoryStocks
     Private Sub LblUserNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblUserNo.Click
         ' "0" means no user activity to show.
         If LblUserNo.Text <> "0" Then
-            If HasPermission(PermissionString, 477) Then
+            If ClsPer.HasPermission(PermissionString, 477) Then
                 Dim Frm = New BasicData.FrmReportOfAllTransUser()
                 ' Form code 15 must match the code passed to SaveAllTransfer and
                 ' SaveAllTransferDoc, or the report will not find this screen's log rows.

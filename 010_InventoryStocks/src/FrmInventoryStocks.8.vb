@@ -54,7 +54,7 @@ Partial Public Class FrmInventoryStocks
                     d1.Parameters.AddWithValue("@ItemID", row.Cells("ItemID").Value.ToString())
                     d1.Parameters.AddWithValue("@BranchID", BranchID)
                     d1.ExecuteNonQuery()
-                    SaveAllTransfer("تعديل أسعار الاصناف", 14, 1, row.Cells("ItemID").Value.ToString(), BranchID)
+                    Clsmain.SaveAllTransfer("تعديل أسعار الاصناف", 14, 1, row.Cells("ItemID").Value.ToString(), BranchID)
                 Catch ex As Exception
 
                 End Try
@@ -68,14 +68,14 @@ Partial Public Class FrmInventoryStocks
     Private Sub BTNEDITRECORD()
 
         If TxtInvoiceNo.Text = "" Then
-            MessageBox.Show(GetMsg("SelectEditDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectEditDocN"), Clsmain.GetMsg("HeaderRepN"))
         Else
-            If Not HasPermission(PermissionString, 581) Then
+            If Not ClsPer.HasPermission(PermissionString, 581) Then
                 Dim FRMPASSWORD As New Classes.FrmConfimPasswordPIN
                 FRMPASSWORD.ShowDialog()
                 If FRMPASSWORD.P = 0 Then Return
             End If
-            Edit = True
+            X = True
             BtnEnableFalse()
             DGVINVOICE.Dock = DockStyle.Bottom
             DateBefer = DTInvoice.Text
@@ -88,14 +88,14 @@ Partial Public Class FrmInventoryStocks
 
         Validations = True
         If Not IsNumeric(TxtInvoiceNo.Text) Then
-            MessageBox.Show("StockNo", GetMsg("HeaderRepN"))
+            MessageBox.Show("StockNo", Clsmain.GetMsg("HeaderRepN"))
             TxtInvoiceNo.Focus()
             Validations = False
         Else
         End If
-        If GetAccountPost(11) = "0" Or GetAccountPost(15) = "0" Then
+        If Clsmain.GetAccountPost(11) = "0" Or Clsmain.GetAccountPost(15) = "0" Then
             Validations = False
-            MessageBox.Show(GetMsg("InveStockAccN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("InveStockAccN"), Clsmain.GetMsg("HeaderRepN"))
         Else
 
             If IsDate(DTInvoice.Text) Then
@@ -104,22 +104,22 @@ Partial Public Class FrmInventoryStocks
                 Validations = False
                 Exit Function
             End If
-            If DTInvoice.Text > GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
-                MessageBox.Show(GetMsg("DateNotInYearN"), GetMsg("HeaderRepN"))
+            If DTInvoice.Text > Clsmain.GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < Clsmain.GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
+                MessageBox.Show(Clsmain.GetMsg("DateNotInYearN"), Clsmain.GetMsg("HeaderRepN"))
                 DTInvoice.Focus()
                 Validations = False
             Else
-                If Edit = False Then
-                    If GetCount9("AllInvoices", "FrmValue", 7, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) = "0" Then
+                If X = False Then
+                    If Clsmain.GetCount9("AllInvoices", "FrmValue", 7, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) = "0" Then
                     Else
-                        MessageBox.Show(GetMsg("NoFoundDocN"), GetMsg("HeaderRepN"))
+                        MessageBox.Show(Clsmain.GetMsg("NoFoundDocN"), Clsmain.GetMsg("HeaderRepN"))
                         TxtInvoiceNo.Focus()
                         Validations = False
                     End If
                 End If
 
                 If SelectCostCenterID = "True" And CmbCostCenter.SelectedValue = "0" Then
-                    MessageBox.Show(GetMsg("SelectCostCenter"), GetMsg("HeaderRepN"))
+                    MessageBox.Show(Clsmain.GetMsg("SelectCostCenter"), Clsmain.GetMsg("HeaderRepN"))
                     CmbCostCenter.Focus()
                     Validations = False
                 Else
@@ -136,9 +136,9 @@ Partial Public Class FrmInventoryStocks
 
     Private Sub BTNUNDORECORD()
         Dim R As String
-        R = MessageBox.Show(GetMsg("UndoDocNo"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+        R = MessageBox.Show(Clsmain.GetMsg("UndoDocNo"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
         If R = 6 Then
-            Edit = False
+            X = False
             DGVINVOICE.Dock = DockStyle.Fill
             BTNENABLEDTRUE()
             BTNLASTRECORD()
@@ -206,7 +206,7 @@ Partial Public Class FrmInventoryStocks
 
             Frm.Show()
 
-            UpdateCopayInNo(TxtInvoiceNo.Text, BranchID, "7")
+            Clsmain.UpdateCopayInNo(TxtInvoiceNo.Text, BranchID, "7")
             BtnPrint.Enabled = True
         Catch ex As Exception
 
@@ -235,8 +235,8 @@ Partial Public Class FrmInventoryStocks
         End If
     End Sub
     Sub EnbledDateInvoice()
-        DTInvoice.Enabled = HasPermission(PermissionString, 724)
-        TxtTime.Enabled = HasPermission(PermissionString, 724)
+        DTInvoice.Enabled = ClsPer.HasPermission(PermissionString, 724)
+        TxtTime.Enabled = ClsPer.HasPermission(PermissionString, 724)
         If DGVINVOICE.Rows.Count > 0 Then
             DTInvoice.Enabled = False
             TxtTime.Enabled = False
@@ -301,21 +301,21 @@ Partial Public Class FrmInventoryStocks
 
         If Val(TxtTotalDiff.Text) >= 0 Then
             LblPost.BackColor = Color.Green
-            LblPost.Text = GetMsg("StockAdd")
+            LblPost.Text = Clsmain.GetMsg("StockAdd")
         Else
             LblPost.BackColor = Color.Red
-            LblPost.Text = GetMsg("StockSub")
+            LblPost.Text = Clsmain.GetMsg("StockSub")
         End If
-        lblQtyDeff.Text = GetDis(Math.Round(Val(lblQtyDeff.Text), 2))
+        lblQtyDeff.Text = Clsmain.GetDis(Math.Round(Val(lblQtyDeff.Text), 2))
 
-        LbLItemQty.Text = GetDis(Math.Round(Val(LbLItemQty.Text), 2))
+        LbLItemQty.Text = Clsmain.GetDis(Math.Round(Val(LbLItemQty.Text), 2))
 
         LblQtyInNo.Text = Math.Round(Val(LblQtyInNo.Text), 2)
 
 
-        TxtTotalDiff.Text = GetDis(Math.Round(Val(TxtTotalDiff.Text), 2))
-        TxtTotalInventory.Text = GetDis(Math.Round(Val(TxtTotalInventory.Text), 2))
-        TxtTotalLast.Text = GetDis(Math.Round(Val(TxtTotalLast.Text), 2))
+        TxtTotalDiff.Text = Clsmain.GetDis(Math.Round(Val(TxtTotalDiff.Text), 2))
+        TxtTotalInventory.Text = Clsmain.GetDis(Math.Round(Val(TxtTotalInventory.Text), 2))
+        TxtTotalLast.Text = Clsmain.GetDis(Math.Round(Val(TxtTotalLast.Text), 2))
         LblCountNo.Text = DGVINVOICE.Rows.Count
         EnbledDateInvoice()
     End Sub
@@ -425,7 +425,7 @@ Partial Public Class FrmInventoryStocks
         Catch ex As Exception
 
         End Try
-        DBOperation()
+        Clsmain.DBOperation()
         FrmWaite.Close()
 
     End Sub

@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
 Imports Classes.clsclasses
 Imports BasicData.ModBasicData
-Imports Accounting.ModAccounting
 Imports PointOfSales.ModPointOfSales
 Imports Inventory_Stocks.ModInventory
 Imports Classes

@@ -179,10 +179,10 @@ Partial Class FrmInvoiceSerialNo
 
     End Sub
     Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
-    Friend WithEvents DGVINVOICE As System.Windows.Forms.DataGridView
-    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Public WithEvents DGVINVOICE As System.Windows.Forms.DataGridView
+    Public WithEvents BtnSave As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
-    Friend WithEvents TxtNote As System.Windows.Forms.TextBox
+    Public WithEvents TxtNote As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Sr As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -190,8 +190,8 @@ Public Class FrmProfitItemsSumBranches
         End Try
     End Sub
     Private Sub SetThisFormPermissions()
-        BtnShow.Enabled = ClsPer.HasPermission(PermissionString, FormsNames.FrmProfitItemsSumBranches_Show)
-        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, FormsNames.FrmProfitItemsSumBranches_Print)
+        BtnShow.Enabled = ClsPer.HasPermission(PermissionString, 238)
+        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, 239)
     End Sub
     ''' <summary>
     ''' Returns the column sum rounded to 2 places. DataTable.Compute skips DBNull, so the separator
@@ -394,7 +394,7 @@ Public Class FrmProfitItemsSumBranches
             If CmbGroups.SelectedValue = "0" Then
             Else
                 Dim TreeG As String
-                TreeG = Clsmain.LoadTreeGroup(CmbGroups.SelectedValue, "", GroupsType.Items)
+                TreeG = Clsmain.LoadTreeGroup(CmbGroups.SelectedValue, "", 2)
                 strSQLWhere = strSQLWhere & " And MDCodeGroup  in (" & TreeG & ") "
             End If
             ' Unlike groups, the class filter is an exact match with no subtree.
@@ -406,7 +406,7 @@ Public Class FrmProfitItemsSumBranches
             If CmbCompany.SelectedValue = "0" Then
             Else
                 Dim TreeC As String
-                TreeC = Clsmain.LoadTreeGroup(CmbCompany.SelectedValue, "", GroupsType.Company)
+                TreeC = Clsmain.LoadTreeGroup(CmbCompany.SelectedValue, "", 6)
                 strSQLWhere = strSQLWhere & " And MDCodeGroup1  in (" & TreeC & ") "
             End If
 
@@ -460,7 +460,7 @@ Public Class FrmProfitItemsSumBranches
             End If
             ' With the all-branches permission every branch except BranchID 0 is reported.
             ' Otherwise only the user's BranchID is reported.
-            If ClsPer.HasPermission(PermissionString, FormsNames.FrmProfitItemsSumBranches_PerAllBranches) = True Then
+            If ClsPer.HasPermission(PermissionString, 463) = True Then
                 ' The 0.00 columns are placeholders that SumQty fills in. Sr is renumbered by
                 ' RowsAdded anyway. NetQuantity is summed as NetQuantity * QuantityFull.
                 Ad = New SqlDataAdapter("SELECT ROW_NUMBER() OVER(Order By BranchID) as Sr" &

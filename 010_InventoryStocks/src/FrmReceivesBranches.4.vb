@@ -31,7 +31,7 @@ Partial Public Class FrmReceivesBranches
                 TxtInvoiceNo.Text = RecordReader("InvoiceID").ToString
                 DTInvoice.Text = RecordReader("DateGr").ToString
                 TxtNote.Text = RecordReader("Note").ToString
-                TxtTotal.Text = GetDis(Math.Round(Val(RecordReader("NetInv").ToString), 2))
+                TxtTotal.Text = Clsmain.GetDis(Math.Round(Val(RecordReader("NetInv").ToString), 2))
                 TxtTime.Text = RecordReader("TimeIN").ToString
                 CmbPrice.SelectedIndex = RecordReader("PriceID").ToString
                 TxtTransferNo.Text = RecordReader("ReturnInvoiceID").ToString
@@ -77,9 +77,9 @@ Partial Public Class FrmReceivesBranches
     ''' </summary>
     Sub ShowWarehouse()
         If currentLanguage = "ar-Sa" Then
-            FILLCOMBOBOX6("ViewWarwHouseRelted", "BWBrWaName", "WarehouseID", "BranchID", CmbBranchFrom.SelectedValue, CmbWarehouseFrom)
+            Clsmain.FILLCOMBOBOX6("ViewWarwHouseRelted", "BWBrWaName", "WarehouseID", "BranchID", CmbBranchFrom.SelectedValue, CmbWarehouseFrom)
         ElseIf currentLanguage = "en-Us" Then
-            FILLCOMBOBOX6("ViewWarwHouseRelted", "BWBrWaNameEng", "WarehouseID", "BranchID", CmbBranchFrom.SelectedValue, CmbWarehouseFrom)
+            Clsmain.FILLCOMBOBOX6("ViewWarwHouseRelted", "BWBrWaNameEng", "WarehouseID", "BranchID", CmbBranchFrom.SelectedValue, CmbWarehouseFrom)
         End If
     End Sub
     Private Sub BtnPrevious_Click(sender As Object, e As EventArgs) Handles BtnPrevious.Click
@@ -122,7 +122,7 @@ Partial Public Class FrmReceivesBranches
             Dim LisLst As Boolean = False
             LisCnt = LisNo.Items.Count
             LisSel = LisNo.SelectedIndex + 1
-            RECORDSLABEL.Text = GetMsg("FromN") & LisSel.ToString & GetMsg("ToN") & LisCnt.ToString
+            RECORDSLABEL.Text = Clsmain.GetMsg("FromN") & LisSel.ToString & Clsmain.GetMsg("ToN") & LisCnt.ToString
             If LisNo.SelectedIndex > 0 Then LisFst = True
             If LisNo.SelectedIndex < LisNo.Items.Count - 1 Then LisLst = True
             BtnFirst.Enabled = LisFst
@@ -157,15 +157,15 @@ Partial Public Class FrmReceivesBranches
     ''' </summary>
     Public Sub PostDone()
         Dim dateFromPicker As String = Format(Now(), "yyyy/MM/dd")
-        Dim newDate As String = Format(DateAdd(DateInterval.Day, CInt(PostDayNo), DTInvoice.Text), "yyy/MM/dd")
+        Dim newDate As String = Format(DateAdd(DateInterval.Day, CInt(PostDayNo), CDate(DTInvoice.Text)), "yyy/MM/dd")
         If dateFromPicker > newDate Then
             BtnEdit.Enabled = False
             BtnDelete.Enabled = False
         End If
         ' Without permission 342, a posted document (a nonzero posting number for form value 6) is
         ' also locked.
-        If Not HasPermission(PermissionString, 342) Then
-            If DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 6) <> 0 Then
+        If Not ClsPer.HasPermission(PermissionString, 342) Then
+            If Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 6) <> 0 Then
                 BtnEdit.Enabled = False
                 BtnDelete.Enabled = False
             End If
@@ -173,13 +173,13 @@ Partial Public Class FrmReceivesBranches
         ' The label only reports the result. Delete still enabled means low security, edit only
         ' means medium, and neither means high.
         If BtnDelete.Enabled Then
-            LblSecurityInNo.Text = GetMsg("LewSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("LewSe")
             LblSecurityInNo.BackColor = Color.Pink
         ElseIf BtnEdit.Enabled Then
-            LblSecurityInNo.Text = GetMsg("MidSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("MidSe")
             LblSecurityInNo.BackColor = Color.Khaki
         Else
-            LblSecurityInNo.Text = GetMsg("HiSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("HiSe")
             LblSecurityInNo.BackColor = Color.GreenYellow
         End If
 
@@ -231,8 +231,8 @@ Partial Public Class FrmReceivesBranches
     Private Sub CmbUnitName_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CmbUnitName.SelectionChangeCommitted
         ' Fills the unit's quantity from UnitsItems and the price from price list 1 for the
         ' current branch.
-        TxtQtyFill.Text = Val(GetEnter8("UnitsItems", "Qty", "ItemID", CmbItemNo.Text, "UnitID", CmbUnitName.SelectedValue, "BranchID", BranchID))
-        TxtPrice.Text = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 1)), 4)
+        TxtQtyFill.Text = Val(Clsmain.GetEnter8("UnitsItems", "Qty", "ItemID", CmbItemNo.Text, "UnitID", CmbUnitName.SelectedValue, "BranchID", BranchID))
+        TxtPrice.Text = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 1)), 4)
     End Sub
 
     Private Sub DGVINVOICE_CellBorderStyleChanged(sender As Object, e As EventArgs) Handles DGVINVOICE.CellBorderStyleChanged
@@ -247,7 +247,7 @@ Partial Public Class FrmReceivesBranches
                 DeleteROW = ""
                 DeleteROW = e.RowIndex.ToString
                 If e.ColumnIndex = DGVINVOICE.Columns("Delete").Index Then
-                    Dim Result As String = MessageBox.Show(GetMsg("DeleteN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+                    Dim Result As String = MessageBox.Show(Clsmain.GetMsg("DeleteN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
                     If Result = MsgBoxResult.Yes Then
                         DGVINVOICE.Rows.RemoveAt(DeleteROW)
                         SUMTotal()
@@ -267,7 +267,7 @@ Partial Public Class FrmReceivesBranches
                     CmbUnitName.SelectedValue = DGVINVOICE.CurrentRow.Cells("UnitID").Value.ToString
                     CmbUnitName_SelectionChangeCommitted(sender, e)
                     CmbWarehoseName.SelectedValue = DGVINVOICE.CurrentRow.Cells("WarehouseID").Value.ToString
-                    GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                    Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
                     CmbBatchNo.SelectedValue = DGVINVOICE.CurrentRow.Cells("BatchNo").Value.ToString
                     TxtQty.Text = DGVINVOICE.CurrentRow.Cells("Quantity").Value.ToString
                     TxtPrice.Text = Math.Round(Val(DGVINVOICE.CurrentRow.Cells("Price").Value.ToString), 4)
@@ -425,17 +425,17 @@ Partial Public Class FrmReceivesBranches
         EnableTrueTextBox(Me)
         BTNCONTRALFALSE()
         BranchWarehouseEnbled()
-        If HasPermission(PermissionString, 727) = "False" Then
+        If ClsPer.HasPermission(PermissionString, 727) = "False" Then
             TxtInvoiceNo.ReadOnly = True
         End If
-        If Not HasPermission(PermissionString, 240) Then
+        If Not ClsPer.HasPermission(PermissionString, 240) Then
             CmbPrice.Enabled = False
             TxtPrice.ReadOnly = True
         Else
             TxtPrice.ReadOnly = False
         End If
-        DTInvoice.Enabled = HasPermission(PermissionString, 728)
-        If Not HasPermission(PermissionString, 813) Then
+        DTInvoice.Enabled = ClsPer.HasPermission(PermissionString, 728)
+        If Not ClsPer.HasPermission(PermissionString, 813) Then
             CmbItemNo.Enabled = False
             CmbItemName.Enabled = False
             CmbUnitName.Enabled = False
@@ -481,14 +481,14 @@ Partial Public Class FrmReceivesBranches
     Sub PostGaid(ByVal UserIDR As String)
         Try
             If TxtInvoiceNo.Text <> "" Then
-                Dim PostId As String = DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 6)
+                Dim PostId As String = Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 6)
                 ' A posting number of zero means the document is not posted. The window title then
                 ' shows that status and the browse-posting button is disabled.
                 If PostId <> 0 Then
-                    Me.Text = GetMsg("ReceiveBranches") & " | " & GetMsg("PostInvoice") & " : " & PostId & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                    Me.Text = Clsmain.GetMsg("ReceiveBranches") & " | " & Clsmain.GetMsg("PostInvoice") & " : " & PostId & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
                     BtnBrowseGaid.Enabled = True
                 Else
-                    Me.Text = GetMsg("ReceiveBranches") & " | " & GetMsg("NotPostInvoice") & " | " & GetMsg("UserName") & " : " & GetEnter4("UsersData", "UserName", "UserID", UserIDR)
+                    Me.Text = Clsmain.GetMsg("ReceiveBranches") & " | " & Clsmain.GetMsg("NotPostInvoice") & " | " & Clsmain.GetMsg("UserName") & " : " & Clsmain.GetEnter4("UsersData", "UserName", "UserID", UserIDR)
                     BtnBrowseGaid.Enabled = False
                 End If
                 LblGaidNo.Text = PostId
@@ -510,8 +510,8 @@ Partial Public Class FrmReceivesBranches
             TbD.Clear()
             ' TxtID is the internal key across all documents. TxtInvoiceNo is the visible number,
             ' counted per form value 6, branch and financial year.
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
-            TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 6, "BranchID", BranchID, "FinancialID", FinancialID)
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 6, "BranchID", BranchID, "FinancialID", FinancialID)
             TxtInvoiceNo.ReadOnly = False
             CmbUpdatePrice.SelectedIndex = 0
             CmbCarrirGoods.SelectedValue = 0
@@ -562,12 +562,12 @@ Partial Public Class FrmReceivesBranches
             LbLItemQty.Text = Val(row.Cells("Quantity").Value) + Val(LbLItemQty.Text)
         Next
 
-        LbLItemQty.Text = GetDis(Math.Round(Val(LbLItemQty.Text), 2))
+        LbLItemQty.Text = Clsmain.GetDis(Math.Round(Val(LbLItemQty.Text), 2))
         ' Profit is worked out before the total is rounded, so it uses the unrounded total.
-        LblProfit.Text = GetDis(Math.Round(Val(TxtTotal.Text) - Val(LblProfit.Text), 2))
+        LblProfit.Text = Clsmain.GetDis(Math.Round(Val(TxtTotal.Text) - Val(LblProfit.Text), 2))
         TxtTotal.Text = Math.Round(Val(TxtTotal.Text), 2)
         ' Without permission 337, the profit is masked with asterisks.
-        If Not HasPermission(PermissionString, 337) Then LblProfit.Text = "****"
+        If Not ClsPer.HasPermission(PermissionString, 337) Then LblProfit.Text = "****"
         FillGridUnit()
     End Sub
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
@@ -579,7 +579,7 @@ Partial Public Class FrmReceivesBranches
             If DGVINVOICE.Rows.Count > 0 Then
                 SaveRecord()
             Else
-                MessageBox.Show(GetMsg("ENTREITEMN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ENTREITEMN"), Clsmain.GetMsg("HeaderRepN"))
             End If
         End If
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class FrmReceivesBranches
             Select Case MgsReport
                 Case MsgBoxResult.Yes
                     '-----------  صلاحية--
-                    If Not ClsPer.HasPermission(PermissionString, Permission.Delete) Then
+                    If Not ClsPer.HasPermission(PermissionString, 165) Then
                         Dim FrmConfermBytyp = New FrmConfimPasswordPIN
                         FrmConfermBytyp.ShowDialog()
                         ' A P of 0 after the PIN dialog aborts the deletion before anything

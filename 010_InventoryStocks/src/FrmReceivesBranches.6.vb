@@ -36,7 +36,7 @@ Partial Public Class FrmReceivesBranches
             ' Editing deletes the stored receipt for TxtID inside this same transaction and then
             ' re-inserts it under the same InvoiceCode. If any later step throws, the rollback
             ' brings the old rows back.
-            If EditRecord = True Then
+            If X = True Then
                 CmdInvoice.CommandText = "Delete_AllInvioces"
 
                 CmdInvoice.Parameters.Add("@InvoiceCode", SqlDbType.Int).Direction = ParameterDirection.Input
@@ -46,7 +46,7 @@ Partial Public Class FrmReceivesBranches
                 ' number.
                 GoTo AA
 
-            ElseIf EditRecord = False Then
+            ElseIf X = False Then
 A:
                 ' A new InvoiceCode is always taken. InvoiceID is only generated when the number
                 ' box is read-only, and then it is scoped to FrmValue 6, this branch and this
@@ -80,7 +80,7 @@ AA:
             CmdInvoice.Parameters.Add("@UserID", SqlDbType.Int).Direction = ParameterDirection.Input
             ' A new receipt records the logged-in user. An edit keeps UserOldNo only when
             ' ChangeUserNo is the string "True", and otherwise records the current user.
-            If EditRecord = False Then CmdInvoice.Parameters(5).Value = UserLoginID Else If ChangeUserNo = "True" Then CmdInvoice.Parameters(5).Value = UserOldNo Else CmdInvoice.Parameters(5).Value = UserLoginID
+            If X = False Then CmdInvoice.Parameters(5).Value = UserLoginID Else If ChangeUserNo = "True" Then CmdInvoice.Parameters(5).Value = UserOldNo Else CmdInvoice.Parameters(5).Value = UserLoginID
 
             CmdInvoice.Parameters.Add("@FinancialID", SqlDbType.Int).Direction = ParameterDirection.Input
             CmdInvoice.Parameters(6).Value = FinancialID
@@ -321,7 +321,7 @@ AA:
             ' lines.
             If RowAffectedI > 0 Then
             Else
-                If EditRecord = False Then
+                If X = False Then
                     If TxtInvoiceNo.ReadOnly = True Then
                         GoTo A
                     End If
@@ -442,7 +442,7 @@ AA:
                     ClsPoAcc.ValdationPostDoc(6, TxtID.Text, Clsmain.GetDisNo(TxtTotal.Text))
                 End If
 
-                If EditRecord = False Then
+                If X = False Then
 
                     ' Code 28 with 0 logs an add. The edit branch logs code 28 with 1, together
                     ' with the before and after amount, record and date.

@@ -24,9 +24,9 @@ Partial Public Class FrmReceivesBranches
                 ' Any other language leaves vaa empty, which opens the search dialog even for a
                 ' valid name.
                 If currentLanguage = "ar-Sa" Then
-                    vaa = GetEnter4("Items", "ItemID", "ItemName", CmbItemName.Text)
+                    vaa = Clsmain.GetEnter4("Items", "ItemID", "ItemName", CmbItemName.Text)
                 ElseIf currentLanguage = "en-Us" Then
-                    vaa = GetEnter4("Items", "ItemID", "ItemNameEng", CmbItemName.Text)
+                    vaa = Clsmain.GetEnter4("Items", "ItemID", "ItemNameEng", CmbItemName.Text)
                 End If
                 If vaa = "" Then
 
@@ -157,7 +157,7 @@ Partial Public Class FrmReceivesBranches
         ' Double-click opens the item card only after the invoice is saved, and only with
         ' permission 22.
         If BtnSave.Enabled = False Then
-            If HasPermission(PermissionString, 22) = False Then
+            If ClsPer.HasPermission(PermissionString, 22) = False Then
                 Exit Sub
             End If
             Dim frmS As New FrmItems With {.MdiParent = MdiParent}
@@ -196,10 +196,10 @@ Partial Public Class FrmReceivesBranches
             Else
                 ' The branch code is mapped to its account, and the balance is read for the
                 ' current branch and financial year.
-                Dim CustomerNo As String = GetEnter4("BranchsAndWarehouse", "BWAccID", "BWCode", CmbBranchFrom.SelectedValue)
-                LblCustomerBalance.Text = GetDis(Val(GetEnter8("ViewChartOfAccount", "Balance", "AccID", CustomerNo, "BranchID", BranchID, "FinancialID", FinancialID)))
+                Dim CustomerNo As String = Clsmain.GetEnter4("BranchsAndWarehouse", "BWAccID", "BWCode", CmbBranchFrom.SelectedValue)
+                LblCustomerBalance.Text = Clsmain.GetDis(Val(Clsmain.GetEnter8("ViewChartOfAccount", "Balance", "AccID", CustomerNo, "BranchID", BranchID, "FinancialID", FinancialID)))
                 ' GetBalanceAcc picks the label colour. White and navy are the only two outcomes.
-                If GetBalanceAcc(CustomerNo, PermissionStringAcc) = True Then
+                If Clsmain.GetBalanceAcc(CustomerNo, PermissionStringAcc) = True Then
                     LblCustomerBalance.ForeColor = Color.White
                 Else
                     LblCustomerBalance.ForeColor = Color.Navy
@@ -236,7 +236,7 @@ Partial Public Class FrmReceivesBranches
                 UpdateCostPriceItems()
             Else
                 Dim rressss As String
-                rressss = MessageBox.Show(GetMsg("UpdatePriceItems"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+                rressss = MessageBox.Show(Clsmain.GetMsg("UpdatePriceItems"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
                 If rressss = vbYes Then
                     UpdateCostPriceItems()
                 End If
@@ -258,7 +258,7 @@ Partial Public Class FrmReceivesBranches
         For Each RowP As DataGridViewRow In DGVINVOICE.Rows
             If Not RowP.IsNewRow Then
                 ' One log entry is written per grid row, so an item on two rows is logged twice.
-                SaveAllTransfer("تحديث أسعار الاصناف / إستلام تحويل", 64, 1, RowP.Cells("ItemID").Value.ToString, BranchID)
+                Clsmain.SaveAllTransfer("تحديث أسعار الاصناف / إستلام تحويل", 64, 1, RowP.Cells("ItemID").Value.ToString, BranchID)
             End If
         Next
     End Function
@@ -300,7 +300,7 @@ Partial Public Class FrmReceivesBranches
                         ' The received quantity restated in unit i. The same example gives 10 × 12
                         ' / 24 = 5.
                         QuantityMOfLine = Val(Row.Cells("Quantity").Value.ToString) * Val(Row.Cells("QuantityFull").Value) / Val(TbU.Rows(i)("Qty"))
-                        PriceInv = Val(PricsItems(Row.Cells("ItemID").Value.ToString, TbU.Rows(i)("UnitID"), BranchID, 2))
+                        PriceInv = Val(Clsmain.PricsItems(Row.Cells("ItemID").Value.ToString, TbU.Rows(i)("UnitID"), BranchID, 2))
                         ' Branch stock in unit i, less the base quantity of later grid rows for
                         ' the same item. Each row is averaged as if later lines were not yet in
                         ' stock.
@@ -351,7 +351,7 @@ Partial Public Class FrmReceivesBranches
 
             For Each Row As DataGridViewRow In DGVINVOICE.Rows
                 If Not Row.IsNewRow Then
-                    SPrice = Val(PricsItems(Row.Cells("ItemID").Value.ToString, Row.Cells("UnitID").Value.ToString, BranchID, 5))
+                    SPrice = Val(Clsmain.PricsItems(Row.Cells("ItemID").Value.ToString, Row.Cells("UnitID").Value.ToString, BranchID, 5))
                     PriceT = Val(Row.Cells("NetDetails").Value.ToString) / Val(Row.Cells("Quantity").Value)
                     IPrice = Val(PriceT + (PriceT * AmPrice))
                     ' A zero SPrice leaves every unit's sale price of that item unchanged.
@@ -528,7 +528,7 @@ Partial Public Class FrmReceivesBranches
     Private Sub CmbWarehoseName_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CmbWarehoseName.SelectionChangeCommitted
         ' The batch list depends on the item, branch and warehouse, so it is rebuilt on every
         ' warehouse choice.
-        GetBatchNo(CmbItemNo.Text, BranchID, Me.CmbWarehoseName.SelectedValue, Me.CmbBatchNo)
+        Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, Me.CmbWarehoseName.SelectedValue, Me.CmbBatchNo)
     End Sub
 
     Private Sub BtnBrowseGaid_Click(sender As Object, e As EventArgs) Handles BtnBrowseGaid.Click

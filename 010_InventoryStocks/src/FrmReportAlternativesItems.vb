@@ -295,14 +295,14 @@ Public Class FrmReportAlternativesItems
             If (CmbGroups.SelectedValue = "0") Then
             Else
                 Dim Tree1 As String
-                Tree1 = Clsmain.LoadTreeGroup(CmbGroups.SelectedValue, "", MDTypeEnum.MDItemsGroupT)
+                Tree1 = Clsmain.LoadTreeGroup(CmbGroups.SelectedValue, "", 2)
                 Scirpt1 = Scirpt1 & " And MDCodeGroup  in (" & Tree1 & ") "
             End If
 
             If (CmbCompany.SelectedValue = "0") Then
             Else
                 Dim Tree1 As String
-                Tree1 = Clsmain.LoadTreeGroup(CmbCompany.SelectedValue, "", MDTypeEnum.MDCompanyT)
+                Tree1 = Clsmain.LoadTreeGroup(CmbCompany.SelectedValue, "", 6)
                 Scirpt1 = Scirpt1 & " And MDCodeGroup1  in (" & Tree1 & ") "
             End If
 

@@ -55,7 +55,7 @@ Partial Public Class FrmSalemanIncomingStocks
             ' By default the invoice quantity is loaded unchanged. It is capped at stock only when
             ' the user lacks permission 283 and TypeItems is neither 1 nor 6.
             namelen = Val(re("Quantity"))
-            If HasPermission(PermissionString, 283) = False Then
+            If ClsPer.HasPermission(PermissionString, 283) = False Then
                 If Not re("TypeItems").ToString = 1 And Not re("TypeItems").ToString = 6 Then
                     Dim SumofBatch As String = SumQty(re("ItemID").ToString, re("WarehouseID").ToString, re("BatchNo").ToString)
 
@@ -71,13 +71,13 @@ Partial Public Class FrmSalemanIncomingStocks
                             ' The reported shortfall is the invoice quantity minus the capped
                             ' quantity. For example, an invoice quantity of 10 with 3 units in
                             ' stock reports 7.
-                            ItemNameTranfer = ItemNameTranfer & vbNewLine & re("ItemID") & ":" & re("CmbItemNameD") & vbNewLine & GetMsg("ItemNotTransferdLoss") & "=" & Val(re("Quantity")) - Val(namelen)
+                            ItemNameTranfer = ItemNameTranfer & vbNewLine & re("ItemID") & ":" & re("CmbItemNameD") & vbNewLine & Clsmain.GetMsg("ItemNotTransferdLoss") & "=" & Val(re("Quantity")) - Val(namelen)
                         End If
                     Else
                         ' With no whole unit in stock, the line is listed with its full quantity
                         ' and left out of the grid.
                         namelen = 0
-                        ItemNameTranfer = ItemNameTranfer & vbNewLine & re("ItemID") & ":" & re("CmbItemNameD") & vbNewLine & GetMsg("ItemNotTransferZero") & "=" & Val(re("Quantity"))
+                        ItemNameTranfer = ItemNameTranfer & vbNewLine & re("ItemID") & ":" & re("CmbItemNameD") & vbNewLine & Clsmain.GetMsg("ItemNotTransferZero") & "=" & Val(re("Quantity"))
                     End If
                 End If
             End If
@@ -114,7 +114,7 @@ Partial Public Class FrmSalemanIncomingStocks
         SUMTotal()
         FillData()
         If ItemNameTranfer <> "" Then
-            MessageBox.Show(GetMsg("ItemNotTransferd") & vbCr & ItemNameTranfer, GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(Clsmain.GetMsg("ItemNotTransferd") & vbCr & ItemNameTranfer, Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
     End Sub
@@ -192,7 +192,7 @@ Partial Public Class FrmSalemanIncomingStocks
                 TxtInvoiceNo.Text = re("InvoiceID").ToString
                 DTInvoice.Text = re("DateGr").ToString
                 TxtNote.Text = re("Note").ToString
-                TxtTotal.Text = GetDis(Math.Round(Val(re("NetInv").ToString), 2))
+                TxtTotal.Text = Clsmain.GetDis(Math.Round(Val(re("NetInv").ToString), 2))
                 TxtTime.Text = re("TimeIN").ToString
                 ' PriceID is stored as the CmbPrice index, so it relies on the same 0–4 order that
                 ' FillPurchase maps to price columns.
@@ -258,21 +258,21 @@ Partial Public Class FrmSalemanIncomingStocks
         End If
         ' Without permission 342, a posted document also locks edit and delete. With it, only the
         ' age rule applies.
-        If HasPermission(PermissionString, 342) = False Then
-            If DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 4) <> 0 Then
+        If ClsPer.HasPermission(PermissionString, 342) = False Then
+            If Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 4) <> 0 Then
                 BtnEdit.Enabled = False
                 BtnDelete.Enabled = False
             End If
         End If
         ' The label shows the loosest access still open: delete, then edit only, then neither.
         If BtnDelete.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("LewSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("LewSe")
             LblSecurityInNo.BackColor = Color.Pink
         ElseIf BtnEdit.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("MidSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("MidSe")
             LblSecurityInNo.BackColor = Color.Khaki
         Else
-            LblSecurityInNo.Text = GetMsg("HiSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("HiSe")
             LblSecurityInNo.BackColor = Color.GreenYellow
         End If
 
@@ -314,7 +314,7 @@ Partial Public Class FrmSalemanIncomingStocks
         Try
 
             ' Item codes and barcodes are typed in the English layout.
-            SetKeyboardLanguage("EN")
+            Clsmain.SetKeyboardLanguage("EN")
         Catch ex As Exception
 
         End Try
@@ -324,14 +324,14 @@ Partial Public Class FrmSalemanIncomingStocks
             If CmbItemNo.Text.Trim <> "" Then
                 Dim ItemNames As String = ""
                 If currentLanguage = "ar-Sa" Then
-                    ItemNames = GetEnter4("Items", "ItemName", "ItemID", CmbItemNo.Text)
+                    ItemNames = Clsmain.GetEnter4("Items", "ItemName", "ItemID", CmbItemNo.Text)
                 ElseIf currentLanguage = "en-Us" Then
-                    ItemNames = GetEnter4("Items", "ItemNameEng", "ItemID", CmbItemNo.Text)
+                    ItemNames = Clsmain.GetEnter4("Items", "ItemNameEng", "ItemID", CmbItemNo.Text)
                 End If
                 ' The lookup order is item code, then unit barcode, then batch number, and finally
                 ' the search dialog.
                 If ItemNames = "" Then
-                    If GetUnitBarcode(CmbItemNo.Text) = 1 Then
+                    If Clsmain.GetUnitBarcode(CmbItemNo.Text) = 1 Then
                         GetBarcodeUnitItems("0")
                         CmbUnitName_SelectionChangeCommitted(sender, e)
                     Else
@@ -384,11 +384,11 @@ Partial Public Class FrmSalemanIncomingStocks
                 Else
                     CmbItemName.Text = ItemNames
                     If currentLanguage = "ar-Sa" Then
-                        FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
-                        FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaName", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
+                        Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
+                        Clsmain.FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaName", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
                     ElseIf currentLanguage = "en-Us" Then
-                        FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
-                        FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaNameEng", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
+                        Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
+                        Clsmain.FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaNameEng", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
                     End If
                     ' A nonzero WarehousePosID pins the warehouse and stops it from being changed.
                     If Not WarehousePosID = "0" Then
@@ -434,13 +434,13 @@ Partial Public Class FrmSalemanIncomingStocks
                 CmbItemNo.Text = re("ItemID").ToString
                 If currentLanguage = "ar-Sa" Then
                     CmbItemName.Text = re("ItemName").ToString
-                    FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
-                    FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaName", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
+                    Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MName", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
+                    Clsmain.FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaName", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
 
                 ElseIf currentLanguage = "en-Us" Then
                     CmbItemName.Text = re("ItemNameEng").ToString
-                    FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
-                    FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaNameEng", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
+                    Clsmain.FILLCOMBOBOXUNIT8("ViewUnits", "MNameEng", "UnitID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, "Qty", CmbUnitName)
+                    Clsmain.FILLCOMBOBOX8("ViewWarehouseItems", "BWBrWaNameEng", "WareHouseID", "ItemID", CmbItemNo.Text, "BranchID", BranchID, CmbWarehoseName)
                 End If
                 CmbUnitName.SelectedValue = re("UnitID").ToString
 
@@ -450,7 +450,7 @@ Partial Public Class FrmSalemanIncomingStocks
                 End If
                 ' The batch list depends on the warehouse, so the warehouse, including the pinned
                 ' one, is set first.
-                GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
                 CmbBatchNo.SelectedValue = re("BatchNo").ToString
                 GetBarcodeUnitItems = True
             End If
@@ -465,9 +465,9 @@ Partial Public Class FrmSalemanIncomingStocks
     Private Sub CmbItemName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbItemName.GotFocus
         ' The keyboard layout follows the interface language so that item names can be typed.
         If currentLanguage = "ar-Sa" Then
-            SetKeyboardLanguage("AR")
+            Clsmain.SetKeyboardLanguage("AR")
         ElseIf currentLanguage = "en-Us" Then
-            SetKeyboardLanguage("EN")
+            Clsmain.SetKeyboardLanguage("EN")
         End If
     End Sub
 End Class

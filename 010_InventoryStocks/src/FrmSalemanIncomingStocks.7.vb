@@ -26,21 +26,21 @@ Partial Public Class FrmSalemanIncomingStocks
             ' An edit is a delete followed by a full re-insert of the header and all lines under
             ' the same InvoiceCode. Both run in the same transaction, so if a later step throws,
             ' the rollback restores the previous version of the order.
-            If UpdateRecord = True Then
+            If X = True Then
                 CMD.CommandText = "Delete_AllInvioces"
                 CMD.Parameters.Add("@InvoiceCode", SqlDbType.Int).Direction = ParameterDirection.Input
                 CMD.Parameters(0).Value = CInt(TxtID.Text)
                 ' The delete's row count is not checked. The header insert overwrites it.
                 RowUp = CMD.ExecuteNonQuery
-            ElseIf UpdateRecord = False Then
+            ElseIf X = False Then
 Line1:
                 ' Line1 is also the retry target after a failed header insert, so both codes are
                 ' taken again on every attempt.
-                TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+                TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
                 ' Invoice numbers are scoped by FrmValue 4, branch and financial period. A number
                 ' is generated only when the box is read-only. Otherwise the number the user typed
                 ' is kept.
-                If TxtInvoiceNo.ReadOnly = True Then TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 4, "BranchID", BranchID, "FinancialID", FinancialID)
+                If TxtInvoiceNo.ReadOnly = True Then TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 4, "BranchID", BranchID, "FinancialID", FinancialID)
 Line2:
             End If
             ' Parameters are addressed by position. Clearing here makes the header's first Add
@@ -59,9 +59,9 @@ Line2:
             CMD.Parameters.Add("@PrCuID", SqlDbType.Int).Direction = ParameterDirection.Input
             CMD.Parameters(4).Value = 0
             CMD.Parameters.Add("@UserID", SqlDbType.Int).Direction = ParameterDirection.Input
-            If UpdateRecord = False Then
+            If X = False Then
                 CMD.Parameters(5).Value = UserLoginID
-            ElseIf UpdateRecord = True Then
+            ElseIf X = True Then
                 ' On edit, ChangeUserNo holding the string "True" keeps UserOldNo. Any other value
                 ' records the current user.
                 If ChangeUserNo = "True" Then CMD.Parameters(5).Value = UserOldNo Else CMD.Parameters(5).Value = UserLoginID
@@ -80,7 +80,7 @@ Line2:
             ' CalnderID picks the converter for @DateHi: 0 uses ConvertDateCalendarH, and any
             ' other value uses ConvertDateCalendarG. Both read the same DTInvoice text that goes
             ' to @DateGr.
-            If CalnderID = 0 Then CMD.Parameters(11).Value = ConvertDateCalendarH(DTInvoice.Text) Else CMD.Parameters(11).Value = ConvertDateCalendarG(DTInvoice.Text)
+            If CalnderID = 0 Then CMD.Parameters(11).Value = Clsmain.ConvertDateCalendarH(DTInvoice.Text) Else CMD.Parameters(11).Value = Clsmain.ConvertDateCalendarG(DTInvoice.Text)
             CMD.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
             ' Discount is fixed at 0, so @TotalInv and @NetInv both get Total, and the same Total
             ' is later passed to posting.
@@ -240,7 +240,7 @@ Line2:
             CMD.Parameters(84).Value = False
             RowUp = CMD.ExecuteNonQuery
             If RowUp > 0 Then
-            ElseIf UpdateRecord = False Then
+            ElseIf X = False Then
                 ' For a new order, a header insert that reports no rows is treated as a number
                 ' clash. When the invoice number is generated, control jumps back to Line1 to take
                 ' fresh codes and insert again. When the user typed the number, the method leaves
@@ -338,13 +338,13 @@ Line2:
                 ' order. When GetPostDoc is off for document type 4, ValdationPostDoc is still
                 ' called if a movement entry already exists for this invoice number. Otherwise no
                 ' entry is posted.
-                If GetPostDoc("4") = True Then
-                    ValdationPostDoc("4", TxtID.Text, Total)
+                If Clsmain.GetPostDoc("4") = True Then
+                    ClsPoAcc.ValdationPostDoc("4", TxtID.Text, Total)
                 Else
-                    Dim AccountMoveID = GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 4)
+                    Dim AccountMoveID = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 4)
                     If AccountMoveID.ToString = "" Then
                     Else
-                        ValdationPostDoc("4", TxtID.Text, Total)
+                        ClsPoAcc.ValdationPostDoc("4", TxtID.Text, Total)
                     End If
                 End If
                 ' After a successful save the number is locked, so later saves of this order keep
@@ -353,11 +353,11 @@ Line2:
                 ' Both log calls use form type 31, the type LblUserNo_Click asks the activity
                 ' report for. A new order then reloads the number list and moves to the last
                 ' record. An edit instead logs the amount, row count and date before and after.
-                If UpdateRecord = False Then
-                    SaveAllTransfer("إضافة أمر صرف مخزني", 31, 0, TxtInvoiceNo.Text, BranchID)
-                    FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "4", LisNo, TxtInvoiceNo.Text, PermissionString) : BTNLASTRECORD()
-                ElseIf UpdateRecord = True Then
-                    SaveAllTransferDoc("تعديل أمر صرف مخزني", 31, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                If X = False Then
+                    Clsmain.SaveAllTransfer("إضافة أمر صرف مخزني", 31, 0, TxtInvoiceNo.Text, BranchID)
+                    Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "4", LisNo, TxtInvoiceNo.Text, PermissionString) : BTNLASTRECORD()
+                ElseIf X = True Then
+                    Clsmain.SaveAllTransferDoc("تعديل أمر صرف مخزني", 31, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                 End If
                 Beep()
                 PostGaid(UserLoginID) : BtnNew.Focus()
@@ -367,14 +367,14 @@ Line2:
     End Sub
     Private Sub LblGaidNo_Click(sender As Object, e As EventArgs) Handles LblGaidNo.Click
         ' "0" means no journal entry is linked. Opening the entry also needs permission 44.
-        If LblGaidNo.Text = "0" Then Exit Sub Else If HasPermission(PermissionString, 44) = False Then Exit Sub
+        If LblGaidNo.Text = "0" Then Exit Sub Else If ClsPer.HasPermission(PermissionString, 44) = False Then Exit Sub
         ' The entry form opens as a child of the same MDI parent, looked up by the number shown in
         ' the label.
         Dim FrmCallName = New Accounting.FrmMovementsEntry With {.DocNoR = LblGaidNo.Text} : FrmCallName.MdiParent = Me.MdiParent : FrmCallName.Show()
     End Sub
     Private Sub LblUserNo_Click(sender As Object, e As EventArgs) Handles LblUserNo.Click
         ' "0" means nothing to show. The report also needs permission 477.
-        If LblUserNo.Text = "0" Then Exit Sub Else If HasPermission(PermissionString, 477) = False Then Exit Sub
+        If LblUserNo.Text = "0" Then Exit Sub Else If ClsPer.HasPermission(PermissionString, 477) = False Then Exit Sub
         ' The report is filtered by form type 31 and the current invoice number, matching the log
         ' entries written on save.
         Dim FrmCallName = New BasicData.FrmReportOfAllTransUser With {.FrmTypeID = 31, .FrmInINo = TxtInvoiceNo.Text} : FrmCallName.MdiParent = Me.MdiParent : FrmCallName.Show()

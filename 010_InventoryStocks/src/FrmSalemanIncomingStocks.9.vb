@@ -23,7 +23,7 @@ Partial Public Class FrmSalemanIncomingStocks
         Try
             '============================================= To Add Serial No For Selling===================================================
 
-            If GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
+            If Clsmain.GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
                 Dim FrmcData As New FrmInvoiceSerialNo
                 FrmcData.ShowDialog()
             End If
@@ -213,7 +213,7 @@ Partial Public Class FrmSalemanIncomingStocks
         If X = False Then
             AtualQty = Clsmain.GetQuantity(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue))
         ElseIf X = True Then
-            AtualQty = Clsmain.GetQuantity(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue)) + GetQuantityCurrentInvoice(CmbItemNo.Text, CmbWarehoseName.SelectedValue, TxtID.Text, CmbBatchNo.SelectedValue)
+            AtualQty = Clsmain.GetQuantity(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue)) + Clsmain.GetQuantityCurrentInvoice(CmbItemNo.Text, CmbWarehoseName.SelectedValue, TxtID.Text, CmbBatchNo.SelectedValue)
         End If
 
 
@@ -232,7 +232,7 @@ Partial Public Class FrmSalemanIncomingStocks
                 ' Only users with permission 283 may go over stock. For them, answering Yes (6)
                 ' lets the line through and No blocks it. Everyone else is always blocked.
                 If p.HasPermission(PermissionString, 283) Then
-                    Dim Msg As String = MessageBox.Show(GetMsg("NotQtyINWarN") & vbCrLf & GetMsg("AtualQtyN") & NetQty, GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    Dim Msg As String = MessageBox.Show(Clsmain.GetMsg("NotQtyINWarN") & vbCrLf & Clsmain.GetMsg("AtualQtyN") & NetQty, Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     If Msg = 6 Then
                         Validate = False
                     Else
@@ -240,7 +240,7 @@ Partial Public Class FrmSalemanIncomingStocks
                     End If
                 Else
                     Validate = True
-                    MessageBox.Show(GetMsg("NotQtyINWarN") & vbCrLf & GetMsg("AtualQtyN") & NetQty, GetMsg("HeaderRepN"))
+                    MessageBox.Show(Clsmain.GetMsg("NotQtyINWarN") & vbCrLf & Clsmain.GetMsg("AtualQtyN") & NetQty, Clsmain.GetMsg("HeaderRepN"))
                 End If
             End If
         Catch ex As Exception
@@ -423,7 +423,7 @@ Partial Public Class FrmSalemanIncomingStocks
 
                 ' When GetUnitBarcode returns 1, the cursor moves to the unit without the
                 ' empty-text check.
-                If GetUnitBarcode(CmbItemNo.Text) = 1 Then
+                If Clsmain.GetUnitBarcode(CmbItemNo.Text) = 1 Then
                     CmbUnitName.Focus()
                 Else
                     If CmbItemNo.Text.Trim = "" Then
@@ -540,15 +540,15 @@ Partial Public Class FrmSalemanIncomingStocks
         Try
             Dim AccID As String = ""
             If RbSalesman.Checked = True Then
-                AccID = GetEnter4("SalesManInfo", "AccID", "SalesManCode", CmbNameSalesman.SelectedValue)
-                LblCustomerBalance.Text = GetDis(Val(GetEnter8("ViewChartOfAccount", "Balance", "AccID", AccID, "BranchID", BranchID, "FinancialID", FinancialID)))
+                AccID = Clsmain.GetEnter4("SalesManInfo", "AccID", "SalesManCode", CmbNameSalesman.SelectedValue)
+                LblCustomerBalance.Text = Clsmain.GetDis(Val(Clsmain.GetEnter8("ViewChartOfAccount", "Balance", "AccID", AccID, "BranchID", BranchID, "FinancialID", FinancialID)))
             Else
-                LblCustomerBalance.Text = GetDis(Val(GetEnter8("ViewChartOfAccount", "Balance", "AccID", CmbAccountName.SelectedValue, "BranchID", BranchID, "FinancialID", FinancialID)))
+                LblCustomerBalance.Text = Clsmain.GetDis(Val(Clsmain.GetEnter8("ViewChartOfAccount", "Balance", "AccID", CmbAccountName.SelectedValue, "BranchID", BranchID, "FinancialID", FinancialID)))
             End If
 
 
             ' The label colour is set by GetBalanceAcc with PermissionStringAcc.
-            If GetBalanceAcc(AccID, PermissionStringAcc) = True Then
+            If Clsmain.GetBalanceAcc(AccID, PermissionStringAcc) = True Then
                 LblCustomerBalance.ForeColor = Color.White
             Else
                 LblCustomerBalance.ForeColor = Color.Navy

@@ -331,7 +331,7 @@ Partial Public Class FrmSalemanOutStocks
         Dim BeforeDate As DateTime
         Dim NewFormat As String
         NowDate = Format(Now, "yyyy/MM/dd")
-        BeforeDate = DateAdd(DateInterval.Day, CInt(PostDayNo), DTInvoice.Text)
+        BeforeDate = DateAdd(DateInterval.Day, CInt(PostDayNo), CDate(DTInvoice.Text))
         NewFormat = Format(BeforeDate, "yyy/MM/dd")
         ' Both dates are compared as year/month/day text, so text order is date order. With
         ' PostDayNo = 3, a document dated day D can be edited up to D+3 and is locked from D+4.

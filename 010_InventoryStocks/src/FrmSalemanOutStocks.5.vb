@@ -39,10 +39,10 @@ Partial Public Class FrmSalemanOutStocks
             ElseIf X = False Then
 ' Target of the retry below. Numbers are regenerated here only for new records.
 X1:
-                TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+                TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
                 ' The invoice number is generated only when the box is read-only. A number the
                 ' user typed is kept as entered.
-                If TxtInvoiceNo.ReadOnly = True Then TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 3, "BranchID", BranchID, "FinancialID", FinancialID)
+                If TxtInvoiceNo.ReadOnly = True Then TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 3, "BranchID", BranchID, "FinancialID", FinancialID)
             End If
 
 
@@ -92,9 +92,9 @@ X1:
             ' When CalnderID is 0 the second date comes from ConvertDateCalendarH, otherwise from
             ' ConvertDateCalendarG. Both convert the same DTInvoice text.
             If CalnderID = 0 Then
-                SqlCommand.Parameters(11).Value = ConvertDateCalendarH(DTInvoice.Text)
+                SqlCommand.Parameters(11).Value = Clsmain.ConvertDateCalendarH(DTInvoice.Text)
             Else
-                SqlCommand.Parameters(11).Value = ConvertDateCalendarG(DTInvoice.Text)
+                SqlCommand.Parameters(11).Value = Clsmain.ConvertDateCalendarG(DTInvoice.Text)
             End If
 
             SqlCommand.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
@@ -424,14 +424,14 @@ X1:
             ' no data rows, it still holds the header insert's count.
             If NumRecordefect > 0 Then
                 ' When GetPostDoc("3") is True, the accounting entry is posted on every save.
-                If GetPostDoc("3") = True Then
-                    Classes.ClsPoAcc.ValdationPostDoc(3, TxtID.Text, TotalSave)
+                If Clsmain.GetPostDoc("3") = True Then
+                    ClsPoAcc.ValdationPostDoc(3, TxtID.Text, TotalSave)
                 Else
-                    Dim MoveNO As Object = GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 3)
+                    Dim MoveNO As Object = Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", 3)
                     ' Otherwise the entry is posted again only when an entry already exists for
                     ' this document number, branch, financial year and type 3. A document without
                     ' one is left unposted.
-                    If MoveNO.ToString = "" Then Else Classes.ClsPoAcc.ValdationPostDoc(3, TxtID.Text, TotalSave)
+                    If MoveNO.ToString = "" Then Else ClsPoAcc.ValdationPostDoc(3, TxtID.Text, TotalSave)
                 End If
 
                 ' Once saved, the number box is locked, so later saves of a new record take the
@@ -442,16 +442,16 @@ X1:
                 If X = False Then
                     ' 37 identifies this screen in the user action log. LblUserNo_Click opens the
                     ' log with the same 37.
-                    SaveAllTransfer("إضافة أمر توريد مخزني", 37, 0, TxtInvoiceNo.Text, BranchID)
+                    Clsmain.SaveAllTransfer("إضافة أمر توريد مخزني", 37, 0, TxtInvoiceNo.Text, BranchID)
                     ' The list is refreshed before moving to the last record, so the newly saved
                     ' invoice is included.
-                    FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "3", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "3", LisNo, TxtInvoiceNo.Text, PermissionString)
                     BTNLASTRECORD()
                 Else
                     ' The edit log records amount, row count and date both before and after the
                     ' change. The before values must have been captured when the record was
                     ' loaded.
-                    SaveAllTransferDoc("تعديل أمر توريد مخزني", 37, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                    Clsmain.SaveAllTransferDoc("تعديل أمر توريد مخزني", 37, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                 End If
                 Beep()
                 PostGaid(UserLoginID)

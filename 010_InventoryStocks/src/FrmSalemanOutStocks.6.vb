@@ -5,7 +5,7 @@ Partial Public Class FrmSalemanOutStocks
 
     Private Sub BTNEDITRECORD()
         If TxtInvoiceNo.Text = "" Then
-            MessageBox.Show(GetMsg("SelectEditDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectEditDocN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Sub
         End If
         ' Without permission 581, editing needs the PIN dialog. A result of 0 in P cancels the
@@ -44,7 +44,7 @@ Partial Public Class FrmSalemanOutStocks
     Public Function Validations() As Boolean
         Dim Result As Boolean = True
         If IsNumeric(TxtInvoiceNo.Text) = False Then
-            MessageBox.Show(GetMsg("SelectDocNoN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectDocNoN"), Clsmain.GetMsg("HeaderRepN"))
             TxtInvoiceNo.Focus()
             Result = False
             Exit Function
@@ -56,41 +56,41 @@ Partial Public Class FrmSalemanOutStocks
         End If
         If RbSalesman.Checked = True Then
             If CmbNameSalesman.SelectedValue = "0" Then
-                MessageBox.Show(GetMsg("SelectSalesmanN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectSalesmanN"), Clsmain.GetMsg("HeaderRepN"))
                 CmbNameSalesman.Focus()
                 Result = False
                 Exit Function
             End If
-            If GetSalesmanHisGoods(CmbNameSalesman.SelectedValue, BranchID) = 0 Then
-                MessageBox.Show(GetMsg("SelectTypeSalesmanN"), GetMsg("HeaderRepN"))
+            If Clsmain.GetSalesmanHisGoods(CmbNameSalesman.SelectedValue, BranchID) = 0 Then
+                MessageBox.Show(Clsmain.GetMsg("SelectTypeSalesmanN"), Clsmain.GetMsg("HeaderRepN"))
                 Result = False
                 Exit Function
             End If
             ' A salesman issue needs both the inventory posting account (post 11) and an
             ' account on the salesman's record for this branch.
-            If GetAccountPost(11) = "0" Or GetEnter6("SalesManInfo", "AccID", "SalesManCode", CmbNameSalesman.SelectedValue, "BranchID", BranchID) = "0" Then
+            If Clsmain.GetAccountPost(11) = "0" Or Clsmain.GetEnter6("SalesManInfo", "AccID", "SalesManCode", CmbNameSalesman.SelectedValue, "BranchID", BranchID) = "0" Then
                 Result = False
-                MessageBox.Show(GetMsg("SelectAccInventoryN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectAccInventoryN"), Clsmain.GetMsg("HeaderRepN"))
                 Exit Function
             End If
         Else
             If CmbAccountName.SelectedValue = "0" Then
-                MessageBox.Show(GetMsg("SelectAccOperating"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectAccOperating"), Clsmain.GetMsg("HeaderRepN"))
                 CmbAccountName.Focus()
                 Result = False
                 Exit Function
             End If
-            If GetAccountPost(11) = "0" Then
+            If Clsmain.GetAccountPost(11) = "0" Then
                 Result = False
-                MessageBox.Show(GetMsg("SelectAccInventoryN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("SelectAccInventoryN"), Clsmain.GetMsg("HeaderRepN"))
                 Exit Function
             End If
 
         End If
         ' The date must lie within the current financial year's beginning and ending dates;
         ' both ends are allowed.
-        If DTInvoice.Text > GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
-            MessageBox.Show(GetMsg("DateNotInYearN"), GetMsg("HeaderRepN"))
+        If DTInvoice.Text > Clsmain.GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < Clsmain.GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
+            MessageBox.Show(Clsmain.GetMsg("DateNotInYearN"), Clsmain.GetMsg("HeaderRepN"))
             DTInvoice.Focus()
             Result = False
             Exit Function
@@ -98,8 +98,8 @@ Partial Public Class FrmSalemanOutStocks
         ' An editable number means a new document. The number must not already exist as a
         ' type-3 document in this branch and financial year.
         If TxtInvoiceNo.ReadOnly = False Then
-            If GetCount9("AllInvoices", "FrmValue", 3, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
-                MessageBox.Show(GetMsg("NoFoundDocN"), GetMsg("HeaderRepN"))
+            If Clsmain.GetCount9("AllInvoices", "FrmValue", 3, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
+                MessageBox.Show(Clsmain.GetMsg("NoFoundDocN"), Clsmain.GetMsg("HeaderRepN"))
                 TxtInvoiceNo.Focus()
                 Result = False
                 Exit Function
@@ -108,7 +108,7 @@ Partial Public Class FrmSalemanOutStocks
 
         ' A cost center is required only when the SelectCostCenterID setting is "True".
         If SelectCostCenterID = "True" And CmbCostCenter.SelectedValue = "0" Then
-            MessageBox.Show(GetMsg("SelectCostCenter"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectCostCenter"), Clsmain.GetMsg("HeaderRepN"))
             CmbCostCenter.Focus()
             Result = False
         End If
@@ -120,7 +120,7 @@ Partial Public Class FrmSalemanOutStocks
     End Sub
 
     Private Sub BTNUNDORECORD()
-        Dim ASK As String = MessageBox.Show(GetMsg("UndoDocNo"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+        Dim ASK As String = MessageBox.Show(Clsmain.GetMsg("UndoDocNo"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
         If ASK = vbYes Then
             ' Leaving edit mode before reloading the last record makes later quantity checks
             ' stop adding back this document's lines.
@@ -196,34 +196,34 @@ Partial Public Class FrmSalemanOutStocks
 
     Public Function ValidationsData() As Boolean
         ValidationsData = True
-        If GetEnter4("Items", "ItemID", "ItemID", CmbItemNo.Text) = "" Then
-            MessageBox.Show(GetMsg("CmbItemNameNotN"), GetMsg("HeaderRepN"))
+        If Clsmain.GetEnter4("Items", "ItemID", "ItemID", CmbItemNo.Text) = "" Then
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameNotN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemName.Focus()
             ValidationsData = False
             Exit Function
         End If
-        If GetCountTypeItems(CmbItemNo.Text) > 0 Then
-            MessageBox.Show(GetMsg("NotAddItemsGood"), GetMsg("HeaderRepN"))
+        If Clsmain.GetCountTypeItems(CmbItemNo.Text) > 0 Then
+            MessageBox.Show(Clsmain.GetMsg("NotAddItemsGood"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         End If
 
         If CmbNameSalesman.Text = "" Then
-            MessageBox.Show(GetMsg("SelectSalesmanN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectSalesmanN"), Clsmain.GetMsg("HeaderRepN"))
             TxtInvoiceNo.Focus()
             ValidationsData = False
             Exit Function
         End If
         If Len(CmbItemName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbItemNameN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemName.Focus()
             ValidationsData = False
             Exit Function
         End If
 
         If Len(CmbUnitName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbUnitN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbUnitN"), Clsmain.GetMsg("HeaderRepN"))
             CmbUnitName.Focus()
             ValidationsData = False
             Exit Function
@@ -231,14 +231,14 @@ Partial Public Class FrmSalemanOutStocks
 
 
         If Len(CmbWarehoseName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbWareN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbWareN"), Clsmain.GetMsg("HeaderRepN"))
             CmbWarehoseName.Focus()
             ValidationsData = False
             Exit Function
         End If
         ' A result of "1" means the item is stopped for this warehouse and batch.
-        If GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
-            MessageBox.Show(GetMsg("ItemStop"), GetMsg("HeaderRepN"))
+        If Clsmain.GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
+            MessageBox.Show(Clsmain.GetMsg("ItemStop"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
@@ -246,7 +246,7 @@ Partial Public Class FrmSalemanOutStocks
         ' Quantity must be positive. Price may be zero but not negative. The fill quantity
         ' must not be zero, because it divides the salesman's limit in GetQuantity.
         If Val(TxtQty.Text) <= 0 Then
-            MessageBox.Show(GetMsg("EnterQunatityN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("EnterQunatityN"), Clsmain.GetMsg("HeaderRepN"))
             CmbWarehoseName.Focus()
             ValidationsData = False
             Exit Function
@@ -254,14 +254,14 @@ Partial Public Class FrmSalemanOutStocks
 
 
         If Val(TxtPrice.Text) < 0 Then
-            MessageBox.Show(GetMsg("EnterPriceItemN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("EnterPriceItemN"), Clsmain.GetMsg("HeaderRepN"))
             TxtQty.Focus()
             ValidationsData = False
             Exit Function
         End If
 
         If Val(TxtQtyFill.Text) = 0 Then
-            MessageBox.Show(GetMsg("NotAddQuelZeroN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("NotAddQuelZeroN"), Clsmain.GetMsg("HeaderRepN"))
             TxtQtyFill.Focus()
             ValidationsData = False
             Exit Function
@@ -289,9 +289,9 @@ Partial Public Class FrmSalemanOutStocks
             Dim QtySalesman = ""
             Dim OneRowSalesman As String = "0"
             If X = False Then
-                AutalyR = TestQuantitySalesman(CmbItemNo.Text, BranchID, CmbNameSalesman.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue))
+                AutalyR = Clsmain.TestQuantitySalesman(CmbItemNo.Text, BranchID, CmbNameSalesman.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue))
             ElseIf X = True Then
-                AutalyR = (TestQuantitySalesman(CmbItemNo.Text, BranchID, CmbNameSalesman.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue))) + GetQuantityCurrentInvoice(CmbItemNo.Text, CmbWarehoseName.SelectedValue, TxtID.Text, CmbBatchNo.SelectedValue)
+                AutalyR = (Clsmain.TestQuantitySalesman(CmbItemNo.Text, BranchID, CmbNameSalesman.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue))) + Clsmain.GetQuantityCurrentInvoice(CmbItemNo.Text, CmbWarehoseName.SelectedValue, TxtID.Text, CmbBatchNo.SelectedValue)
             End If
 
             Try
@@ -305,7 +305,7 @@ Partial Public Class FrmSalemanOutStocks
                     OneRowSalesman = Math.Round(Val(Val(AutalyR) / Val(TxtQtyFill.Text)), 2)
                 End If
                 If Val(TxtQty.Text) > Val(OneRowSalesman) Then
-                    MessageBox.Show(GetMsg("NotQtyINWarSalesmanN") & vbCrLf & GetMsg("AtualQtyN") & OneRowSalesman, GetMsg("HeaderRepN"))
+                    MessageBox.Show(Clsmain.GetMsg("NotQtyINWarSalesmanN") & vbCrLf & Clsmain.GetMsg("AtualQtyN") & OneRowSalesman, Clsmain.GetMsg("HeaderRepN"))
                     Return True
                 End If
             Catch ex As Exception
@@ -343,7 +343,7 @@ Partial Public Class FrmSalemanOutStocks
                 DGVINVOICE.Rows(ROW).Cells("TotalDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("NetDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("QuantityFull").Value = Val(TxtQtyFill.Text)
-                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
+                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
                 DGVINVOICE.Rows(ROW).Cells("SerialNo").Value = SerialNoR
                 DGVINVOICE.Rows(ROW).Cells("NotesItem").Value = NotesItemR
             Else
@@ -366,7 +366,7 @@ Partial Public Class FrmSalemanOutStocks
                 DGVINVOICE.Rows(ROW).Cells("TotalDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("NetDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("QuantityFull").Value = Val(TxtQtyFill.Text)
-                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
+                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
                 DGVINVOICE.Rows(ROW).Cells("SerialNo").Value = SerialNoR
                 DGVINVOICE.Rows(ROW).Cells("NotesItem").Value = NotesItemR
             End If
@@ -389,7 +389,7 @@ Partial Public Class FrmSalemanOutStocks
 
             ' The serial number dialog runs before validation for serial-tracked items, so
             ' SerialNoR is filled before the row is built.
-            If GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
+            If Clsmain.GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
                 Dim F As New FrmInvoiceSerialNo
                 F.ShowDialog()
             End If
@@ -422,7 +422,7 @@ Partial Public Class FrmSalemanOutStocks
                         DR("DiscountDetails") = 0
                         DR("NetDetails") = Math.Round(Val(TxtQty.Text) * Val(TxtPrice.Text), 4)
                         DR("QuantityFull") = Val(TxtQtyFill.Text)
-                        DR("CostPrice") = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
+                        DR("CostPrice") = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
                         DR("OfferItem") = 0
                         DR("ProductItem") = 0
                         DR("SerialNo") = SerialNoR

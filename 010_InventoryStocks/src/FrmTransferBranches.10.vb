@@ -109,7 +109,7 @@ Partial Public Class FrmTransferBranches
         ' Looks for an InvoiceID with FrmValue 6 in this branch and financial year whose
         ' ReturnInvoiceID equals the typed invoice number. QutationID is compared with BranchID.
         ' Single quotes are doubled so the text stays a literal.
-        LblReturnInNo.Text = MaxAccount("Select InvoiceID from AllInvoices where QutationID=" & BranchID & " and FinancialID=" & FinancialID & " and FrmValue=6 and ReturnInvoiceID='" & TxtInvoiceNo.Text.Replace("'", "''") & "'")
+        LblReturnInNo.Text = Clsmain.MaxAccount("Select InvoiceID from AllInvoices where QutationID=" & BranchID & " and FinancialID=" & FinancialID & " and FrmValue=6 and ReturnInvoiceID='" & TxtInvoiceNo.Text.Replace("'", "''") & "'")
 
         Return No
 
@@ -228,7 +228,7 @@ Partial Public Class FrmTransferBranches
         ' Every line was already transferred or had no stock location, so the form is reset for a
         ' new order number.
         If TbD.Rows.Count = 0 Then
-            MessageBox.Show(GetMsg("ReturnAllItemsTransfered"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("ReturnAllItemsTransfered"), Clsmain.GetMsg("HeaderRepN"))
             TxtTypeOrderNo.Text = ""
             TxtTypeOrderNo.Focus()
             TbD.Clear()
@@ -262,7 +262,7 @@ Partial Public Class FrmTransferBranches
             DGVINVOICE.DataSource = TbD
             ' Every remaining line was dropped by the stock cap.
             If TbD.Rows.Count = 0 Then
-                MessageBox.Show(GetMsg("ReciveTransferQty"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("ReciveTransferQty"), Clsmain.GetMsg("HeaderRepN"))
                 TxtTypeOrderNo.Text = ""
                 TxtTypeOrderNo.Focus()
                 TbD.Clear()
@@ -427,7 +427,7 @@ Partial Public Class FrmTransferBranches
         ElseIf X = True Then
             ' When X is True, GetQuantityCurrentInvoice for TxtID is added back on top of the
             ' stock less SumQty.
-            QtyAv = Clsmain.GetQuantity(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue)) + GetQuantityCurrentInvoice(CmbItemNo.Text, CmbWarehoseName.SelectedValue, TxtID.Text, CmbBatchNo.SelectedValue)
+            QtyAv = Clsmain.GetQuantity(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue)) + Clsmain.GetQuantityCurrentInvoice(CmbItemNo.Text, CmbWarehoseName.SelectedValue, TxtID.Text, CmbBatchNo.SelectedValue)
         End If
         ' Any exception inside this block returns QtyOk as it stood at that point, which is False
         ' unless it was already set.
@@ -444,7 +444,7 @@ Partial Public Class FrmTransferBranches
             If Val(TxtQty.Text) > Val(QtyFinal) Then
                 Dim Pr As New Classes.ClsPermissions
                 If Pr.HasPermission(PermissionString, 283) = True Then
-                    Dim R As String = MessageBox.Show(GetMsg("NotQtyINWarN") & vbCrLf & GetMsg("AtualQtyN") & QtyFinal, GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    Dim R As String = MessageBox.Show(Clsmain.GetMsg("NotQtyINWarN") & vbCrLf & Clsmain.GetMsg("AtualQtyN") & QtyFinal, Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     ' MessageBox.Show returns DialogResult.Yes, which is 6, and R holds it as a
                     ' string.
                     If R = 6 Then
@@ -454,7 +454,7 @@ Partial Public Class FrmTransferBranches
                     End If
                 Else
                     QtyOk = True
-                    MessageBox.Show(GetMsg("NotQtyINWarN") & vbCrLf & GetMsg("AtualQtyN") & QtyFinal, GetMsg("HeaderRepN"))
+                    MessageBox.Show(Clsmain.GetMsg("NotQtyINWarN") & vbCrLf & Clsmain.GetMsg("AtualQtyN") & QtyFinal, Clsmain.GetMsg("HeaderRepN"))
                 End If
             End If
         Catch ex As Exception

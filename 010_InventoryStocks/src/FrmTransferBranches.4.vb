@@ -56,7 +56,7 @@ Partial Public Class FrmTransferBranches
             TxtTypeOrderNo.Text = dr("InvoiceID")
             ' Users holding permission 283 skip the availability check, and every line keeps its
             ' invoiced quantity.
-            If Not HasPermission(PermissionString, 283) Then
+            If Not ClsPer.HasPermission(PermissionString, 283) Then
                 ' Item types 1 and 6 are never checked against stock.
                 If dr("TypeItems").ToString <> 1 And dr("TypeItems").ToString <> 6 Then
                     Dim QtySum As String = SumQty(dr("ItemID").ToString, dr("WarehouseID").ToString, dr("BatchNo").ToString)
@@ -70,13 +70,13 @@ Partial Public Class FrmTransferBranches
                             QtyAvb = Math.Round((Val(dr("Qty")) - Val(QtySum)) \ Math.Round(Val(dr("QuantityFull"))), 0)
                             ' Reports the shortfall per item. For example, 5 invoiced and 3
                             ' available reports 2.
-                            ItemNotTransferd &= vbCrLf & dr("ItemID") & ":" & dr("CmbItemNameD") & vbCrLf & GetMsg("ItemNotTransferdLoss") & "=" & Val(dr("Quantity")) - Val(QtyAvb)
+                            ItemNotTransferd &= vbCrLf & dr("ItemID") & ":" & dr("CmbItemNameD") & vbCrLf & Clsmain.GetMsg("ItemNotTransferdLoss") & "=" & Val(dr("Quantity")) - Val(QtyAvb)
                         End If
                     Else
                         ' No whole pack is available, so the line is dropped below and reported
                         ' with its full invoiced quantity.
                         QtyAvb = 0
-                        ItemNotTransferd &= vbCrLf & dr("ItemID") & ":" & dr("CmbItemNameD") & vbCrLf & GetMsg("ItemNotTransferZero") & "=" & Val(dr("Quantity"))
+                        ItemNotTransferd &= vbCrLf & dr("ItemID") & ":" & dr("CmbItemNameD") & vbCrLf & Clsmain.GetMsg("ItemNotTransferZero") & "=" & Val(dr("Quantity"))
                     End If
                 End If
             End If
@@ -116,7 +116,7 @@ Partial Public Class FrmTransferBranches
         FillData()
         ' The message is shown only after the grid and totals are refreshed.
         If ItemNotTransferd <> "" Then
-            MessageBox.Show(GetMsg("ItemNotTransferd") & vbCr & ItemNotTransferd, GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(Clsmain.GetMsg("ItemNotTransferd") & vbCr & ItemNotTransferd, Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
     Private Sub LoadDispayInvoices()
@@ -136,7 +136,7 @@ Partial Public Class FrmTransferBranches
                 TxtInvoiceNo.Text = dr("InvoiceID").ToString()
                 DTInvoice.Text = dr("DateGr").ToString()
                 TxtNote.Text = dr("Note").ToString()
-                TxtTotal.Text = GetDis(Math.Round(Val(dr("NetInv").ToString), 2))
+                TxtTotal.Text = Clsmain.GetDis(Math.Round(Val(dr("NetInv").ToString), 2))
                 TxtTime.Text = dr("TimeIN").ToString()
                 CmbCostCenter.SelectedValue = dr("CostCenterID").ToString()
                 CmbPrice.SelectedIndex = dr("PriceID").ToString()
@@ -194,9 +194,9 @@ Partial Public Class FrmTransferBranches
             BtnDelete.Enabled = False
         End If
         ' Permission 342 allows changing a document even after it is posted.
-        If Not HasPermission(PermissionString, 342) Then
+        If Not ClsPer.HasPermission(PermissionString, 342) Then
 
-            If DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 5) <> 0 Then
+            If Clsmain.DocmentPost(BranchID, FinancialID, TxtInvoiceNo.Text, 5) <> 0 Then
                 BtnEdit.Enabled = False
                 BtnDelete.Enabled = False
             End If
@@ -204,13 +204,13 @@ Partial Public Class FrmTransferBranches
         ' The label reflects the strongest lock: Delete enabled is low, only Edit enabled is
         ' medium, and neither is high.
         If BtnDelete.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("LewSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("LewSe")
             LblSecurityInNo.BackColor = Color.Pink
         ElseIf BtnEdit.Enabled = True Then
-            LblSecurityInNo.Text = GetMsg("MidSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("MidSe")
             LblSecurityInNo.BackColor = Color.Khaki
         Else
-            LblSecurityInNo.Text = GetMsg("HiSe")
+            LblSecurityInNo.Text = Clsmain.GetMsg("HiSe")
             LblSecurityInNo.BackColor = Color.GreenYellow
         End If
     End Sub
@@ -267,7 +267,7 @@ Partial Public Class FrmTransferBranches
             Dim IsLast As Boolean = False
             RecCount = LisNo.Items.Count
             Dim CurrentRec As Integer = LisNo.SelectedIndex + 1
-            RECORDSLABEL.Text = GetMsg("FromN") & CurrentRec.ToString & GetMsg("ToN") & RecCount.ToString
+            RECORDSLABEL.Text = Clsmain.GetMsg("FromN") & CurrentRec.ToString & Clsmain.GetMsg("ToN") & RecCount.ToString
             ' IsFirst is True when a record precedes the current one. It enables First and
             ' Previous.
             If LisNo.SelectedIndex > 0 Then
@@ -315,8 +315,8 @@ Partial Public Class FrmTransferBranches
     End Sub
     Private Sub CmbUnitName_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles CmbUnitName.SelectionChangeCommitted
         ' A unit change reloads the pack size and the price for the current price list.
-        TxtQtyFill.Text = Val(GetEnter8("UnitsItems", "Qty", "ItemID", CmbItemNo.Text, "UnitID", CmbUnitName.SelectedValue, "BranchID", BranchID))
-        TxtPrice.Text = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, CmbPrice.SelectedIndex)), 4)
+        TxtQtyFill.Text = Val(Clsmain.GetEnter8("UnitsItems", "Qty", "ItemID", CmbItemNo.Text, "UnitID", CmbUnitName.SelectedValue, "BranchID", BranchID))
+        TxtPrice.Text = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, CmbPrice.SelectedIndex)), 4)
     End Sub
     Private Sub DGVINVOICE_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGVINVOICE.CellClick
         Try
@@ -329,7 +329,7 @@ Partial Public Class FrmTransferBranches
                 If e.ColumnIndex = DGVINVOICE.Columns("Delete").Index Then
                     ' The DialogResult is stored as its numeric text, which compares equal to
                     ' vbYes (6).
-                    Dim wanna_delete As String = MessageBox.Show(GetMsg("DeleteN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+                    Dim wanna_delete As String = MessageBox.Show(Clsmain.GetMsg("DeleteN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
                     If wanna_delete = vbYes Then
                         DGVINVOICE.Rows.RemoveAt(DeleteROW)
                         SUMTotal()
@@ -352,7 +352,7 @@ Partial Public Class FrmTransferBranches
                     CmbWarehoseName.SelectedValue = DGVINVOICE.CurrentRow.Cells("WarehouseID").Value.ToString()
                     ' The batch list must be filled for this item and warehouse before the row's
                     ' batch can be selected.
-                    GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
+                    Clsmain.GetBatchNo(CmbItemNo.Text, BranchID, CmbWarehoseName.SelectedValue, CmbBatchNo)
                     CmbBatchNo.SelectedValue = DGVINVOICE.CurrentRow.Cells("BatchNo").Value.ToString()
                     TxtQty.Text = DGVINVOICE.CurrentRow.Cells("Quantity").Value.ToString()
                     TxtPrice.Text = Math.Round(Val(DGVINVOICE.CurrentRow.Cells("Price").Value.ToString()), 4)
@@ -500,16 +500,16 @@ Partial Public Class FrmTransferBranches
         BTNCONTRALFALSE()
         ' Permission 725 allows typing the number, 221 allows changing prices, and 726 allows
         ' changing the date.
-        If Not HasPermission(PermissionString, 725) Then
+        If Not ClsPer.HasPermission(PermissionString, 725) Then
             TxtInvoiceNo.ReadOnly = True
         End If
-        If Not HasPermission(PermissionString, 221) Then
+        If Not ClsPer.HasPermission(PermissionString, 221) Then
             CmbPrice.Enabled = False
             TxtPrice.ReadOnly = True
         Else
             TxtPrice.ReadOnly = False
         End If
-        DTInvoice.Enabled = HasPermission(PermissionString, 726)
+        DTInvoice.Enabled = ClsPer.HasPermission(PermissionString, 726)
         TxtTime.Enabled = False
         ClearText()
 

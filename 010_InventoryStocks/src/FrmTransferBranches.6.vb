@@ -24,7 +24,7 @@ Partial Public Class FrmTransferBranches
         cmd.Transaction = tran
         cmd.CommandType = CommandType.StoredProcedure 'تحديد نوع الاستعلام اجرائي 
         Try
-            If LisNo = True Then
+            If X = True Then
                 ' When editing, the old record is removed by its InvoiceCode and then inserted
                 ' again under the same TxtID. Because this happens inside the transaction, a
                 ' failure later on leaves the old record as it was.
@@ -34,15 +34,15 @@ Partial Public Class FrmTransferBranches
                 RowsAffected = cmd.ExecuteNonQuery 'تنفيذ الامر لمعرفة عدد السجلات 
                 GoTo begining
             End If
-            If LisNo Then GoTo begining
+            If X Then GoTo begining
 
 
 vv:
             ' A new record draws the next InvoiceCode. InvoiceID is drawn only when TxtInvoiceNo
             ' is read-only, and is scoped by FrmValue 5, BranchID and FinancialID.
-            TxtID.Text = MaxRecord2("AllInvoices", "InvoiceCode")
+            TxtID.Text = Clsmain.MaxRecord2("AllInvoices", "InvoiceCode")
             If TxtInvoiceNo.ReadOnly = True Then
-                TxtInvoiceNo.Text = MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 5, "BranchID", BranchID, "FinancialID", FinancialID)
+                TxtInvoiceNo.Text = Clsmain.MaxRecord8("AllInvoices", "InvoiceID", "FrmValue", 5, "BranchID", BranchID, "FinancialID", FinancialID)
             End If
 begining:
 
@@ -65,7 +65,7 @@ begining:
             cmd.Parameters.Add("@UserID", SqlDbType.Int).Direction = ParameterDirection.Input
             ' A new record takes the logged-in user. An edit keeps UserOldNo only when
             ' ChangeUserNo is exactly the string "True"; any other text falls back to UserLoginID.
-            If LisNo = False Then
+            If X = False Then
                 cmd.Parameters(5).Value = UserLoginID
             Else
                 If ChangeUserNo = "True" Then
@@ -90,18 +90,18 @@ begining:
             ' ConvertDateCalendarG. Both run CDate on the picker text, and text CDate cannot read
             ' throws and ends in the rollback.
             If CalnderID = 0 Then
-                cmd.Parameters(11).Value = ConvertDateCalendarH(CDate(DTInvoice.Text))
+                cmd.Parameters(11).Value = Clsmain.ConvertDateCalendarH(CDate(DTInvoice.Text))
             Else
-                cmd.Parameters(11).Value = ConvertDateCalendarG(CDate(DTInvoice.Text))
+                cmd.Parameters(11).Value = Clsmain.ConvertDateCalendarG(CDate(DTInvoice.Text))
             End If
             cmd.Parameters.Add("@TotalInv", SqlDbType.Money).Direction = ParameterDirection.Input
             ' @TotalInv and @NetInv both come from TxtTotal while @DiscountInv is 0, so net always
             ' equals total on this form.
-            cmd.Parameters(12).Value = GetDisNo(TxtTotal.Text)
+            cmd.Parameters(12).Value = Clsmain.GetDisNo(TxtTotal.Text)
             cmd.Parameters.Add("@DiscountInv", SqlDbType.Money).Direction = ParameterDirection.Input
             cmd.Parameters(13).Value = 0
             cmd.Parameters.Add("@NetInv", SqlDbType.Money).Direction = ParameterDirection.Input
-            cmd.Parameters(14).Value = GetDisNo(TxtTotal.Text)
+            cmd.Parameters(14).Value = Clsmain.GetDisNo(TxtTotal.Text)
             cmd.Parameters.Add("@Note", SqlDbType.NText).Direction = ParameterDirection.Input
             cmd.Parameters(15).Value = TxtNote.Text
             cmd.Parameters.Add("@Done", SqlDbType.Bit).Direction = ParameterDirection.Input
@@ -275,7 +275,7 @@ begining:
             ' numbers when TxtInvoiceNo is read-only. When TxtInvoiceNo is not read-only, the
             ' method is left at this point.
             If RowsAffected > 0 Then GoTo AdList
-            If LisNo = False Then
+            If X = False Then
                 If TxtInvoiceNo.ReadOnly = True Then
                     GoTo vv
                 Else
@@ -392,31 +392,31 @@ AdList:
                 ' ViewMovementsEntry already holds an entry for this document number, branch and
                 ' financial year, so a transfer that was posted once is posted again after an edit
                 ' even with GetPostDoc off.
-                If GetPostDoc("5") Then
-                    ValdationPostDoc("5", TxtID.Text, (GetDisNo(TxtTotal.Text)))
-                ElseIf GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", "5").ToString <> "" Then
-                    ValdationPostDoc("5", TxtID.Text, (GetDisNo(TxtTotal.Text)))
+                If Clsmain.GetPostDoc("5") Then
+                    ClsPoAcc.ValdationPostDoc("5", TxtID.Text, (Clsmain.GetDisNo(TxtTotal.Text)))
+                ElseIf Clsmain.GetEnter10("ViewMovementsEntry", "MoveID", "DocNo", TxtInvoiceNo.Text, "BranchID", BranchID, "FinancialID", FinancialID, "GaneralType", "5").ToString <> "" Then
+                    ClsPoAcc.ValdationPostDoc("5", TxtID.Text, (Clsmain.GetDisNo(TxtTotal.Text)))
                 End If
                 ' A transfer inside the same branch is logged with SaveAllTransfer. A transfer to
                 ' another branch is logged with SaveAllTransferItems, which also receives the
                 ' destination branch.
                 If CmbBranchTo.SelectedValue = BranchID Then
-                    If LisNo = False Then
-                        SaveAllTransfer("إضافة تحويلات فروع", 27, 0, TxtInvoiceNo.Text, BranchID)
-                        FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "5", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    If X = False Then
+                        Clsmain.SaveAllTransfer("إضافة تحويلات فروع", 27, 0, TxtInvoiceNo.Text, BranchID)
+                        Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "5", LisNo, TxtInvoiceNo.Text, PermissionString)
                         BTNLASTRECORD()
                     Else
                         ' The edit log receives the before values (AmountBefer, RecordBefer,
                         ' DateBefer) next to the current total, row count and date.
-                        SaveAllTransferDoc("تعديل تحويلات فروع", 27, 1, TxtInvoiceNo.Text, BranchID, GetDisNo(AmountBefer), GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                        Clsmain.SaveAllTransferDoc("تعديل تحويلات فروع", 27, 1, TxtInvoiceNo.Text, BranchID, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                     End If
                 Else
-                    If LisNo = False Then
-                        SaveAllTransferItems("إضافة تحويلات فروع", 27, 0, TxtInvoiceNo.Text, BranchID, CmbBranchTo.SelectedValue)
-                        FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "5", LisNo, TxtInvoiceNo.Text, PermissionString)
+                    If X = False Then
+                        Clsmain.SaveAllTransferItems("إضافة تحويلات فروع", 27, 0, TxtInvoiceNo.Text, BranchID, CmbBranchTo.SelectedValue)
+                        Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", "5", LisNo, TxtInvoiceNo.Text, PermissionString)
                         BTNLASTRECORD()
                     Else
-                        SaveAllTransferItemsDoc("تعديل تحويلات فروع", 27, 1, TxtInvoiceNo.Text, BranchID, CmbBranchTo.SelectedValue, GetDisNo(AmountBefer), GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
+                        Clsmain.SaveAllTransferItemsDoc("تعديل تحويلات فروع", 27, 1, TxtInvoiceNo.Text, BranchID, CmbBranchTo.SelectedValue, Clsmain.GetDisNo(AmountBefer), Clsmain.GetDisNo(TxtTotal.Text), RecordBefer, DGVINVOICE.Rows.Count, DateBefer, DTInvoice.Text)
                     End If
                 End If
                 Beep()

@@ -43,14 +43,14 @@ Partial Public Class FrmTransferBranches
 
     Private Sub BTNEDITRECORD()
         If TxtInvoiceNo.Text = "" Then
-            MessageBox.Show(GetMsg("SelectEditDocN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectEditDocN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Sub
         ElseIf Not ClsPer.HasPermission(PermissionString, 581) Then
             Dim FrmConfimPasswordPIN As New Classes.FrmConfimPasswordPIN
             FrmConfimPasswordPIN.ShowDialog()
             ' Without permission 581, a PIN confirmation is required, and a result of 0 cancels
             ' the edit.
-            If FrmConfimPasswordPIN.P() = 0 Then Exit Sub
+            If FrmConfimPasswordPIN.P = 0 Then Exit Sub
         End If
 
         ' The date, total and line count are kept here as the values before the edit.
@@ -111,23 +111,23 @@ Partial Public Class FrmTransferBranches
         Validations = True
 
         If Not IsNumeric(TxtInvoiceNo.Text) Then
-            MessageBox.Show(GetMsg("SelectDocNoN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectDocNoN"), Clsmain.GetMsg("HeaderRepN"))
             TxtInvoiceNo.Focus()
             Validations = False
             Exit Function
         End If
 
         If CmbWarehouseTo.Text = "" Then
-            MessageBox.Show(GetMsg("WarehousteTo"), GetMsg("HeaderRepN")) : CmbWarehouseTo.Focus() : Validations = False
+            MessageBox.Show(Clsmain.GetMsg("WarehousteTo"), Clsmain.GetMsg("HeaderRepN")) : CmbWarehouseTo.Focus() : Validations = False
             Exit Function
 
         ElseIf CmbBranchTo.Text = "" Then
-            MessageBox.Show(GetMsg("BranchTo"), GetMsg("HeaderRepN")) : CmbBranchTo.Focus()
+            MessageBox.Show(Clsmain.GetMsg("BranchTo"), Clsmain.GetMsg("HeaderRepN")) : CmbBranchTo.Focus()
             Validations = False
             Exit Function
         ElseIf BranchID = CmbBranchTo.SelectedValue Then
             If Not GetWareHouseT(CmbWarehouseTo.SelectedValue) Then
-                MessageBox.Show(GetMsg("NotWarehouseTransfer"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("NotWarehouseTransfer"), Clsmain.GetMsg("HeaderRepN"))
                 TxtInvoiceNo.Focus()
                 Validations = False
                 Exit Function
@@ -135,23 +135,23 @@ Partial Public Class FrmTransferBranches
         End If
 
         If Not GetMultWareHouse() Then
-            MessageBox.Show(GetMsg("WarehouseMult"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("WarehouseMult"), Clsmain.GetMsg("HeaderRepN"))
             CmbWarehoseName.Focus()
             Validations = False
             Exit Function
         End If
 
         ' Both the posting account and the target branch's account must be set; "0" means unset.
-        If GetAccountPost(9) = "0" Or GetEnter6("BranchsAndWarehouse", "BWAccID", "BWCode", CmbBranchTo.SelectedValue, "BWType", 0) = "0" Then
+        If Clsmain.GetAccountPost(9) = "0" Or Clsmain.GetEnter6("BranchsAndWarehouse", "BWAccID", "BWCode", CmbBranchTo.SelectedValue, "BWType", 0) = "0" Then
             Validations = False
-            MessageBox.Show(GetMsg("InventoryAccInOutN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("InventoryAccInOutN"), Clsmain.GetMsg("HeaderRepN"))
             Exit Function
         End If
 
 
         If IsDate(DTInvoice.Text) = False Then DTInvoice.Focus() : Validations = False : Exit Function
-        If DTInvoice.Text > GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
-            MessageBox.Show(GetMsg("DateNotInYearN"), GetMsg("HeaderRepN"))
+        If DTInvoice.Text > Clsmain.GetEnter4("FinancialYear", "EndingFYGr", "FinancialID", FinancialID) Or DTInvoice.Text < Clsmain.GetEnter4("FinancialYear", "BeginingFYGr", "FinancialID", FinancialID) Then
+            MessageBox.Show(Clsmain.GetMsg("DateNotInYearN"), Clsmain.GetMsg("HeaderRepN"))
             DTInvoice.Focus()
             Validations = False
             Exit Function
@@ -160,8 +160,8 @@ Partial Public Class FrmTransferBranches
         If TxtInvoiceNo.ReadOnly = False Then
             ' The duplicate-number check runs only while the number is editable. An existing
             ' document reloaded for editing would otherwise match itself.
-            If GetCount9("AllInvoices", "FrmValue", 5, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
-                MessageBox.Show(GetMsg("NoFoundDocN"), GetMsg("HeaderRepN"))
+            If Clsmain.GetCount9("AllInvoices", "FrmValue", 5, "BranchID", BranchID, "FinancialID", FinancialID, "InvoiceID", TxtInvoiceNo.Text) <> "0" Then
+                MessageBox.Show(Clsmain.GetMsg("NoFoundDocN"), Clsmain.GetMsg("HeaderRepN"))
                 TxtInvoiceNo.Focus()
                 Validations = False
                 Exit Function
@@ -172,7 +172,7 @@ Partial Public Class FrmTransferBranches
 
         If ClsPer.HasPermission(PermissionString, 271) = False Then
             If Val(TxtTypeOrderNo.Text) = 0 Then
-                MessageBox.Show(GetMsg("OrdrNotTransfer"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("OrdrNotTransfer"), Clsmain.GetMsg("HeaderRepN"))
                 CmbType.Focus()
                 Validations = False
                 Exit Function
@@ -180,7 +180,7 @@ Partial Public Class FrmTransferBranches
         End If
 
         If SelectCostCenterID = "True" And CmbCostCenter.SelectedValue = "0" Then
-            MessageBox.Show(GetMsg("SelectCostCenter"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("SelectCostCenter"), Clsmain.GetMsg("HeaderRepN"))
             CmbCostCenter.Focus()
             Validations = False
             Exit Function
@@ -198,7 +198,7 @@ Partial Public Class FrmTransferBranches
     Private Sub BTNUNDORECORD()
 
         Dim UndoRecord As String
-        UndoRecord = MessageBox.Show(GetMsg("UndoDocNo"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
+        UndoRecord = MessageBox.Show(Clsmain.GetMsg("UndoDocNo"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3, MessageBoxOptions.RightAlign)
         ' 6 is DialogResult.Yes. The steps clear the form, reload the list, then move to the last
         ' document.
         If UndoRecord = 6 Then
@@ -304,55 +304,55 @@ Partial Public Class FrmTransferBranches
     End Function
 
     Function ValidationsData() As Boolean
-        GetItemsUintPrice(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 0, "3")
-        CmbItemNo.Text = ItemCodeID
+        ClsItem.GetItemsUintPrice(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 0, "3")
+        CmbItemNo.Text = ClsItem.ItemCodeID
         ValidationsData = True
 
         ' An empty ItemCodeID after the lookup means the entered code did not resolve to an item.
-        If ItemCodeID = "" Then
-            MessageBox.Show(GetMsg("CmbItemNameNotN"), GetMsg("HeaderRepN"))
+        If ClsItem.ItemCodeID = "" Then
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameNotN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemName.Focus()
             ValidationsData = False
             Exit Function
-        ElseIf ItemStats = "1" Then
-            MessageBox.Show(GetMsg("NotAddItemsGood"), GetMsg("HeaderRepN"))
+        ElseIf ClsItem.ItemStats = "1" Then
+            MessageBox.Show(Clsmain.GetMsg("NotAddItemsGood"), Clsmain.GetMsg("HeaderRepN"))
             Me.CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         ElseIf Len(CmbItemName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbItemNameN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbItemNameN"), Clsmain.GetMsg("HeaderRepN"))
             CmbItemName.Focus() : ValidationsData = False
             Exit Function
         ElseIf Len(CmbUnitName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbUnitN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbUnitN"), Clsmain.GetMsg("HeaderRepN"))
             CmbUnitName.Focus()
             ValidationsData = False
 
             Exit Function
         ElseIf Len(CmbWarehoseName.Text) = 0 Then
-            MessageBox.Show(GetMsg("CmbWareN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("CmbWareN"), Clsmain.GetMsg("HeaderRepN"))
             CmbWarehoseName.Focus()
             ValidationsData = False
             Exit Function
-        ElseIf GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
-            MessageBox.Show(GetMsg("ItemStop"), GetMsg("HeaderRepN"))
+        ElseIf Clsmain.GetActiveItemsW(CmbItemNo.Text, CmbWarehoseName.SelectedValue, BranchID, CmbBatchNo.SelectedValue) = "1" Then
+            MessageBox.Show(Clsmain.GetMsg("ItemStop"), Clsmain.GetMsg("HeaderRepN"))
             Me.CmbItemNo.Focus()
             ValidationsData = False
             Exit Function
         ElseIf Val(TxtQty.Text) <= 0 Then
-            MessageBox.Show(GetMsg("EnterQunatityN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("EnterQunatityN"), Clsmain.GetMsg("HeaderRepN"))
             Me.CmbWarehoseName.Focus()
             ValidationsData = False
             Exit Function
         ElseIf Val(TxtPrice.Text) < 0 Then
-            MessageBox.Show(GetMsg("EnterPriceItemN"), GetMsg("HeaderRepN"))
+            MessageBox.Show(Clsmain.GetMsg("EnterPriceItemN"), Clsmain.GetMsg("HeaderRepN"))
             TxtQty.Focus()
             ValidationsData = False
             Exit Function
 
         ElseIf DeleteROW = "" Then
             If (Not IsValisWare(CmbWarehoseName.SelectedValue) = "") Then
-                MessageBox.Show(GetMsg("WarehouseMult"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("WarehouseMult"), Clsmain.GetMsg("HeaderRepN"))
 
                 Me.CmbWarehoseName.Focus()
                 ValidationsData = False
@@ -363,36 +363,36 @@ Partial Public Class FrmTransferBranches
         ' This is the unit net price, rounded to 2 places, compared with cost. For example, a net
         ' of 95 over a quantity of 10 gives 9.50, which is under a cost of 9.75 and triggers the
         ' warning. The quantity is already known to be above zero, so the division is safe.
-        If Math.Round(Val(TxtNetItems.Text) / Val(TxtQty.Text), 2) < Math.Round(Val(ItemCostPrice), 2) Then
+        If Math.Round(Val(TxtNetItems.Text) / Val(TxtQty.Text), 2) < Math.Round(Val(ClsItem.ItemCostPrice), 2) Then
             If ClsPer.HasPermission(PermissionString, 287) Then
-                Dim result As String = MessageBox.Show(GetMsg("EnterCostN") + vbNewLine + GetMsg("ConN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                Dim result As String = MessageBox.Show(Clsmain.GetMsg("EnterCostN") + vbNewLine + Clsmain.GetMsg("ConN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If result = vbYes Then
                 Else
                     ValidationsData = False
                     Exit Function
                 End If
             Else
-                MessageBox.Show(GetMsg("EnterCostN"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("EnterCostN"), Clsmain.GetMsg("HeaderRepN"))
                 TxtPrice.Focus() : ValidationsData = False : Exit Function
             End If
         End If
         ' When price list index 2 is selected and locked, the minimum-price check is skipped.
         If CmbPrice.SelectedIndex = 2 And CmbPrice.Enabled = False Then
             GoTo 1000
-        ElseIf Math.Round(Val(TxtPrice.Text), 2) < Math.Round(Val(ItemSalesmanPrice), 2) Then
+        ElseIf Math.Round(Val(TxtPrice.Text), 2) < Math.Round(Val(ClsItem.ItemSalesmanPrice), 2) Then
             If ClsPer.HasPermission(PermissionString, 631) Then
-                Dim result As String = MessageBox.Show(GetMsg("MinPrice") + vbNewLine + GetMsg("ConN"), GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                Dim result As String = MessageBox.Show(Clsmain.GetMsg("MinPrice") + vbNewLine + Clsmain.GetMsg("ConN"), Clsmain.GetMsg("HeaderRepN"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If result = vbYes Then
                     GoTo 1000
                 Else
                     ' Answering No resets the price to the minimum, rounded to 4 places, and
                     ' rejects the line.
-                    TxtPrice.Text = Math.Round(Val(ItemSalesmanPrice), 4)
+                    TxtPrice.Text = Math.Round(Val(ClsItem.ItemSalesmanPrice), 4)
                     ValidationsData = False
                     Exit Function
                 End If
             Else
-                MessageBox.Show(GetMsg("MinPrice"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("MinPrice"), Clsmain.GetMsg("HeaderRepN"))
                 TxtPrice.Focus() : ValidationsData = False : Exit Function
             End If
         End If
@@ -401,7 +401,7 @@ Partial Public Class FrmTransferBranches
         ' Without permission 271, a transfer must be tied to an order number.
         If ClsPer.HasPermission(PermissionString, 271) = False Then
             If Val(TxtTypeOrderNo.Text) = 0 Then
-                MessageBox.Show(GetMsg("OrdrNotTransfer"), GetMsg("HeaderRepN"))
+                MessageBox.Show(Clsmain.GetMsg("OrdrNotTransfer"), Clsmain.GetMsg("HeaderRepN"))
                 CmbType.Focus()
                 ValidationsData = False
                 Exit Function
@@ -416,7 +416,7 @@ Partial Public Class FrmTransferBranches
         End If
 
         ' Item types 1 and 6 skip the stock check. GetQuantity returning True rejects the line.
-        If ItemType <> 1 And ItemType <> 6 Then
+        If ClsItem.ItemType <> 1 And ClsItem.ItemType <> 6 Then
             If GetQuantity() Then
                 ValidationsData = False
                 TxtQty.Focus()
@@ -440,7 +440,7 @@ Partial Public Class FrmTransferBranches
             ' The quantity still open on the linked order is in base units: ordered, less what
             ' other transfers delivered, less what the grid already holds. For example, 120 - 48 -
             ' 24 = 48.
-            QtyR = GetQuantityReturn(CmbItemNo.Text, CmbUnitName.SelectedValue, CmbWarehouseTo.SelectedValue, CmbBranchTo.SelectedValue, TxtTypeOrderNo.Text, FinancialID, 9, CmbBatchNo.SelectedValue) - GetDeliveryQty() - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue))
+            QtyR = Clsmain.GetQuantityReturn(CmbItemNo.Text, CmbUnitName.SelectedValue, CmbWarehouseTo.SelectedValue, CmbBranchTo.SelectedValue, TxtTypeOrderNo.Text, FinancialID, 9, CmbBatchNo.SelectedValue) - GetDeliveryQty() - Val(SumQty(CmbItemNo.Text, CmbWarehoseName.SelectedValue, CmbBatchNo.SelectedValue))
 
             If Val(TxtQtyFill.Text) <> "0" Then
                 ' This converts to the selected unit, so 48 / 12 = 4. If TxtQtyFill is zero, the
@@ -452,7 +452,7 @@ Partial Public Class FrmTransferBranches
             If Val(TxtQty.Text) > Val([GetType]) Then
                 ' An excess is capped to the open quantity, and True is returned so the caller
                 ' rejects the line. An exception leaves CheckQty False, so the line passes.
-                MessageBox.Show(GetMsg("QrtChekSalesDel") + vbNewLine + GetMsg("AtualQtyNDel") + [GetType], GetMsg("HeaderRepN")) : TxtQty.Text = [GetType]
+                MessageBox.Show(Clsmain.GetMsg("QrtChekSalesDel") + vbNewLine + Clsmain.GetMsg("AtualQtyNDel") + [GetType], Clsmain.GetMsg("HeaderRepN")) : TxtQty.Text = [GetType]
                 CheckQty = True
             End If
         Catch ex As Exception

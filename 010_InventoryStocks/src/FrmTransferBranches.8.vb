@@ -51,7 +51,7 @@ Partial Public Class FrmTransferBranches
                 DGVINVOICE.Rows(ROW).Cells("NetDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("QuantityFull").Value = Val(TxtQtyFill.Text)
 
-                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
+                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
                 DGVINVOICE.Rows(ROW).Cells("SerialNo").Value = SerialNoR
                 DGVINVOICE.Rows(ROW).Cells("NotesItem").Value = NotesItemR
 
@@ -79,7 +79,7 @@ Partial Public Class FrmTransferBranches
                 DGVINVOICE.Rows(ROW).Cells("NetDetails").Value = Math.Round(Val(DGVINVOICE.Rows(ROW).Cells("Quantity").Value) * Val(DGVINVOICE.Rows(ROW).Cells("Price").Value), 4)
                 DGVINVOICE.Rows(ROW).Cells("QuantityFull").Value = Val(TxtQtyFill.Text)
 
-                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
+                DGVINVOICE.Rows(ROW).Cells("CostPrice").Value = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
                 DGVINVOICE.Rows(ROW).Cells("SerialNo").Value = SerialNoR
                 DGVINVOICE.Rows(ROW).Cells("NotesItem").Value = NotesItemR
 
@@ -109,7 +109,7 @@ Partial Public Class FrmTransferBranches
 
             ' The serial-number dialog is modal, so it must close before validation and adding
             ' run.
-            If GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
+            If Clsmain.GetEnter4("Items", "StatusSerialNo", "ItemID", CmbItemNo.Text) = "True" Then
                 Dim SubS As New FrmInvoiceSerialNo
                 SubS.ShowDialog()
             End If
@@ -149,7 +149,7 @@ Partial Public Class FrmTransferBranches
 
                         dr("NetDetails") = Math.Round(Val(TxtQty.Text) * Val(TxtPrice.Text), 4)
                         dr("QuantityFull") = Val(TxtQtyFill.Text)
-                        dr("CostPrice") = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
+                        dr("CostPrice") = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
 
                         dr("OfferItem") = 0
                         dr("ProductItem") = 0
@@ -194,7 +194,7 @@ Partial Public Class FrmTransferBranches
 
                             dr("NetDetails") = Math.Round(Val(TxtQty.Text) * Val(TxtPrice.Text), 4)
                             dr("QuantityFull") = Val(TxtQtyFill.Text)
-                            dr("CostPrice") = Math.Round(Val(PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
+                            dr("CostPrice") = Math.Round(Val(Clsmain.PricsItems(CmbItemNo.Text, CmbUnitName.SelectedValue, BranchID, 2)), 4)
 
                             dr("OfferItem") = 0
                             dr("ProductItem") = 0
@@ -306,7 +306,7 @@ Partial Public Class FrmTransferBranches
             BtnPrint.Enabled = False
             ' Shows a preview form when ChprintTransfer is "True" or Chprintinvoice is "False".
             ' Otherwise it prints straight to the printer.
-            If GetRegValue(GetApplicationName, "ChprintTransfer") = "True" Or GetRegValue(GetApplicationName, "Chprintinvoice") = "False" Then
+            If Clsmain.GetRegValue(Clsmain.GetApplicationName, "ChprintTransfer") = "True" Or Clsmain.GetRegValue(Clsmain.GetApplicationName, "Chprintinvoice") = "False" Then
 
                 ' A non-numeric TxtID throws here and the whole print is skipped. The value is
                 ' re-formatted with the invariant culture, so the SQL gets a plain number. Quotes
@@ -329,7 +329,7 @@ Partial Public Class FrmTransferBranches
 
                 Dim ViewReport As New FrmMainReport
                 ViewReport.CopyNo = Val(LblCopyNo.Text)
-                If GetRegValue(GetApplicationName, "ChprintTransfer") = "True" Then
+                If Clsmain.GetRegValue(Clsmain.GetApplicationName, "ChprintTransfer") = "True" Then
                     Phonetype = "2"
                 Else
                     Phonetype = "14"
@@ -340,16 +340,16 @@ Partial Public Class FrmTransferBranches
                 If TxtTotal.PasswordChar = "*" Then
                     If currentLanguage = "ar-Sa" Then
 
-                        ViewReport.GetValueHi(Phonetype, tafketArb(GetDis(TxtTotal.Text), CurrName, PartCurr), False)
+                        ViewReport.GetValueHi(Phonetype, Clsmain.tafketArb(Clsmain.GetDis(TxtTotal.Text), CurrName, PartCurr), False)
                     ElseIf currentLanguage = "en-Us" Then
-                        ViewReport.GetValueHi(Phonetype, tafketEng(GetDis(TxtTotal.Text), CurrName, PartCurr), False)
+                        ViewReport.GetValueHi(Phonetype, Clsmain.tafketEng(Clsmain.GetDis(TxtTotal.Text), CurrName, PartCurr), False)
                     End If
 
                 Else
                     If currentLanguage = "ar-Sa" Then
-                        ViewReport.GetValueHi(Phonetype, tafketArb(GetDis(TxtTotal.Text), CurrName, PartCurr), True)
+                        ViewReport.GetValueHi(Phonetype, Clsmain.tafketArb(Clsmain.GetDis(TxtTotal.Text), CurrName, PartCurr), True)
                     ElseIf currentLanguage = "en-Us" Then
-                        ViewReport.GetValueHi(Phonetype, tafketEng(GetDis(TxtTotal.Text), CurrName, PartCurr), True)
+                        ViewReport.GetValueHi(Phonetype, Clsmain.tafketEng(Clsmain.GetDis(TxtTotal.Text), CurrName, PartCurr), True)
                     End If
 
                 End If
@@ -391,9 +391,9 @@ Partial Public Class FrmTransferBranches
                 paramFields = Report.DataDefinition.ParameterFields
                 SetParameter(paramFields, "Per", 1)
                 If currentLanguage = "ar-Sa" Then
-                    SetParameter(paramFields, "Per1", tafketArb(GetDis(TxtTotal.Text), CurrName, PartCurr))
+                    SetParameter(paramFields, "Per1", Clsmain.tafketArb(Clsmain.GetDis(TxtTotal.Text), CurrName, PartCurr))
                 ElseIf currentLanguage = "en-Us" Then
-                    SetParameter(paramFields, "Per1", tafketEng(GetDis(TxtTotal.Text), CurrName, PartCurr))
+                    SetParameter(paramFields, "Per1", Clsmain.tafketEng(Clsmain.GetDis(TxtTotal.Text), CurrName, PartCurr))
                 End If
 
                 ' Each optional parameter has its own Try. A failure setting one does not stop the
@@ -432,12 +432,12 @@ Partial Public Class FrmTransferBranches
 
                 Report.PrintOptions.NoPrinter = False
 
-                Report.PrintOptions.PrinterName = GetRegValue(GetApplicationName, "printinvoice")
+                Report.PrintOptions.PrinterName = Clsmain.GetRegValue(Clsmain.GetApplicationName, "printinvoice")
 
 
                 ' 1 is A4, 2 is A5 landscape and 3 is Letter. 4 looks up a paper size by name on
                 ' the chosen printer. Any other value keeps the report's own size.
-                Dim Sizes As Double = Val(GetRegValue(GetApplicationName, "sizeprintinvoice"))
+                Dim Sizes As Double = Val(Clsmain.GetRegValue(Clsmain.GetApplicationName, "sizeprintinvoice"))
                 If Sizes = 1 Then
                     Report.PrintOptions.PaperSize = PaperSize.PaperA4
                 ElseIf Sizes = 2 Then
@@ -446,7 +446,7 @@ Partial Public Class FrmTransferBranches
                 ElseIf Sizes = 3 Then
                     Report.PrintOptions.PaperSize = PaperSize.PaperLetter
                 ElseIf Sizes = 4 Then
-                    Report.PrintOptions.PaperSize = GetPapersizeID(Report.PrintOptions.PrinterName.ToString(), "lanmebex")
+                    Report.PrintOptions.PaperSize = Clsmain.GetPapersizeID(Report.PrintOptions.PrinterName.ToString(), "lanmebex")
 
                 End If
                 ' One copy, collated; start and end page 0 print all pages.
@@ -454,11 +454,11 @@ Partial Public Class FrmTransferBranches
 
             End If
             ' The new copy count is saved after both the preview and the direct print.
-            UpdateCopayInNo(TxtInvoiceNo.Text, BranchID, "5")
+            Clsmain.UpdateCopayInNo(TxtInvoiceNo.Text, BranchID, "5")
             BtnPrint.Enabled = True
             ' Without permission 781, the button stays disabled once the copy count is positive.
             ' After the raise at 277 this holds for any count that started at zero or more.
-            If HasPermission(PermissionString, CInt(781)) = False Then
+            If ClsPer.HasPermission(PermissionString, CInt(781)) = False Then
 
                 If Val(LblCopyNo.Text) > 0 Then
 
@@ -496,9 +496,9 @@ Partial Public Class FrmTransferBranches
     ''' </summary>
     Private Sub CmbItemName_GotFocus(sender As Object, e As EventArgs) Handles CmbItemName.GotFocus
         If currentLanguage = "ar-Sa" Then
-            SetKeyboardLanguage("AR")
+            Clsmain.SetKeyboardLanguage("AR")
         ElseIf currentLanguage = "en-Us" Then
-            SetKeyboardLanguage("EN")
+            Clsmain.SetKeyboardLanguage("EN")
         End If
     End Sub
 End Class

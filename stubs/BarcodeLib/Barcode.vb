@@ -59,6 +59,8 @@ Public Class Barcode
     Public Property LabelPosition As LabelPositions = LabelPositions.BOTTOMCENTER
     Public Property RotateFlipType As RotateFlipType = RotateFlipType.RotateNoneFlipNone
     Public Property LabelFont As New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
+    ''' <summary>The label's text, when it is not the encoded value itself (it may hold several lines).</summary>
+    Public Property Txtbelow As String = ""
     ''' <summary>The bars of the last encoded value, one character a module: 1 a bar, 0 a space.</summary>
     Public ReadOnly Property EncodedValue As String = ""
     ''' <summary>Milliseconds the last Encode took.</summary>
@@ -69,9 +71,10 @@ Public Class Barcode
         Dim bars = Modules(iType, StringToEncode)
         _EncodedValue = bars
         Dim img As New Bitmap(Math.Max(Width, 1), Math.Max(Height, 1))
+        Dim label = If(String.IsNullOrEmpty(Txtbelow), StringToEncode, Txtbelow)
         Using g = Graphics.FromImage(img)
             g.Clear(BackColor)
-            Dim labelHeight = If(IncludeLabel, CInt(Math.Ceiling(g.MeasureString(StringToEncode, LabelFont).Height)), 0)
+            Dim labelHeight = If(IncludeLabel, CInt(Math.Ceiling(g.MeasureString(label, LabelFont).Height)), 0)
             Dim barTop = If(IncludeLabel AndAlso LabelPosition <= LabelPositions.TOPRIGHT, labelHeight, 0)
             Dim barHeight = Math.Max(img.Height - labelHeight, 1)
             Dim moduleWidth = Math.Max(img.Width \ bars.Length, 1)
@@ -81,11 +84,11 @@ Public Class Barcode
                     If bars(i) = "1"c Then g.FillRectangle(pen, left + i * moduleWidth, barTop, moduleWidth, barHeight)
                 Next
                 If IncludeLabel Then
-                    Dim textWidth = CInt(g.MeasureString(StringToEncode, LabelFont).Width)
+                    Dim textWidth = CInt(g.MeasureString(label, LabelFont).Width)
                     Dim textAlign = If(LabelPosition Mod 3 = 0, AlignmentPositions.LEFT, If(LabelPosition Mod 3 = 1, AlignmentPositions.CENTER, AlignmentPositions.RIGHT))
                     Dim textTop = If(barTop > 0, 0, img.Height - labelHeight)
                     g.FillRectangle(New SolidBrush(BackColor), 0, textTop, img.Width, labelHeight)
-                    g.DrawString(StringToEncode, LabelFont, pen, Offset(textAlign, img.Width, textWidth), textTop)
+                    g.DrawString(label, LabelFont, pen, Offset(textAlign, img.Width, textWidth), textTop)
                 End If
             End Using
         End Using

@@ -49,12 +49,12 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _data = dataTable
         End Sub
 
-        ''' <summary>The tables of the data source, in order (a DataSet's tables, or the one table).</summary>
+        ''' <summary>The tables of the data source that hold rows, in order (a DataSet's tables, or the one table).</summary>
         Public Function DataTables() As List(Of DataTable)
             Dim list As New List(Of DataTable)
             If TypeOf _data Is DataSet Then
                 For Each t As DataTable In CType(_data, DataSet).Tables
-                    list.Add(t)
+                    If t.Rows.Count > 0 Then list.Add(t)
                 Next
             ElseIf TypeOf _data Is DataTable Then
                 list.Add(CType(_data, DataTable))
