@@ -107,6 +107,9 @@ Public Class SqlServerTests
         Dim f = Table("select isnull(sum(Salary),0) as Total, count(*) as N from UsersData where NoActive = 1")
         Assert.AreEqual(0D, f.Rows(0)("Total"))
         Assert.AreEqual(1, CInt(f.Rows(0)("N")))
+        Assert.AreEqual(1, Run("Update UsersData set Salary=@Salary, NoActive='True' where UserID=@UserID", "@Salary", 99.25D, "@UserID", 8))
+        Assert.AreEqual(99.25D, Table("select Salary from UsersData where NoActive = 1").Rows(0)("Salary"))
+
         Dim d = Table("select dateadd(month, 1, DateGr) as NextMonth, datediff(day, DateGr, '2026-02-02') as Days, convert(nvarchar, DateGr, 103) as Shown, month(DateGr) as M from UsersData where UserID = @ID", "@ID", 7)
         Assert.AreEqual(New DateTime(2026, 2, 28), d.Rows(0)("NextMonth"))
         Assert.AreEqual(2, d.Rows(0)("Days"))

@@ -338,7 +338,7 @@ Partial Class FrmEmployee
 
     ''' <summary>Places field number index of a tab and its caption: two a row, the first on the right.</summary>
     Private Shared Sub AddField(page As System.Windows.Forms.TabPage, caption As System.Windows.Forms.Label, text As String, field As System.Windows.Forms.Control, index As Integer)
-        Dim captionLeft As Integer = If(index Mod 2 = 0, 740, 320)
+        Dim captionLeft As Integer = If(index Mod 2 = 0, 750, 410)
         Dim top As Integer = 15 + 32 * (index \ 2)
         caption.SetBounds(captionLeft, top, 110, 23)
         caption.Text = text

@@ -1,7 +1,9 @@
 ' Replacement for BarcodeLib (a barcode image library that no package registry serves), with only the
-' members that the program calls. The bar pattern of each symbology comes from ZXing.Net's writers;
-' this class draws it at the asked size with the label and alignment asked for. Symbologies that
-' ZXing.Net cannot write (PostNet, Code 11, Standard 2 of 5, Telepen, UPC add-ons) raise an error.
+' members that the program calls. The bar pattern of each symbology comes from ZXing.Net's writers,
+' and of Standard 2 of 5 (which ZXing.Net lacks, and which the label screen picks for item numbers
+' of four digits or more) from the table below; this class draws it at the asked size with the
+' label and alignment asked for. Other symbologies that ZXing.Net cannot write (PostNet, Code 11,
+' Telepen, UPC add-ons) raise an error.
 Imports System.Diagnostics
 Imports System.Drawing
 Imports System.Text
@@ -108,6 +110,7 @@ Public Class Barcode
     ''' <summary>The module pattern (1 bar, 0 space) of a value in a symbology, from ZXing.Net.</summary>
     Private Shared Function Modules(iType As TYPE, value As String) As String
         If String.IsNullOrEmpty(value) Then Throw New ArgumentException("Input data not allowed to be blank.")
+        If iType = TYPE.Standard2of5 Then Return Standard2of5(value)
         Dim format As BarcodeFormat
         Select Case iType
             Case TYPE.UPCA : format = BarcodeFormat.UPC_A
@@ -129,6 +132,24 @@ Public Class Barcode
             sb.Append(If(matrix(x, 0), "1"c, "0"c))
         Next
         Return sb.ToString()
+    End Function
+
+    ''' <summary>The wide (W) and narrow (N) bars of each digit in Standard 2 of 5.</summary>
+    Private Shared ReadOnly Digits2of5 As String() = {"NNWWN", "WNNNW", "NWNNW", "WWNNN", "NNWNW", "WNWNN", "NWWNN", "NNNWW", "WNNWN", "NWNWN"}
+
+    ''' <summary>
+    ''' Standard 2 of 5: only the bars carry data, five a digit of which two are wide, between the
+    ''' start bars WWN and the stop bars WNW; every space is narrow. A wide bar is three modules.
+    ''' </summary>
+    Private Shared Function Standard2of5(value As String) As String
+        If Not value.All(Function(c) c >= "0"c AndAlso c <= "9"c) Then Throw New ArgumentException("Standard 2 of 5 encodes digits only.")
+        Dim sb As New StringBuilder()
+        For Each bars In {"WWN"}.Concat(value.Select(Function(c) Digits2of5(AscW(c) - AscW("0"c)))).Concat({"WNW"})
+            For Each bar In bars
+                sb.Append(If(bar = "W"c, "111", "1")).Append("0"c)
+            Next
+        Next
+        Return sb.ToString().TrimEnd("0"c)
     End Function
 
 End Class

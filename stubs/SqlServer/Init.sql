@@ -140,3 +140,7 @@ DO $$ BEGIN
     CREATE OPERATOR public.!~~ (LEFTARG = numeric, RIGHTARG = text, FUNCTION = public.tsql_notlike);
   END IF;
 END $$;
+-- Numbers kept as text, as SQL Server reads them in ROUND/ABS and CONVERT(nvarchar, text, style).
+CREATE OR REPLACE FUNCTION public.round(citext, integer) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$ SELECT round(public.tsql_num($1), $2) $$;
+CREATE OR REPLACE FUNCTION public.abs(citext) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$ SELECT abs(public.tsql_num($1)) $$;
+CREATE OR REPLACE FUNCTION public.to_char(citext, text) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text $$;

@@ -287,11 +287,13 @@ Public Module TSql
                     Dim boundary = True
                     Select Case w
                         Case "select"
-                            If (k = "insert" AndAlso Not seenValues) OrElse {"union", "all", "except", "intersect", "exists"}.Contains(prev) Then boundary = False
+                            If ((k = "insert" OrElse k = "with") AndAlso Not seenValues) OrElse {"union", "all", "except", "intersect", "exists"}.Contains(prev) Then boundary = False
+
                         Case "set"
                             If (k = "update" AndAlso Not seenSet) OrElse k = "alter" Then boundary = False
                         Case "insert", "update", "delete"
-                            If {"on", "for", "after", "of", ","}.Contains(prev) Then boundary = False
+                            If (k = "create" OrElse k = "alter") AndAlso {"on", "for", "after", "of", ","}.Contains(prev) Then boundary = False
+
                         Case "drop", "alter"
                             If k = "alter" Then boundary = False
                         Case "rollback"
