@@ -11,7 +11,7 @@ fi
 bash stubs/SqlServer/service.sh start
 trap 'bash stubs/SqlServer/service.sh stop' EXIT
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/*/tools/nunit3-console.exe | tail -1)
-mono "$runner" ${B}bin/Tests.dll --inprocess --result=${B}TestResult.xml --noheader || true
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" ${B}bin/Tests.dll --inprocess --result=${B}TestResult.xml --noheader || true
 passed=$(grep -o 'passed="[0-9]*"' ${B}TestResult.xml | head -1 | tr -dc 0-9)
 failed=$(grep -o 'failed="[0-9]*"' ${B}TestResult.xml | head -1 | tr -dc 0-9)
 echo "${passed:-0} passed, ${failed:-1} failed"

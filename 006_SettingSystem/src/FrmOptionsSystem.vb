@@ -33,9 +33,5 @@ Partial Public Class FrmOptionsSystem
     ''' an Integer as 0 until assigned.
     ''' </summary>
     Dim X As Boolean, t As Integer
-    ''' <summary>
-    ''' No instance is created here, so Clsmain is Nothing until some other part of the class
-    ''' assigns it.
-    ''' </summary>
-    Dim Clsmain As ClsClasses
+    Dim Clsmain As New ClsClasses
 End Class

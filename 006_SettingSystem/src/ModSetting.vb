@@ -21,5 +21,23 @@ Module ModSetting
     Public FinancialID As String
     Public AppTyp As String = ""
 
+    Private ReadOnly ClsModule As New Classes.ClsClasses
+
+    Function GetMsg(ByVal Msg As String) As String
+        Return ClsModule.GetMsg(Msg)
+    End Function
+    Function GetApplicationName() As String
+        Return ClsModule.GetApplicationName()
+    End Function
+    Sub SetCommCurrentUserVar(ByVal RegKey As String, ByVal VarName As String, ByVal datapath As String)
+        ClsModule.SetCommCurrentUserVar(RegKey, VarName, datapath)
+    End Sub
+    Function MaxAccount(ByVal Sql As String) As Object
+        Return ClsModule.MaxAccount(Sql)
+    End Function
+    ''' <summary>The report period that the report screens open on (Classes' GetSetting("D")).</summary>
+    Sub SaveSetting(ByVal No As String)
+        ClsModule.SaveSetting(No)
+    End Sub
 
 End Module
