@@ -82,6 +82,7 @@ CREATE TABLE [dbo].[AllInvoices] (
     [InvoiceTypeTax] nvarchar(255) NULL,
     [Invoicexml] nvarchar(max) NULL,
     [InvQrCode] nvarchar(max) NULL,
+    [ItemNameEng] nvarchar(255) NULL,
     [MobileCustomer] nvarchar(255) NULL,
     [NetInv] decimal(18,4) NULL,
     [Note] nvarchar(max) NULL,
@@ -91,6 +92,8 @@ CREATE TABLE [dbo].[AllInvoices] (
     [PaidTaxProvider] bit NULL,
     [PaymentPolicyID] int NULL,
     [PayType] int NULL,
+    [PCName] nvarchar(255) NULL,
+    [PCNameEng] nvarchar(255) NULL,
     [PCTaxNo] nvarchar(255) NULL,
     [PerTaxAmount] float NULL,
     [PofitInvoice] decimal(18,4) NULL,
@@ -118,6 +121,8 @@ CREATE TABLE [dbo].[AllInvoices] (
     [TypeErrorWarinig] nvarchar(255) NULL,
     [TypeOrderPos] int NULL,
     [TypeReturn] int NULL,
+    [Units] nvarchar(255) NULL,
+    [UnitsEng] nvarchar(255) NULL,
     [UpdatePrice] int NULL,
     [UploadGAZT] bit NULL,
     [UserID] int NULL,
@@ -137,6 +142,7 @@ CREATE TABLE [dbo].[AllInvoicesDetails] (
     [InvoiceCode] int NULL,
     [InvoiceItemID] int NULL,
     [ItemID] nvarchar(255) NULL,
+    [ItemName] nvarchar(255) NULL,
     [ItemReInvoiceID] int NULL,
     [ItemSpID] nvarchar(255) NULL,
     [NetDetails] decimal(18,4) NULL,
@@ -551,7 +557,9 @@ CREATE TABLE [dbo].[CustomerCouponDetails] (
 )
 GO
 CREATE TABLE [dbo].[CustomerGiftPoint] (
+    [DateGr] nvarchar(255) NULL,
     [Done] bit NULL,
+    [InvoiceID] int NULL,
     [NameGif] nvarchar(255) NULL,
     [PointCount] decimal(18,4) NULL,
     [PointDis] decimal(18,4) NULL,
@@ -1231,7 +1239,8 @@ CREATE TABLE [dbo].[Loans] (
     [LoanOrderDate] nvarchar(255) NULL,
     [LoanOrderNo] nvarchar(255) NULL,
     [LoansDone] bit NULL,
-    [Note] nvarchar(255) NULL
+    [Note] nvarchar(255) NULL,
+    [ToMonth] nvarchar(50) NULL
 )
 GO
 CREATE TABLE [dbo].[LoansDetails] (
@@ -1386,7 +1395,7 @@ CREATE TABLE [dbo].[OpenBalanceLeave] (
 )
 GO
 CREATE TABLE [dbo].[OthersForms] (
-    [ID] int IDENTITY(1,1) NOT NULL,
+    [ID] int NULL,
     [Address] nvarchar(255) NULL,
     [BranchID] int NULL,
     [DateIn] nvarchar(50) NULL,
@@ -1726,7 +1735,7 @@ CREATE TABLE [dbo].[SettingBarcode] (
 )
 GO
 CREATE TABLE [dbo].[SettingColor] (
-    [ID] int IDENTITY(1,1) NOT NULL,
+    [ID] int NULL,
     [NameColor] nvarchar(255) NULL,
     [NameValue] nvarchar(255) NULL,
     [NameValueEng] nvarchar(255) NULL
@@ -1956,7 +1965,7 @@ CREATE TABLE [dbo].[SMSSettings] (
 )
 GO
 CREATE TABLE [dbo].[SocialnsuranceAmount] (
-    [ID] int IDENTITY(1,1) NOT NULL,
+    [ID] int NULL,
     [BasicSalary] float NULL,
     [ContractEnd] nvarchar(255) NULL,
     [ContractStart] nvarchar(255) NULL,
@@ -1970,6 +1979,7 @@ CREATE TABLE [dbo].[SocialnsuranceAmount] (
     [NoOfVacationDay] int NULL,
     [OtherAllow] float NULL,
     [PayType] int NULL,
+    [SocialnsuranceAmount] float NULL,
     [TicketAmount] float NULL,
     [TransAllow] float NULL,
     [WorkingDays] int NULL,
@@ -2214,7 +2224,7 @@ CREATE TABLE [dbo].[UsersLogin] (
 )
 GO
 CREATE TABLE [dbo].[WhatsAppBusiness] (
-    [ID] int IDENTITY(1,1) NOT NULL,
+    [ID] int NULL,
     [CompanyType] int NULL,
     [TemplatesType] int NULL,
     [WhatsAppBusinessAccountID] nvarchar(50) NULL,
@@ -2277,6 +2287,7 @@ CREATE VIEW [dbo].[View_CollectingItems] AS
 SELECT a.[BranchID] AS [BranchID],
     a.[FrmValue] AS [FrmValue],
     d.[ItemID] AS [ItemID],
+    d.[ItemName] AS [ItemName],
     d.Quantity AS [QtyAv],
     d.[Quantity] AS [Quantity],
     d.[UnitID] AS [UnitID],
@@ -2285,6 +2296,7 @@ FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCod
 GO
 CREATE VIEW [dbo].[View_CostProduction] AS
 SELECT t.[AccName] AS [AccName],
+    c.[CostName] AS [CostName],
     c.[CostNo] AS [CostNo],
     c.[CostPercent] AS [CostPercent],
     c.[CostType] AS [CostType]
@@ -2477,6 +2489,7 @@ SELECT CAST(NULL AS nvarchar(255)) AS [AccCashID],
     a.CostCenterID AS [CostCenterID],
     p.CountryID AS [CountryID],
     ISNULL(p.PCName,a.CustomerName) AS [Customer],
+    a.[CustomerBranchID] AS [CustomerBranchID],
     a.[CustomerName] AS [CustomerName],
     a.[DateEnd] AS [DateEnd],
     a.[DateGr] AS [DateGr],
@@ -2500,7 +2513,7 @@ SELECT CAST(NULL AS nvarchar(255)) AS [AccCashID],
     CAST(NULL AS decimal(18,4)) AS [PaymentAmount],
     CAST(NULL AS decimal(18,4)) AS [PaymentInv],
     a.[PayType] AS [PayType],
-    p.[PCName] AS [PCName],
+    a.[PCName] AS [PCName],
     a.[PofitInvoice] AS [PofitInvoice],
     CAST(NULL AS decimal(18,4)) AS [PointAmount],
     a.[PrCuID] AS [PrCuID],
@@ -2629,8 +2642,8 @@ SELECT CAST(NULL AS nvarchar(255)) AS [AccCashID],
     a.InvoiceID AS [InvoiceID1],
     a.[InvoiceTypeTax] AS [InvoiceTypeTax],
     d.[ItemID] AS [ItemID],
-    i.[ItemName] AS [ItemName],
-    i.[ItemNameEng] AS [ItemNameEng],
+    d.[ItemName] AS [ItemName],
+    a.[ItemNameEng] AS [ItemNameEng],
     CAST(NULL AS nvarchar(255)) AS [ItemNameSp],
     CAST(NULL AS nvarchar(255)) AS [ItemNameSpEng],
     d.[ItemSpID] AS [ItemSpID],
@@ -2669,8 +2682,8 @@ SELECT CAST(NULL AS nvarchar(255)) AS [AccCashID],
     p.[PCExtraNo] AS [PCExtraNo],
     p.[PCGroupVATNo] AS [PCGroupVATNo],
     p.[PCIDistrict] AS [PCIDistrict],
-    p.[PCName] AS [PCName],
-    p.[PCNameEng] AS [PCNameEng],
+    a.[PCName] AS [PCName],
+    a.[PCNameEng] AS [PCNameEng],
     p.[PcStatus] AS [PcStatus],
     p.TaxNo AS [PCTaxNo],
     p.[PCType] AS [PCType],
@@ -2813,6 +2826,8 @@ SELECT d.[BankID] AS [BankID],
     v.[BranchID] AS [BranchID],
     d.[CheckDate] AS [CheckDate],
     d.[CheckNo] AS [CheckNo],
+    d.[ComissCard] AS [ComissCard],
+    d.[ComissTax] AS [ComissTax],
     d.[CostCenterID] AS [CostCenterID],
     v.[DateGr] AS [DateGr],
     v.[DateHi] AS [DateHi],
@@ -2831,6 +2846,7 @@ SELECT d.[BankID] AS [BankID],
     d.[PromissoryStats] AS [PromissoryStats],
     v.[RefDocDate] AS [RefDocDate],
     v.[RefDocNo] AS [RefDocNo],
+    d.[StatsPay] AS [StatsPay],
     d.[TaxAmountExp] AS [TaxAmountExp],
     d.TaxNo AS [TaxNo],
     d.[ToAccID] AS [ToAccID],
@@ -2877,6 +2893,7 @@ SELECT t.AccID AS [AccID],
     t.[MaxBalance] AS [MaxBalance],
     b.[StartCredit] AS [StartCredit],
     b.[StartDebit] AS [StartDebit],
+    t.[TaxNo] AS [TaxNo],
     b.[VirualBalance] AS [VirualBalance]
 FROM TreeAccount t LEFT JOIN AccountBalance b ON b.AccID=t.AccID
 GO
@@ -2925,7 +2942,7 @@ SELECT a.AccID AS [AccID],
     a.[InvoiceID] AS [InvoiceID],
     a.NetInv AS [NetTotal],
     a.[PaymentPolicyID] AS [PaymentPolicyID],
-    p.[PCName] AS [PCName],
+    a.[PCName] AS [PCName],
     a.[PrCuID] AS [PrCuID],
     p.TaxNo AS [TaxNo]
 FROM AllInvoices a LEFT JOIN ProviderCustomers p ON p.ProviderCustomerID=a.PrCuID
@@ -3051,12 +3068,15 @@ SELECT i.[AmountVan] AS [AmountVan],
     i.[ItemID] AS [ItemID],
     i.[ItemName] AS [ItemName],
     i.[ItemNameEng] AS [ItemNameEng],
+    i.[Location] AS [Location],
     u.[MinPrice] AS [MinPrice],
+    i.[OtherData] AS [OtherData],
     i.[PriceAverage] AS [PriceAverage],
     i.[PriceCost] AS [PriceCost],
     i.[PriceSales] AS [PriceSales],
     u.Qty AS [Qty],
     q.[QuantityAv] AS [QuantityAv],
+    q.[QuantityIn] AS [QuantityIn],
     q.[SizeID] AS [SizeID],
     u.[UnitBarcode] AS [UnitBarcode],
     u.[UnitDefaut] AS [UnitDefaut],
@@ -3210,6 +3230,7 @@ CREATE VIEW [dbo].[ViewLoanDetials] AS
 SELECT l.EmployeeCode AS [EmployeeCode],
     e.[EmployeeNameA] AS [EmployeeNameA],
     e.[EmployeeNameE] AS [EmployeeNameE],
+    d.[FromMonth] AS [FromMonth],
     d.FromMonth AS [FromMonthD],
     l.InstallmentAmount AS [InstallmentAmount],
     d.InstallmentAmount AS [InstallmentAmountD],
@@ -3230,7 +3251,8 @@ SELECT l.[AccFundID] AS [AccFundID],
     l.[LoanOrderDate] AS [LoanOrderDate],
     l.[LoanOrderNo] AS [LoanOrderNo],
     l.[LoansDone] AS [LoansDone],
-    l.[Note] AS [Note]
+    l.[Note] AS [Note],
+    l.[ToMonth] AS [ToMonth]
 FROM Loans l
 GO
 CREATE VIEW [dbo].[ViewLoansInstallment] AS
@@ -3241,7 +3263,8 @@ SELECT e.[BranchID] AS [BranchID],
     l.[InstallmentIn] AS [InstallmentIn],
     d.IDLoan AS [InstallmentNo],
     l.[LoanOrderDate] AS [LoanOrderDate],
-    l.[LoanOrderNo] AS [LoanOrderNo]
+    l.[LoanOrderNo] AS [LoanOrderNo],
+    l.[ToMonth] AS [ToMonth]
 FROM LoansDetails d INNER JOIN Loans l ON l.LoanOrderNo=d.LoanOrderNo LEFT JOIN EmployeesDetails e ON e.EmployeeCode=l.EmployeeCode
 GO
 CREATE VIEW [dbo].[ViewMainData] AS
@@ -3426,6 +3449,7 @@ SELECT a.[BranchID] AS [BranchID],
     d.[ItemID] AS [ItemID],
     i.[MDCodeGroup] AS [MDCodeGroup],
     d.CostPrice*d.QuantityFull AS [NetCostPriceTotal],
+    d.QuantityFull AS [NetQuantity],
     d.NetDetails AS [NetTotal],
     d.NetDetails-d.CostPrice*d.QuantityFull AS [Profit],
     d.[QuantityBouns] AS [QuantityBouns],
@@ -3440,11 +3464,18 @@ SELECT a.[BranchID] AS [BranchID],
     a.[FrmValue] AS [FrmValue],
     a.InvoiceID AS [InvNo],
     d.[ItemID] AS [ItemID],
+    d.[ItemName] AS [ItemName],
+    a.[ItemNameEng] AS [ItemNameEng],
+    d.[NetDetails] AS [NetDetails],
+    a.[PCName] AS [PCName],
+    a.[PCNameEng] AS [PCNameEng],
     a.[PrCuID] AS [PrCuID],
     d.[Quantity] AS [Quantity],
     d.[QuantityBouns] AS [QuantityBouns],
     d.[TaxDetails] AS [TaxDetails],
-    d.[UnitID] AS [UnitID]
+    d.[UnitID] AS [UnitID],
+    a.[Units] AS [Units],
+    a.[UnitsEng] AS [UnitsEng]
 FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCode
 GO
 CREATE VIEW [dbo].[ViewTrialBalance] AS
@@ -3467,6 +3498,7 @@ CREATE VIEW [dbo].[ViewUnits] AS
 SELECT i.[AmountVan] AS [AmountVan],
     u.[BranchID] AS [BranchID],
     u.ItemID AS [ItemID],
+    i.[Location] AS [Location],
     m.[MName] AS [MName],
     m.[MNameEng] AS [MNameEng],
     i.[OtherData] AS [OtherData],
@@ -4250,6 +4282,70 @@ AS
     FROM [dbo].[AttendanceEmployessAutomated] a
     WHERE a.[EmployeeCode]=@EmployeeCode
 GO
+CREATE FUNCTION [dbo].[GetSplit] (@Text nvarchar(max), @Part nvarchar(10))
+RETURNS nvarchar(max)
+AS
+BEGIN
+    DECLARE @At int
+    SET @At = CHARINDEX('//', @Text)
+    IF @At = 0
+    BEGIN
+        IF @Part = '0' RETURN ''
+        RETURN @Text
+    END
+    IF @Part = '0' RETURN LTRIM(RTRIM(LEFT(@Text, @At - 1)))
+    RETURN LTRIM(RTRIM(SUBSTRING(@Text, @At + 2, LEN(@Text))))
+END
+GO
+CREATE FUNCTION [dbo].[DesInvoice] (@FrmValue int, @Lang int)
+RETURNS nvarchar(255)
+AS
+BEGIN
+    IF @Lang = 1 RETURN (SELECT TOP 1 MDDNameEng FROM MainDataDefault WHERE MDDFrmValue = 4 AND MDDValueNo = @FrmValue)
+    RETURN (SELECT TOP 1 MDDName FROM MainDataDefault WHERE MDDFrmValue = 4 AND MDDValueNo = @FrmValue)
+END
+GO
+CREATE FUNCTION [dbo].[QuantityIn0rOut] (@FrmValue int, @Qty float, @Out int)
+RETURNS float
+AS
+BEGIN
+    IF @FrmValue = 7
+    BEGIN
+        IF @Out = 0 AND @Qty > 0 RETURN @Qty
+        IF @Out = 1 AND @Qty < 0 RETURN -@Qty
+        RETURN 0
+    END
+    IF @Out = 0 AND @FrmValue IN (1, 3, 6, 10, 12, 24, 25, 26, 28) RETURN @Qty
+    IF @Out = 1 AND @FrmValue IN (2, 4, 5, 9, 13, 23, 25, 26, 28) RETURN @Qty
+    RETURN 0
+END
+GO
+CREATE FUNCTION [dbo].[PayrollDes] (@EmployeeCode nvarchar(255), @PayDate nvarchar(50), @Other nvarchar(50), @Type int)
+RETURNS decimal(18,4)
+AS
+BEGIN
+    DECLARE @R decimal(18,4)
+    DECLARE @Month nvarchar(7)
+    SET @Month = LEFT(@PayDate, 7)
+    SET @R = 0
+    IF @Type = 1 SET @R = (SELECT TOP 1 BasicSalary FROM Contracts WHERE EmployeeCode = @EmployeeCode ORDER BY ContractID DESC)
+    IF @Type = 2 SET @R = (SELECT TOP 1 HousingAllow FROM Contracts WHERE EmployeeCode = @EmployeeCode ORDER BY ContractID DESC)
+    IF @Type = 3 SET @R = (SELECT TOP 1 TransAllow FROM Contracts WHERE EmployeeCode = @EmployeeCode ORDER BY ContractID DESC)
+    IF @Type = 4 SET @R = (SELECT TOP 1 HealthInsurance FROM Contracts WHERE EmployeeCode = @EmployeeCode ORDER BY ContractID DESC)
+    IF @Type = 5 SET @R = (SELECT TOP 1 OtherAllow FROM Contracts WHERE EmployeeCode = @EmployeeCode ORDER BY ContractID DESC)
+    IF @Type = 6 SET @R = (SELECT SUM(BonusAmount) FROM BonusOrder WHERE EmployeeCode = @EmployeeCode AND LEFT(BonusOrderDate, 7) = @Month)
+    IF @Type = 7 SET @R = (SELECT SUM(OverTimeAmount) FROM OverTimeOrder WHERE EmployeeCode = @EmployeeCode AND LEFT(OverTimeOrderDate, 7) = @Month)
+    IF @Type = 8 SET @R = (SELECT SUM(TotalOverHourse) FROM OverTimeOrder WHERE EmployeeCode = @EmployeeCode AND LEFT(OverTimeOrderDate, 7) = @Month)
+    IF @Type = 9 SET @R = (SELECT SUM(AbsenceAmount) FROM AbsenceOrder WHERE EmployeeCode = @EmployeeCode AND LEFT(AbsenceOrderStartDate, 7) = @Month)
+    IF @Type = 10 SET @R = (SELECT SUM(CountAbsentNo) FROM AbsenceOrder WHERE EmployeeCode = @EmployeeCode AND LEFT(AbsenceOrderStartDate, 7) = @Month)
+    IF @Type = 11 SET @R = (SELECT SUM(DeductionAmount) FROM DeductionOrder WHERE EmployeeCode = @EmployeeCode AND LEFT(DeductionOrderDate, 7) = @Month)
+    IF @Type = 12 SET @R = (SELECT SUM(InstallmentAmount) FROM LoansDetails WHERE EmployeeCode = @EmployeeCode AND LEFT(MonthDate, 7) = @Month)
+    IF @Type = 13 SET @R = (SELECT TOP 1 Net FROM Contracts WHERE EmployeeCode = @EmployeeCode ORDER BY ContractID DESC)
+    IF @Type = 14 SET @R = (SELECT TOP 1 OpenBalance FROM PayRoll WHERE EmployeeCode = @EmployeeCode AND PayRollDate < @PayDate ORDER BY PayRollDate DESC)
+    IF @Type = 15 SET @R = (SELECT TOP 1 SocialnsuranceAmount FROM Contracts WHERE EmployeeCode = @EmployeeCode ORDER BY ContractID DESC)
+    RETURN ISNULL(@R, 0)
+END
+GO
 INSERT INTO [dbo].[SettingSystem] ([ActiveBatchNo], [ActiveExpired], [AddItemWare], [AddWarehouseAuto], [afterDays], [BackupPath], [BarcodeInvoice], [BarcodeStock], [BookingDay], [CashierUnder], [CeateBackupExitP], [ChangeUserDoc], [ChCostCenter], [ChPriceTaxAdd], [ChRequsetQty], [ChRoundSales], [ChSelectPrint], [ChShowDetailsItem], [ChShowSalesman], [ChTaxBounsPurch], [ChTaxBounsSales], [CreateBackupFDay], [CurrencyCode], [CurrencyName], [CurrencyPart], [CustomerMobileCards], [DayNoEditInvoice], [DayNoInstallement], [DisPercent], [DisPercentCashBack], [DisPoint], [EnterIndentifyCustomer], [ExpireDate], [ExpressInvoicePrint], [GaidCostTransfer], [GaidNoSerial], [GaidOnly], [InvoiceReturn], [InvoiceReturnCh], [ItemSerail], [ItemSerialGroup], [LetterPoint], [MinAmount], [MobieCustCahsier], [NamePrintInvoice], [NamePrintVouchars], [PassWordUser], [PathArchiveDoc], [PerSalesTax], [PostType], [PostVouchersSummary], [PriceDeci], [PriceTransferQty], [PrintHeaderBranch], [PrintNameC], [PrintOptionDoc], [PrintSalesInvoice], [QtyDeci], [RepDescGaid], [RerturnInvoiceMobile], [SalesmanPrice], [SelectDepPos], [SendSMSCusto], [SerialBatchNo], [SerialInvoiceNo], [ShowBalanceCustomer], [ShowDeleiveryPrice], [ShowDetailsForm], [ShowFormSalesman], [ShowIcons], [ShowNameBatch], [ShowPaymentPos], [ShowSetup], [StatsCardNo], [TableInvoice], [TimeOrder], [TybeLangeugeNo], [TypeCalendarNo], [TypeCardNo], [TypeIn], [TypeInvoicePayCash], [TypeInvoiceTax], [TypePayPoint], [UpdatePirce], [UpdateWarehouseAuto], [WarningDays], [WarningDaysCh], [WarningDue], [ZacatApproved], [ZacatTypeApproved])
 VALUES (0, 0, 0, 0, 0, N'', 0, 0, 0, N'', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, N'SAR', N'ريال', N'هللة', 0, 0, 0, 0, 0, 0, 0, N'', 0, 0, 0, 0, 0, 0, 0, 0, N'', 0, 0, N'', N'', N'', N'', 0, 0, 0, 2, 0, 0, 0, 0, 0, 2, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, N'', 0, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)
 GO
@@ -4353,6 +4449,19 @@ INSERT INTO [dbo].[MainAccCompany] ([AccounExtID], [AccounSerID], [AccountID], [
 VALUES (N'0', N'0', N'0', N'', 38, N'حساب رئيسي 38', N'Main account 38')
 INSERT INTO [dbo].[MainAccCompany] ([AccounExtID], [AccounSerID], [AccountID], [AccountIDI], [AccountValue], [NameValue], [NameValueEng])
 VALUES (N'0', N'0', N'0', N'', 39, N'حساب رئيسي 39', N'Main account 39')
+GO
+INSERT INTO [dbo].[MainAccCompanyHR] ([AccountID], [AccountIDH], [AccountValue], [NameValue], [NameValueEng], [TypeIn])
+VALUES (N'0', N'', 20, N'حساب رئيسي 20', N'Main account 20', 0)
+INSERT INTO [dbo].[MainAccCompanyHR] ([AccountID], [AccountIDH], [AccountValue], [NameValue], [NameValueEng], [TypeIn])
+VALUES (N'0', N'', 22, N'حساب رئيسي 22', N'Main account 22', 0)
+INSERT INTO [dbo].[MainAccCompanyHR] ([AccountID], [AccountIDH], [AccountValue], [NameValue], [NameValueEng], [TypeIn])
+VALUES (N'0', N'', 25, N'حساب رئيسي 25', N'Main account 25', 0)
+INSERT INTO [dbo].[MainAccCompanyHR] ([AccountID], [AccountIDH], [AccountValue], [NameValue], [NameValueEng], [TypeIn])
+VALUES (N'0', N'', 26, N'حساب رئيسي 26', N'Main account 26', 0)
+INSERT INTO [dbo].[MainAccCompanyHR] ([AccountID], [AccountIDH], [AccountValue], [NameValue], [NameValueEng], [TypeIn])
+VALUES (N'0', N'', 28, N'حساب رئيسي 28', N'Main account 28', 0)
+INSERT INTO [dbo].[MainAccCompanyHR] ([AccountID], [AccountIDH], [AccountValue], [NameValue], [NameValueEng], [TypeIn])
+VALUES (N'0', N'', 29, N'حساب رئيسي 29', N'Main account 29', 0)
 GO
 INSERT INTO [dbo].[Country] ([CConNameArb], [CConNameEng], [CKey], [CountryID])
 VALUES (N'السعودية', N'Saudi Arabia', N'', 1)

@@ -25,6 +25,8 @@ Module Program
         Console.WriteLine("SqlServer stand-in listening on 127.0.0.1," & Settings("Port"))
         Do
             Dim client = listener.AcceptTcpClient()
+            client.NoDelay = True
+
             Dim th As New Thread(Sub() Call New Session(client).Run())
             th.IsBackground = True
             th.Start()

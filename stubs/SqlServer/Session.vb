@@ -720,8 +720,9 @@ Public Class Session
     Private Sub Backup(t As List(Of Tok))
         Dim name = t(2).Text
         Dim file = FileAfter(t, "disk")
-        Dim real = If(DbRow(name), name)
-        If DbRow(name) Is Nothing Then Throw New TSqlError("Could not locate entry in sysdatabases for database '" & name & "'.", 911)
+        Dim real = DbRow(name)
+        If real Is Nothing Then Throw New TSqlError("Could not locate entry in sysdatabases for database '" & name & "'.", 911)
+
         Dim dir = Path.GetDirectoryName(Path.GetFullPath(file))
         If dir <> "" Then Directory.CreateDirectory(dir)
         Tool("pg_dump", "-n " & Arg(SchemaOf(real)) & " -Fc -f " & Arg(file))

@@ -84,7 +84,7 @@ Public Class TdsBuf
         Dim r = Encoding.Unicode.GetString(B, P, chars * 2)
         P += chars * 2 : Return r
     End Function
-    ''' <summary>Skips ALL_HEADERS; returns the transaction descriptor it holds (0 if none).</summary>
+    ''' <summary>Skips ALL_HEADERS (the transaction descriptor the client repeats is not needed).</summary>
     Public Sub SkipAllHeaders()
         Dim total = BitConverter.ToInt32(B, P)
         If total >= 4 AndAlso P + total <= B.Length Then P += total
@@ -252,9 +252,11 @@ Public Class TdsWriter
         Do
             Dim n = Math.Min(4088, data.Length - pos)
             Dim last = pos + n >= data.Length
-            Dim h As Byte() = {type, CByte(If(last, 1, 0)), CByte((n + 8) >> 8), CByte((n + 8) And &HFF), 0, 0, CByte(id And &HFF), 0}
-            s.Write(h, 0, 8)
-            s.Write(data, pos, n)
+            Dim p(n + 7) As Byte
+            p(0) = type : p(1) = CByte(If(last, 1, 0)) : p(2) = CByte((n + 8) >> 8) : p(3) = CByte((n + 8) And &HFF) : p(6) = CByte(id And &HFF)
+            Array.Copy(data, pos, p, 8, n)
+            s.Write(p, 0, p.Length)
+
             pos += n : id += 1
             If last Then Exit Do
         Loop

@@ -15,7 +15,7 @@ bin=$(ls -d /usr/lib/postgresql/*/bin | sort -V | tail -1)
 setting() { sed -n "s/^$1=//p" "$here/SqlServer.settings"; }
 pgport=$(setting PgPort)
 port=$(setting Port)
-as_pg() { if [ "$(id -u)" = 0 ]; then runuser -u postgres -- "$@"; else "$@"; fi; }
+as_pg() { (cd /tmp && if [ "$(id -u)" = 0 ]; then runuser -u postgres -- "$@"; else "$@"; fi); }
 up() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
 
 case "${1:-}" in
@@ -26,7 +26,7 @@ start)
       if [ "$(id -u)" = 0 ]; then chown postgres "$data"; fi
       as_pg "$bin/initdb" -D "$data" -U postgres --auth=trust -E UTF8 --locale=C.UTF-8 >/dev/null
     fi
-    as_pg "$bin/pg_ctl" -D "$data" -l "$data/log" -w -o "-h 127.0.0.1 -p $pgport -k $data" start >/dev/null
+    as_pg "$bin/pg_ctl" -D "$data" -l "$data/log" -w -o "-h 127.0.0.1 -p $pgport -k $data -c synchronous_commit=off" start >/dev/null
   fi
   if up "$port"; then echo "SQL Server stand-in already on 127.0.0.1,$port"; exit 0; fi
   sed "s|^PgBin=.*|PgBin=$bin|" "$here/SqlServer.settings" > "$out/SqlServer.settings"
