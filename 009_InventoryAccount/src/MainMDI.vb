@@ -216,6 +216,12 @@ Public Class MainMDI
             If PartMenu.DropDownItems.Count > 0 Then MenuStrip1.Items.Add(PartMenu)
         Next
         MenuStrip1.Items.Add(WindowsMenu)
+        ' The background picked in SettingSystem.FrmChangeBackGround; none stored keeps the plain one.
+        Try
+            Dim Clsmain As New Classes.ClsClasses
+            BackgroundImage = Image.FromFile(Clsmain.GetRegValue(Clsmain.GetApplicationName(), "BG"))
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub OpenScreen(sender As Object, e As EventArgs)

@@ -23,6 +23,7 @@ Partial Class SCProject
         Me.LblTitle.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTitle.Font = New System.Drawing.Font("Tahoma", 20.0!, System.Drawing.FontStyle.Bold)
         Me.LblTitle.Name = "LblTitle"
+        Me.LblTitle.UseMnemonic = False
         Me.LblTitle.Text = "Inventory & Accounting"
         Me.LblTitle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LblVersion.Dock = System.Windows.Forms.DockStyle.Bottom
