@@ -35,7 +35,7 @@ Partial Public Class FrmPaymentVouchersComposite
             BtnPrint.Enabled = False
 
             Dim sqlstr As String = ""
-            Dim ds As New DSReport
+            Dim ds As New Reports.DSReport
             ' TxtID passes through Val and then CLng, so only a number reaches the SQL text. For
             ' example, Val("12abc") is 12, and text with no leading digits gives 0.
             sqlstr = "Select " + "VouNo" + " as VoucherCode ,* from ViewAllVouchers_VouchersDetails where VoucherID=" & CLng(Val(TxtID.Text)) & ""

@@ -82,7 +82,6 @@ CREATE TABLE [dbo].[AllInvoices] (
     [InvoiceTypeTax] nvarchar(255) NULL,
     [Invoicexml] nvarchar(max) NULL,
     [InvQrCode] nvarchar(max) NULL,
-    [ItemNameEng] nvarchar(255) NULL,
     [MobileCustomer] nvarchar(255) NULL,
     [NetInv] decimal(18,4) NULL,
     [Note] nvarchar(max) NULL,
@@ -92,8 +91,6 @@ CREATE TABLE [dbo].[AllInvoices] (
     [PaidTaxProvider] bit NULL,
     [PaymentPolicyID] int NULL,
     [PayType] int NULL,
-    [PCName] nvarchar(255) NULL,
-    [PCNameEng] nvarchar(255) NULL,
     [PCTaxNo] nvarchar(255) NULL,
     [PerTaxAmount] float NULL,
     [PofitInvoice] decimal(18,4) NULL,
@@ -121,8 +118,6 @@ CREATE TABLE [dbo].[AllInvoices] (
     [TypeErrorWarinig] nvarchar(255) NULL,
     [TypeOrderPos] int NULL,
     [TypeReturn] int NULL,
-    [Units] nvarchar(255) NULL,
-    [UnitsEng] nvarchar(255) NULL,
     [UpdatePrice] int NULL,
     [UploadGAZT] bit NULL,
     [UserID] int NULL,
@@ -142,7 +137,6 @@ CREATE TABLE [dbo].[AllInvoicesDetails] (
     [InvoiceCode] int NULL,
     [InvoiceItemID] int NULL,
     [ItemID] nvarchar(255) NULL,
-    [ItemName] nvarchar(255) NULL,
     [ItemReInvoiceID] int NULL,
     [ItemSpID] nvarchar(255) NULL,
     [NetDetails] decimal(18,4) NULL,
@@ -151,7 +145,6 @@ CREATE TABLE [dbo].[AllInvoicesDetails] (
     [OtherPrice] decimal(18,4) NULL,
     [Price] decimal(18,4) NULL,
     [ProductItem] nvarchar(255) NULL,
-    [QtyAv] decimal(18,4) NULL,
     [Quantity] float NULL,
     [QuantityBouns] float NULL,
     [QuantityFull] float NULL,
@@ -563,7 +556,8 @@ CREATE TABLE [dbo].[CustomerGiftPoint] (
     [NameGif] nvarchar(255) NULL,
     [PointCount] decimal(18,4) NULL,
     [PointDis] decimal(18,4) NULL,
-    [TypeGift] nvarchar(255) NULL
+    [TypeGift] nvarchar(255) NULL,
+    [UserID] int NULL
 )
 GO
 CREATE TABLE [dbo].[CustomersBranch] (
@@ -788,18 +782,13 @@ CREATE TABLE [dbo].[EmployeesDetails] (
     [ReligionNameE] nvarchar(255) NULL,
     [ResidenceExpires] nvarchar(255) NULL,
     [ResidenceNo] nvarchar(255) NULL,
-    [SAddress] nvarchar(255) NULL,
     [SalaryNet] decimal(18,4) NULL,
-    [SFax] nvarchar(255) NULL,
-    [SName] nvarchar(255) NULL,
     [SocialInsurance] float NULL,
-    [SPhone] nvarchar(255) NULL,
     [SponsorAddress] nvarchar(255) NULL,
     [SponsorName] nvarchar(255) NULL,
-    [SponsorNameID] nvarchar(255) NULL,
+    [SponsorNameID] int NULL,
     [SponsorPhone] nvarchar(255) NULL,
     [Status] int NULL,
-    [SType] int NULL,
     [TypeEm] int NULL
 )
 GO
@@ -904,15 +893,11 @@ CREATE TABLE [dbo].[ExpensesPurchase_Sales] (
     [Amount] float NULL,
     [BranchID] int NULL,
     [CostCenterID] int NULL,
-    [Customer] nvarchar(255) NULL,
     [DateGr] nvarchar(255) NULL,
     [DateHi] nvarchar(255) NULL,
     [FinancialID] int NULL,
-    [InvNo] nvarchar(255) NULL,
-    [InvoiceCode] int NULL,
     [InvoiceID] int NULL,
     [Notes] nvarchar(max) NULL,
-    [PayType] int NULL,
     [PerTaxExp] float NULL,
     [TaxAmountExp] float NULL,
     [TaxNo] nvarchar(255) NULL,
@@ -1099,6 +1084,8 @@ CREATE TABLE [dbo].[Items] (
     [AmountVan] decimal(18,4) NULL,
     [Barcode] nvarchar(max) NULL,
     [BarcodeValue] int NULL,
+    [BatchNo] nvarchar(255) NULL,
+    [CostCenterID] int NULL,
     [EX] nvarchar(255) NULL,
     [FactoryNo] nvarchar(255) NULL,
     [FavoritesItems] bit NULL,
@@ -1229,6 +1216,7 @@ GO
 CREATE TABLE [dbo].[Loans] (
     [ID] int IDENTITY(1,1) NOT NULL,
     [AccFundID] nvarchar(255) NULL,
+    [Active] int NULL,
     [ChPaymentSalar] bit NULL,
     [Done] bit NULL,
     [EmployeeCode] nvarchar(255) NULL,
@@ -1618,6 +1606,7 @@ CREATE TABLE [dbo].[Quantity] (
     [ExpireDayNo] int NULL,
     [I] nvarchar(255) NULL,
     [ItemID] nvarchar(255) NULL,
+    [ItemNameEng] nvarchar(255) NULL,
     [Note] nvarchar(255) NULL,
     [O] nvarchar(255) NULL,
     [QuantityAv] float NULL,
@@ -1632,6 +1621,8 @@ CREATE TABLE [dbo].[Quantity] (
 GO
 CREATE TABLE [dbo].[QuantityStocks] (
     [BranchID] int NULL,
+    [BranchName] nvarchar(255) NULL,
+    [BranchNameEng] nvarchar(255) NULL,
     [ItemID] nvarchar(255) NULL,
     [QtyAv] decimal(18,4) NULL,
     [QtyIn] decimal(18,4) NULL
@@ -1664,7 +1655,6 @@ CREATE TABLE [dbo].[Regions] (
 )
 GO
 CREATE TABLE [dbo].[SalesmanCommItems] (
-    [ID] int IDENTITY(1,1) NOT NULL,
     [Amount] float NULL,
     [BranchID] int NULL,
     [ItemID] nvarchar(255) NULL,
@@ -2285,14 +2275,18 @@ FROM CarsData c
 GO
 CREATE VIEW [dbo].[View_CollectingItems] AS
 SELECT a.[BranchID] AS [BranchID],
+    a.[CostCenterID] AS [CostCenterID],
+    a.[DateGr] AS [DateGr],
     a.[FrmValue] AS [FrmValue],
     d.[ItemID] AS [ItemID],
-    d.[ItemName] AS [ItemName],
+    i.ItemName AS [ItemName],
+    i.ItemNameEng AS [ItemNameEng],
     d.Quantity AS [QtyAv],
     d.[Quantity] AS [Quantity],
+    a.[TimeIN] AS [TimeIN],
     d.[UnitID] AS [UnitID],
     u.[UnitPriceAverage] AS [UnitPriceAverage]
-FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCode LEFT JOIN UnitsItems u ON u.ItemID=d.ItemID AND u.UnitID=d.UnitID
+FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCode LEFT JOIN UnitsItems u ON u.ItemID=d.ItemID AND u.UnitID=d.UnitID LEFT JOIN Items i ON i.ItemID=d.ItemID
 GO
 CREATE VIEW [dbo].[View_CostProduction] AS
 SELECT t.[AccName] AS [AccName],
@@ -2316,27 +2310,35 @@ SELECT a.[BranchID] AS [BranchID],
 FROM AllInvoices a
 GO
 CREATE VIEW [dbo].[View_ExpenssInvoice] AS
-SELECT e.[AccID] AS [AccID],
+SELECT x.AccName AS [AccExpName],
+    x.AccNameEng AS [AccExpNameEng],
+    f.AccName AS [AccFund],
+    f.AccNameEng AS [AccFundEng],
+    e.[AccID] AS [AccID],
     e.[AccIDExp] AS [AccIDExp],
     e.[Amount] AS [Amount],
     e.[BranchID] AS [BranchID],
     e.[CostCenterID] AS [CostCenterID],
-    e.[Customer] AS [Customer],
+    ISNULL(a.CustomerName,N'') AS [Customer],
     e.[DateGr] AS [DateGr],
     e.[DateHi] AS [DateHi],
     e.[FinancialID] AS [FinancialID],
-    e.[InvNo] AS [InvNo],
-    e.[InvoiceCode] AS [InvoiceCode],
+    e.TypeFrm AS [FrmValue],
+    e.InvoiceID AS [InvNo],
+    a.InvoiceCode AS [InvoiceCode],
     e.[InvoiceID] AS [InvoiceID],
     e.[Notes] AS [Notes],
-    e.[PayType] AS [PayType],
+    a.PayType AS [PayType],
+    ISNULL(p.PCName,N'') AS [PCName],
+    ISNULL(p.PCNameEng,N'') AS [PCNameEng],
     e.[PerTaxExp] AS [PerTaxExp],
+    a.SalesManCode AS [SalesManCode],
     e.[TaxAmountExp] AS [TaxAmountExp],
     e.[TaxNo] AS [TaxNo],
     e.[TypeExp] AS [TypeExp],
     e.[TypeFrm] AS [TypeFrm],
     e.[UserID] AS [UserID]
-FROM ExpensesPurchase_Sales e
+FROM ExpensesPurchase_Sales e LEFT JOIN AllInvoices a ON a.InvoiceID=e.InvoiceID AND a.BranchID=e.BranchID AND a.FrmValue=e.TypeFrm AND a.FinancialID=e.FinancialID LEFT JOIN ProviderCustomers p ON p.ProviderCustomerID=a.PrCuID LEFT JOIN TreeAccount x ON x.AccID=e.AccIDExp LEFT JOIN TreeAccount f ON f.AccID=e.AccID LEFT JOIN BranchsAndWarehouse b ON b.BWCode=e.BranchID
 GO
 CREATE VIEW [dbo].[View_FexidAssetsDepration] AS
 SELECT d.[AccAmount] AS [AccAmount],
@@ -2413,6 +2415,8 @@ SELECT p.[BatchNo] AS [BatchNo],
     p.[InventoryID] AS [InventoryID],
     p.[InventoryQuantity] AS [InventoryQuantity],
     p.[ItemID] AS [ItemID],
+    CAST(NULL AS nvarchar(255)) AS [ItemName],
+    CAST(NULL AS nvarchar(255)) AS [ItemNameEng],
     p.[MDCode] AS [MDCode],
     CAST(NULL AS int) AS [MDCodeUnit],
     CAST(NULL AS nvarchar(255)) AS [O],
@@ -2420,20 +2424,25 @@ SELECT p.[BatchNo] AS [BatchNo],
     p.[PageNoID] AS [PageNoID],
     p.[QuantityFull] AS [QuantityFull],
     CAST(NULL AS nvarchar(255)) AS [S],
+    CAST(NULL AS nvarchar(255)) AS [UnitName],
+    CAST(NULL AS nvarchar(255)) AS [UnitNameEng],
+    CAST(NULL AS decimal(18,4)) AS [UnitPriceCostOpen],
     p.[WareHouseID] AS [WareHouseID]
 FROM PagesNo p
 GO
 CREATE VIEW [dbo].[View_PermissionExit] AS
-SELECT p.[EmployeeCode] AS [EmployeeCode],
-    p.[FromTime] AS [FromTime],
-    p.[NoMinutes] AS [NoMinutes],
-    p.[Note] AS [Note],
-    p.[PermissionDone] AS [PermissionDone],
-    p.[PermissionOrderDate] AS [PermissionOrderDate],
-    p.[PermissionOrderNo] AS [PermissionOrderNo],
-    p.[PermissionType] AS [PermissionType],
-    p.[ToTime] AS [ToTime]
-FROM PermissionExit p
+SELECT l.[EmployeeCode] AS [EmployeeCode],
+    e.EmployeeNameA AS [EmployeeNameA],
+    e.EmployeeNameE AS [EmployeeNameE],
+    l.[FromTime] AS [FromTime],
+    l.[NoMinutes] AS [NoMinutes],
+    l.[Note] AS [Note],
+    l.[PermissionDone] AS [PermissionDone],
+    l.[PermissionOrderDate] AS [PermissionOrderDate],
+    l.[PermissionOrderNo] AS [PermissionOrderNo],
+    l.[PermissionType] AS [PermissionType],
+    l.[ToTime] AS [ToTime]
+FROM PermissionExit l LEFT JOIN EmployeesDetails e ON e.EmployeeCode=l.EmployeeCode
 GO
 CREATE VIEW [dbo].[View_PolicyPayment] AS
 SELECT d.[PerOrDay] AS [PerOrDay],
@@ -2444,11 +2453,13 @@ GO
 CREATE VIEW [dbo].[View_SalesmanCommItems] AS
 SELECT s.[Amount] AS [Amount],
     s.[BranchID] AS [BranchID],
-    s.[ID] AS [ID],
+    i.[ID] AS [ID],
     s.[ItemID] AS [ItemID],
+    i.ItemName AS [ItemName],
+    i.ItemNameEng AS [ItemNameEng],
     s.[SalesmanID] AS [SalesmanID],
     s.[TypeCom] AS [TypeCom]
-FROM SalesmanCommItems s
+FROM SalesmanCommItems s LEFT JOIN Items i ON i.ItemID=s.ItemID
 GO
 CREATE VIEW [dbo].[ViewAbsence] AS
 SELECT a.[AbsenceAmount] AS [AbsenceAmount],
@@ -2478,6 +2489,9 @@ SELECT pay.[AccCashID] AS [AccCashID],
     a.BranchID AS [BranchCode],
     a.[BranchID] AS [BranchID],
     CAST(NULL AS nvarchar(255)) AS [BranchTo],
+    CAST(NULL AS nvarchar(255)) AS [BranchToEng],
+    CAST(NULL AS nvarchar(255)) AS [BwbrWaName],
+    CAST(NULL AS nvarchar(255)) AS [BwbrWaNameEng],
     a.[CardNoCustomer] AS [CardNoCustomer],
     a.[CashierID] AS [CashierID],
     pay.[ChangeAmount] AS [ChangeAmount],
@@ -2494,6 +2508,7 @@ SELECT pay.[AccCashID] AS [AccCashID],
     a.[DateEnd] AS [DateEnd],
     a.[DateGr] AS [DateGr],
     a.[DateHi] AS [DateHi],
+    a.[DeliveryID] AS [DeliveryID],
     a.[DiscountInv] AS [DiscountInv],
     a.[Done] AS [Done],
     a.[DueDate] AS [DueDate],
@@ -2506,6 +2521,8 @@ SELECT pay.[AccCashID] AS [AccCashID],
     cc.MAccID AS [MAccID],
     cc.MDCode AS [MDCode],
     cc.MName AS [MName],
+    cc.[MNameEng] AS [MNameEng],
+    p.[Mobile] AS [Mobile],
     a.[MobileCustomer] AS [MobileCustomer],
     a.[NetInv] AS [NetInv],
     a.[Note] AS [Note],
@@ -2513,7 +2530,8 @@ SELECT pay.[AccCashID] AS [AccCashID],
     pay.[PaymentAmount] AS [PaymentAmount],
     pay.[PaymentInv] AS [PaymentInv],
     a.[PayType] AS [PayType],
-    a.[PCName] AS [PCName],
+    p.[PCName] AS [PCName],
+    p.[PCNameEng] AS [PCNameEng],
     a.[PofitInvoice] AS [PofitInvoice],
     pay.[PointAmount] AS [PointAmount],
     a.[PrCuID] AS [PrCuID],
@@ -2523,6 +2541,7 @@ SELECT pay.[AccCashID] AS [AccCashID],
     a.[ProvInvNo] AS [ProvInvNo],
     CAST(NULL AS int) AS [Quantity],
     a.[QutationID] AS [QutationID],
+    a.[ReferenceNo] AS [ReferenceNo],
     pay.[RemainAmount] AS [RemainAmount],
     ISNULL(pay.RemainInv,a.NetInv) AS [RemainInv],
     CAST(NULL AS decimal(18,4)) AS [ReturnAmountCash],
@@ -2531,6 +2550,7 @@ SELECT pay.[AccCashID] AS [AccCashID],
     pay.[RoundAmount] AS [RoundAmount],
     a.[SalesManCode] AS [SalesManCode],
     s.[SalName] AS [SalName],
+    s.[SalNameEng] AS [SalNameEng],
     a.[TaxAmount] AS [TaxAmount],
     p.[TaxNo] AS [TaxNo],
     a.[TimeIN] AS [TimeIN],
@@ -2642,8 +2662,8 @@ SELECT pay.[AccCashID] AS [AccCashID],
     a.InvoiceID AS [InvoiceID1],
     a.[InvoiceTypeTax] AS [InvoiceTypeTax],
     d.[ItemID] AS [ItemID],
-    d.[ItemName] AS [ItemName],
-    a.[ItemNameEng] AS [ItemNameEng],
+    i.[ItemName] AS [ItemName],
+    i.[ItemNameEng] AS [ItemNameEng],
     CAST(NULL AS nvarchar(255)) AS [ItemNameSp],
     CAST(NULL AS nvarchar(255)) AS [ItemNameSpEng],
     d.[ItemSpID] AS [ItemSpID],
@@ -2682,8 +2702,8 @@ SELECT pay.[AccCashID] AS [AccCashID],
     p.[PCExtraNo] AS [PCExtraNo],
     p.[PCGroupVATNo] AS [PCGroupVATNo],
     p.[PCIDistrict] AS [PCIDistrict],
-    a.[PCName] AS [PCName],
-    a.[PCNameEng] AS [PCNameEng],
+    p.[PCName] AS [PCName],
+    p.[PCNameEng] AS [PCNameEng],
     p.[PcStatus] AS [PcStatus],
     p.TaxNo AS [PCTaxNo],
     p.[PCType] AS [PCType],
@@ -2779,17 +2799,23 @@ SELECT t.[AfterAmountDoc] AS [AfterAmountDoc],
     t.[BeforAmountDoc] AS [BeforAmountDoc],
     t.[BeforCountReDoc] AS [BeforCountReDoc],
     t.[BeforDateDoc] AS [BeforDateDoc],
+    t.[BranchID] AS [BranchID],
     t.[DateCreate] AS [DateCreate],
     t.[DisForm] AS [DisForm],
     t.[ID] AS [ID],
+    t.[NameButton] AS [NameButton],
     t.[No] AS [No],
     t.[PcName] AS [PcName],
     t.[TimeCreate] AS [TimeCreate],
+    t.[TypeForm] AS [TypeForm],
+    t.[UserID] AS [UserID],
     u.[UserName] AS [UserName]
 FROM AllTransUser t LEFT JOIN UsersData u ON u.UserID=t.UserID
 GO
 CREATE VIEW [dbo].[ViewAllVouchers] AS
-SELECT v.[BranchID] AS [BranchID],
+SELECT f.AccName AS [AccName],
+    f.AccNameEng AS [AccNameEng],
+    v.[BranchID] AS [BranchID],
     v.[ClearanceDate] AS [ClearanceDate],
     v.[ClearanceStatus] AS [ClearanceStatus],
     v.[DateGr] AS [DateGr],
@@ -2819,7 +2845,7 @@ SELECT v.[BranchID] AS [BranchID],
     v.[VoucherID] AS [VoucherID],
     v.[VoucherTotal] AS [VoucherTotal],
     v.VoucherCode AS [VouNo]
-FROM AllVouchers v
+FROM AllVouchers v LEFT JOIN TreeAccount f ON f.AccID=v.FromAccID
 GO
 CREATE VIEW [dbo].[ViewAllVouchers_VouchersDetails] AS
 SELECT d.[BankID] AS [BankID],
@@ -2842,10 +2868,12 @@ SELECT d.[BankID] AS [BankID],
     d.[InvoiceNo] AS [InvoiceNo],
     m.MDDName AS [MDDName],
     m.MDDNameEng AS [MDDNameEng],
+    d.[PerTaxExp] AS [PerTaxExp],
     d.[PromissoryID] AS [PromissoryID],
     d.[PromissoryStats] AS [PromissoryStats],
     v.[RefDocDate] AS [RefDocDate],
     v.[RefDocNo] AS [RefDocNo],
+    v.[SalesManCode] AS [SalesManCode],
     d.[StatsPay] AS [StatsPay],
     d.[TaxAmountExp] AS [TaxAmountExp],
     d.TaxNo AS [TaxNo],
@@ -2869,12 +2897,14 @@ SELECT b.[AccFundID] AS [AccFundID],
     b.[BonusOrderDate] AS [BonusOrderDate],
     b.[BonusOrderNo] AS [BonusOrderNo],
     b.[BonusType] AS [BonusType],
+    bt.[BonusTypeNameA] AS [BonusTypeNameA],
+    bt.[BonusTypeNameE] AS [BonusTypeNameE],
     b.[ChekAdd] AS [ChekAdd],
     b.[Done] AS [Done],
     b.[EmployeeCode] AS [EmployeeCode],
     b.[ID] AS [ID],
     b.[Note] AS [Note]
-FROM BonusOrder b
+FROM BonusOrder b LEFT JOIN BonusTypes bt ON bt.BonusTypeID=b.BonusType
 GO
 CREATE VIEW [dbo].[ViewChartOfAccount] AS
 SELECT t.AccID AS [AccID],
@@ -2927,22 +2957,27 @@ SELECT d.[DeductionAmount] AS [DeductionAmount],
     d.[DeductionOrderDate] AS [DeductionOrderDate],
     d.[DeductionOrderNo] AS [DeductionOrderNo],
     d.[DeductionType] AS [DeductionType],
+    dt.[DeductionTypeNameA] AS [DeductionTypeNameA],
+    dt.[DeductionTypeNameE] AS [DeductionTypeNameE],
     d.[EmployeeCode] AS [EmployeeCode],
     d.[Note] AS [Note]
-FROM DeductionOrder d
+FROM DeductionOrder d LEFT JOIN DeductionType dt ON dt.DeductionTypeID=d.DeductionType
 GO
 CREATE VIEW [dbo].[ViewDueDate] AS
 SELECT a.AccID AS [AccID],
     a.[BranchID] AS [BranchID],
+    a.CostCenterID AS [CostCenterID],
     a.[DateGr] AS [DateGr],
     a.[DueDate] AS [DueDate],
     a.[FinancialID] AS [FinancialID],
     a.[FrmValue] AS [FrmValue],
+    p.GroupNo AS [GroupNo],
     a.InvoiceID AS [InvNo],
     a.[InvoiceID] AS [InvoiceID],
     a.NetInv AS [NetTotal],
     a.[PaymentPolicyID] AS [PaymentPolicyID],
-    a.[PCName] AS [PCName],
+    ISNULL(p.PCName,a.CustomerName) AS [PCName],
+    ISNULL(p.PCNameEng,a.CustomerName) AS [PCNameEng],
     a.[PrCuID] AS [PrCuID],
     p.TaxNo AS [TaxNo]
 FROM AllInvoices a LEFT JOIN ProviderCustomers p ON p.ProviderCustomerID=a.PrCuID
@@ -3018,25 +3053,26 @@ SELECT e.[AccID] AS [AccID],
     e.[ReligionNameE] AS [ReligionNameE],
     e.[ResidenceExpires] AS [ResidenceExpires],
     e.[ResidenceNo] AS [ResidenceNo],
-    e.[SAddress] AS [SAddress],
+    sp.[SAddress] AS [SAddress],
     e.[SalaryNet] AS [SalaryNet],
-    e.[SFax] AS [SFax],
-    e.[SName] AS [SName],
+    sp.[SFax] AS [SFax],
+    sp.[SName] AS [SName],
     e.[SocialInsurance] AS [SocialInsurance],
-    e.[SPhone] AS [SPhone],
+    sp.[SPhone] AS [SPhone],
     e.[SponsorAddress] AS [SponsorAddress],
     e.[SponsorNameID] AS [SponsorNameID],
     e.[SponsorPhone] AS [SponsorPhone],
     e.Status AS [Status],
     st.[StTypeNameA] AS [StTypeNameA],
     st.[StTypeNameE] AS [StTypeNameE],
-    e.[SType] AS [SType],
+    sp.[SType] AS [SType],
     e.[TypeEm] AS [TypeEm]
-FROM EmployeesDetails e LEFT JOIN Departments d ON d.DepartmentID=e.DepartmentID LEFT JOIN Job j ON j.JobID=e.JobID LEFT JOIN Country c ON c.CountryID=e.Nationality LEFT JOIN Gender g ON g.GenderID=e.GenderID LEFT JOIN Qualifications q ON q.QualificationID=e.Qualification LEFT JOIN MaritalStatus ms ON ms.MaritalStatusID=e.MaritalStatus LEFT JOIN EmpStatus st ON st.StTypeID=e.Status LEFT JOIN Professions pr ON pr.IDProfessions=e.ProfessionsID LEFT JOIN BranchsAndWarehouse b ON b.BWCode=e.BranchID
+FROM EmployeesDetails e LEFT JOIN Departments d ON d.DepartmentID=e.DepartmentID LEFT JOIN Job j ON j.JobID=e.JobID LEFT JOIN Country c ON c.CountryID=e.Nationality LEFT JOIN Gender g ON g.GenderID=e.GenderID LEFT JOIN Qualifications q ON q.QualificationID=e.Qualification LEFT JOIN MaritalStatus ms ON ms.MaritalStatusID=e.MaritalStatus LEFT JOIN EmpStatus st ON st.StTypeID=e.Status LEFT JOIN Professions pr ON pr.IDProfessions=e.ProfessionsID LEFT JOIN BranchsAndWarehouse b ON b.BWCode=e.BranchID LEFT JOIN Sponsors sp ON sp.SNo=e.SponsorNameID
 GO
 CREATE VIEW [dbo].[ViewEmployessStatus] AS
 SELECT s.[Active] AS [Active],
     e.[BranchID] AS [BranchID],
+    e.[CategoryID] AS [CategoryID],
     e.[DepartmentID] AS [DepartmentID],
     e.[EmployeeCode] AS [EmployeeCode],
     e.[EmployeeNameA] AS [EmployeeNameA],
@@ -3047,28 +3083,39 @@ SELECT s.[Active] AS [Active],
 FROM EmployeesDetails e LEFT JOIN EmpStatus s ON s.StTypeID=e.Status
 GO
 CREATE VIEW [dbo].[ViewGaidEntry] AS
-SELECT g.[CreditGaid] AS [CreditGaid],
+SELECT g.[BranchID] AS [BranchID],
+    g.[CreditGaid] AS [CreditGaid],
     g.[DateGr] AS [DateGr],
     g.[DateHi] AS [DateHi],
     g.[DebitGaid] AS [DebitGaid],
+    g.[Done] AS [Done],
     g.MoveCode AS [EntNo],
     g.[FinancialID] AS [FinancialID],
+    m.MDDName AS [MDDName],
+    m.MDDNameEng AS [MDDNameEng],
     g.[MoveCode] AS [MoveCode],
+    g.[MoveGaidType] AS [MoveGaidType],
     g.[MoveID] AS [MoveID],
     u.[UserName] AS [UserName]
-FROM MoveGaid g LEFT JOIN UsersData u ON u.UserID=g.UserID
+FROM MoveGaid g LEFT JOIN UsersData u ON u.UserID=g.UserID LEFT JOIN MainDataDefault m ON m.MDDFrmValue=5 AND m.MDDValueNo=g.MoveGaidType
 GO
 CREATE VIEW [dbo].[ViewIndexOfItems] AS
 SELECT i.[AmountVan] AS [AmountVan],
-    q.[BatchNo] AS [BatchNo],
+    i.[BatchNo] AS [BatchNo],
     u.[BranchID] AS [BranchID],
     q.[ColorID] AS [ColorID],
     CAST(NULL AS nvarchar(255)) AS [CompName],
     q.[ExpireDate] AS [ExpireDate],
+    CAST(NULL AS nvarchar(255)) AS [Groups],
+    CAST(NULL AS nvarchar(255)) AS [GroupsEng],
     i.[ItemID] AS [ItemID],
     i.[ItemName] AS [ItemName],
     i.[ItemNameEng] AS [ItemNameEng],
     i.[Location] AS [Location],
+    i.[MDCodeGroup] AS [MDCodeGroup],
+    i.[MDCodeGroup1] AS [MDCodeGroup1],
+    i.[MDCodeGroup2] AS [MDCodeGroup2],
+    i.[MDCodeGroup5] AS [MDCodeGroup5],
     u.[MinPrice] AS [MinPrice],
     i.[OtherData] AS [OtherData],
     i.[PriceAverage] AS [PriceAverage],
@@ -3078,10 +3125,15 @@ SELECT i.[AmountVan] AS [AmountVan],
     q.[QuantityAv] AS [QuantityAv],
     q.[QuantityIn] AS [QuantityIn],
     q.[SizeID] AS [SizeID],
+    i.[StatsItems] AS [StatsItems],
+    i.[TaxCode] AS [TaxCode],
+    i.[TypeItems] AS [TypeItems],
     u.[UnitBarcode] AS [UnitBarcode],
     u.[UnitDefaut] AS [UnitDefaut],
     u.[UnitID] AS [UnitID],
     u.[UnitPriceCostOpen] AS [UnitPriceCostOpen],
+    CAST(NULL AS nvarchar(255)) AS [Units],
+    CAST(NULL AS nvarchar(255)) AS [UnitsEng],
     q.[WarehouseID] AS [WarehouseID],
     u.[WholePrice] AS [WholePrice]
 FROM Items i LEFT JOIN UnitsItems u ON u.ItemID=i.ItemID LEFT JOIN Quantity q ON q.ItemID=i.ItemID
@@ -3093,6 +3145,7 @@ SELECT i.[AmountVan] AS [AmountVan],
     q.BatchNo AS [BatchNo],
     q.BranchID AS [BranchID],
     w.BWCode AS [BWCode],
+    q.[ColorID] AS [ColorID],
     CAST(NULL AS nvarchar(255)) AS [ColorName],
     CAST(NULL AS nvarchar(255)) AS [CompName],
     CAST(NULL AS int) AS [Day],
@@ -3130,6 +3183,7 @@ SELECT i.[AmountVan] AS [AmountVan],
     i.[RequestQuantity] AS [RequestQuantity],
     i.[ShowItemNameBar] AS [ShowItemNameBar],
     i.[ShowItemNoBar] AS [ShowItemNoBar],
+    q.[SizeID] AS [SizeID],
     CAST(NULL AS nvarchar(255)) AS [SizeName],
     i.[StatsItems] AS [StatsItems],
     i.[StatsTax] AS [StatsTax],
@@ -3155,9 +3209,17 @@ CREATE VIEW [dbo].[ViewItemsData] AS
 SELECT i.[AmountVan] AS [AmountVan],
     i.[Barcode] AS [Barcode],
     i.[BarcodeValue] AS [BarcodeValue],
+    i.[BatchNo] AS [BatchNo],
+    cl.MName AS [ClassNameArb],
+    cl.MNameEng AS [ClassNameEng],
+    co.MName AS [CompanyNameArb],
+    co.MNameEng AS [CompanyNameEng],
+    i.[CostCenterID] AS [CostCenterID],
     i.[EX] AS [EX],
     i.[FactoryNo] AS [FactoryNo],
     i.[FavoritesItems] AS [FavoritesItems],
+    g.MName AS [GroupNameArb],
+    g.MNameEng AS [GroupNameEng],
     i.[ID] AS [ID],
     i.[Images] AS [Images],
     i.[ItemID] AS [ItemID],
@@ -3173,6 +3235,8 @@ SELECT i.[AmountVan] AS [AmountVan],
     i.[MDCodeGroup4] AS [MDCodeGroup4],
     i.[MDCodeGroup5] AS [MDCodeGroup5],
     i.[MDCodeUnit] AS [MDCodeUnit],
+    mo.MName AS [ModelNameArb],
+    mo.MNameEng AS [ModelNameEng],
     i.[NINS] AS [NINS],
     i.[NotIm] AS [NotIm],
     i.[NP] AS [NP],
@@ -3201,8 +3265,10 @@ SELECT i.[AmountVan] AS [AmountVan],
     i.[StatsTax] AS [StatsTax],
     i.[StatusSerialNo] AS [StatusSerialNo],
     i.[TaxCode] AS [TaxCode],
-    i.[TypeItems] AS [TypeItems]
-FROM Items i
+    i.[TypeItems] AS [TypeItems],
+    un.MName AS [UnitNameArb],
+    un.MNameEng AS [UnitNameEng]
+FROM Items i LEFT JOIN MainData g ON g.MDCode=i.MDCodeGroup LEFT JOIN MainData co ON co.MDCode=i.MDCodeGroup1 LEFT JOIN MainData cl ON cl.MDCode=i.MDCodeGroup2 LEFT JOIN MainData mo ON mo.MDCode=i.MDCodeGroup5 LEFT JOIN MainData un ON un.MDCode=i.MDCodeUnit
 GO
 CREATE VIEW [dbo].[ViewLeave] AS
 SELECT l.[Amount] AS [Amount],
@@ -3211,6 +3277,8 @@ SELECT l.[Amount] AS [Amount],
     l.[CountDayLeaveWork] AS [CountDayLeaveWork],
     l.[DateAddPayment] AS [DateAddPayment],
     l.[EmployeeCode] AS [EmployeeCode],
+    e.EmployeeNameA AS [EmployeeNameA],
+    e.EmployeeNameE AS [EmployeeNameE],
     l.[LAddress] AS [LAddress],
     l.[LeaveDone] AS [LeaveDone],
     l.[LeaveEnd] AS [LeaveEnd],
@@ -3224,7 +3292,7 @@ SELECT l.[Amount] AS [Amount],
     l.[RetLeaveDone] AS [RetLeaveDone],
     l.[TypeLeaveID] AS [TypeLeaveID],
     l.[TypePaymentID] AS [TypePaymentID]
-FROM LeaveOrder l
+FROM LeaveOrder l LEFT JOIN EmployeesDetails e ON e.EmployeeCode=l.EmployeeCode
 GO
 CREATE VIEW [dbo].[ViewLoanDetials] AS
 SELECT l.EmployeeCode AS [EmployeeCode],
@@ -3240,9 +3308,12 @@ FROM LoansDetails d INNER JOIN Loans l ON l.LoanOrderNo=d.LoanOrderNo LEFT JOIN 
 GO
 CREATE VIEW [dbo].[ViewLoans] AS
 SELECT l.[AccFundID] AS [AccFundID],
+    l.[Active] AS [Active],
     l.[ChPaymentSalar] AS [ChPaymentSalar],
     l.[Done] AS [Done],
     l.[EmployeeCode] AS [EmployeeCode],
+    e.EmployeeNameA AS [EmployeeNameA],
+    e.EmployeeNameE AS [EmployeeNameE],
     l.[FromMonth] AS [FromMonth],
     l.[ID] AS [ID],
     l.[InstallmentAmount] AS [InstallmentAmount],
@@ -3253,17 +3324,23 @@ SELECT l.[AccFundID] AS [AccFundID],
     l.[LoansDone] AS [LoansDone],
     l.[Note] AS [Note],
     l.[ToMonth] AS [ToMonth]
-FROM Loans l
+FROM Loans l LEFT JOIN EmployeesDetails e ON e.EmployeeCode=l.EmployeeCode
 GO
 CREATE VIEW [dbo].[ViewLoansInstallment] AS
-SELECT e.[BranchID] AS [BranchID],
+SELECT l.[Active] AS [Active],
+    e.[BranchID] AS [BranchID],
+    e.[CategoryID] AS [CategoryID],
+    e.[DepartmentID] AS [DepartmentID],
     l.[EmployeeCode] AS [EmployeeCode],
+    e.EmployeeNameA AS [EmployeeNameA],
+    e.EmployeeNameE AS [EmployeeNameE],
     l.[FromMonth] AS [FromMonth],
     l.[InstallmentAmount] AS [InstallmentAmount],
     l.[InstallmentIn] AS [InstallmentIn],
     d.IDLoan AS [InstallmentNo],
     l.[LoanOrderDate] AS [LoanOrderDate],
     l.[LoanOrderNo] AS [LoanOrderNo],
+    e.[Status] AS [Status],
     l.[ToMonth] AS [ToMonth]
 FROM LoansDetails d INNER JOIN Loans l ON l.LoanOrderNo=d.LoanOrderNo LEFT JOIN EmployeesDetails e ON e.EmployeeCode=l.EmployeeCode
 GO
@@ -3297,6 +3374,7 @@ CREATE VIEW [dbo].[ViewMovementsEntry] AS
 SELECT d.[AccID] AS [AccID],
     t.[AccName] AS [AccName],
     t.[AccNameEng] AS [AccNameEng],
+    d.DebitLocal+d.CreditLocal AS [Amount],
     g.BranchID AS [Bra],
     b.BwCodeID AS [BranchCode],
     g.[BranchID] AS [BranchID],
@@ -3316,9 +3394,11 @@ SELECT d.[AccID] AS [AccID],
     d.[GaneralType] AS [GaneralType],
     d.ID AS [ID],
     g.[MoveCode] AS [MoveCode],
+    g.[MoveGaidType] AS [MoveGaidType],
     g.MoveID AS [MoveID],
     g.[TimeGa] AS [TimeGa],
-    m.MDDName AS [TypeNameGaid]
+    m.MDDName AS [TypeNameGaid],
+    m.MDDNameEng AS [TypeNameGaidEng]
 FROM MoveGaidDetails d INNER JOIN MoveGaid g ON g.MoveID=d.MovementID LEFT JOIN TreeAccount t ON t.AccID=d.AccID LEFT JOIN BranchsAndWarehouse b ON b.BWCode=g.BranchID LEFT JOIN MainData c ON c.MDCode=d.CostCenterID LEFT JOIN MainDataDefault m ON m.MDDFrmValue=4 AND m.MDDValueNo=d.GaneralType
 GO
 CREATE VIEW [dbo].[ViewMovementsItems] AS
@@ -3380,6 +3460,7 @@ SELECT p.[AbesnAmount] AS [AbesnAmount],
     p.[Loan] AS [Loan],
     m.MDDName AS [MDDName],
     m.MDDNameEng AS [MDDNameEng],
+    e.[Nationality] AS [Nationality],
     p.Notes AS [Notes],
     p.[OpenBalance] AS [OpenBalance],
     p.[OtherAllow] AS [OtherAllow],
@@ -3439,47 +3520,67 @@ SELECT p.[AccID] AS [AccID],
 FROM ProviderCustomers p
 GO
 CREATE VIEW [dbo].[ViewProfitItems] AS
-SELECT a.[BranchID] AS [BranchID],
+SELECT d.[BatchNo] AS [BatchNo],
+    a.[BranchID] AS [BranchID],
     d.[CostPrice] AS [CostPrice],
     a.[DateGr] AS [DateGr],
+    a.[EmployeeID] AS [EmployeeID],
     a.[FinancialID] AS [FinancialID],
     a.[FrmValue] AS [FrmValue],
     a.InvoiceID AS [InvNo],
     a.[InvoiceID] AS [InvoiceID],
     d.[ItemID] AS [ItemID],
+    i.ItemName AS [ItemName],
+    i.ItemNameEng AS [ItemNameEng],
     i.[MDCodeGroup] AS [MDCodeGroup],
+    i.[MDCodeGroup1] AS [MDCodeGroup1],
+    i.[MDCodeGroup2] AS [MDCodeGroup2],
     d.CostPrice*d.QuantityFull AS [NetCostPriceTotal],
     d.QuantityFull AS [NetQuantity],
     d.NetDetails AS [NetTotal],
+    a.[PayType] AS [PayType],
+    ISNULL(p.PCName,a.CustomerName) AS [PCName],
+    ISNULL(p.PCNameEng,a.CustomerName) AS [PCNameEng],
+    a.[PrCuID] AS [PrCuID],
     d.NetDetails-d.CostPrice*d.QuantityFull AS [Profit],
     d.[QuantityBouns] AS [QuantityBouns],
-    d.[QuantityFull] AS [QuantityFull]
-FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCode LEFT JOIN Items i ON i.ItemID=d.ItemID
+    d.[QuantityFull] AS [QuantityFull],
+    a.[SalesManCode] AS [SalesManCode],
+    a.[TimeIN] AS [TimeIN],
+    d.[WarehouseID] AS [WarehouseID]
+FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCode LEFT JOIN Items i ON i.ItemID=d.ItemID LEFT JOIN MainData un ON un.MDCode=d.UnitID LEFT JOIN ProviderCustomers p ON p.ProviderCustomerID=a.PrCuID
 GO
 CREATE VIEW [dbo].[ViewSalesPriceItems] AS
 SELECT a.[BranchID] AS [BranchID],
+    a.[CostCenterID] AS [CostCenterID],
     a.[DateGr] AS [DateGr],
     d.[DiscountDetails] AS [DiscountDetails],
     a.[FinancialID] AS [FinancialID],
     a.[FrmValue] AS [FrmValue],
     a.InvoiceID AS [InvNo],
     d.[ItemID] AS [ItemID],
-    d.[ItemName] AS [ItemName],
-    a.[ItemNameEng] AS [ItemNameEng],
+    i.ItemName AS [ItemName],
+    i.ItemNameEng AS [ItemNameEng],
+    i.[MDCodeGroup] AS [MDCodeGroup],
+    i.[MDCodeGroup1] AS [MDCodeGroup1],
+    i.[MDCodeGroup2] AS [MDCodeGroup2],
     d.[NetDetails] AS [NetDetails],
-    a.[PCName] AS [PCName],
-    a.[PCNameEng] AS [PCNameEng],
+    a.[PayType] AS [PayType],
+    ISNULL(p.PCName,a.CustomerName) AS [PCName],
+    ISNULL(p.PCNameEng,a.CustomerName) AS [PCNameEng],
     a.[PrCuID] AS [PrCuID],
     d.[Quantity] AS [Quantity],
     d.[QuantityBouns] AS [QuantityBouns],
     d.[TaxDetails] AS [TaxDetails],
+    a.[TimeIN] AS [TimeIN],
     d.[UnitID] AS [UnitID],
-    a.[Units] AS [Units],
-    a.[UnitsEng] AS [UnitsEng]
-FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCode
+    un.MName AS [Units],
+    un.MNameEng AS [UnitsEng]
+FROM AllInvoicesDetails d INNER JOIN AllInvoices a ON a.InvoiceCode=d.InvoiceCode LEFT JOIN Items i ON i.ItemID=d.ItemID LEFT JOIN MainData un ON un.MDCode=d.UnitID LEFT JOIN ProviderCustomers p ON p.ProviderCustomerID=a.PrCuID
 GO
 CREATE VIEW [dbo].[ViewTrialBalance] AS
 SELECT b.[BranchID] AS [BranchID],
+    b.[CostCenterID] AS [CostCenterID],
     b.[credit] AS [credit],
     b.[DateGr] AS [DateGr],
     b.[Debit] AS [Debit],
@@ -3497,8 +3598,16 @@ GO
 CREATE VIEW [dbo].[ViewUnits] AS
 SELECT i.[AmountVan] AS [AmountVan],
     u.[BranchID] AS [BranchID],
+    g.MName AS [Groups],
+    g.MNameEng AS [GroupsEng],
     u.ItemID AS [ItemID],
+    i.[ItemName] AS [ItemName],
+    i.[ItemNameEng] AS [ItemNameEng],
     i.[Location] AS [Location],
+    i.[MDCodeGroup] AS [MDCodeGroup],
+    i.[MDCodeGroup1] AS [MDCodeGroup1],
+    i.[MDCodeGroup2] AS [MDCodeGroup2],
+    i.[MDCodeGroup5] AS [MDCodeGroup5],
     m.[MName] AS [MName],
     m.[MNameEng] AS [MNameEng],
     i.[OtherData] AS [OtherData],
@@ -3516,7 +3625,7 @@ SELECT i.[AmountVan] AS [AmountVan],
     u.[UnitPriceCostOpen] AS [UnitPriceCostOpen],
     u.[UnitSalesPrice] AS [UnitSalesPrice],
     u.[UnitWholePrice] AS [UnitWholePrice]
-FROM UnitsItems u LEFT JOIN Items i ON i.ItemID=u.ItemID LEFT JOIN MainData m ON m.MDCode=u.UnitID
+FROM UnitsItems u LEFT JOIN Items i ON i.ItemID=u.ItemID LEFT JOIN MainData m ON m.MDCode=u.UnitID LEFT JOIN MainData g ON g.MDCode=i.MDCodeGroup
 GO
 CREATE VIEW [dbo].[ViewUsersBranch] AS
 SELECT p.[BranchID] AS [BranchID],
@@ -4364,7 +4473,7 @@ INSERT INTO [dbo].[BaracnhAndWarehouseReleted] ([BranchID], [WarehouseID])
 VALUES (1, 2)
 GO
 INSERT INTO [dbo].[UsersData] ([DiscountCash], [DiscountCredit], [FingerPrint], [MinuteWait], [NoActive], [Notes], [TypeUser], [UserDocPassword], [UserID], [UserMobileNo], [UserName], [UserPassword])
-VALUES (0, 0, NULL, N'', 0, N'', 0, N'', 1, N'', N'admin', N'')
+VALUES (0, 0, NULL, N'', 0, N'', 0, N'', 1, N'', N'admin', N'E8vDUL7/erbzi0Jfyrp6Gw==')
 GO
 INSERT INTO [dbo].[UserDataPermission] ([BranchFromID], [BranchID], [CashierID], [CostCenterID], [PermssisonString], [PermssisonStringAcc], [SalesmanID], [UserGroupID], [UserID], [WarehouseFromID], [WareHouseID])
 VALUES (1, 1, 0, 0, N'1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111', N'', 0, 0, 1, 2, 2)

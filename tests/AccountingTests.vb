@@ -1,0 +1,87 @@
+Imports NUnit.Framework
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Windows.Forms
+
+' The accounting screens on a database made by the setup script (through the SQL Server stand-in),
+' with the session that the login screen hands to Classes and to the accounting part
+' (ClsAccounting.Setvalues). The forms need a display (xvfb-run).
+<TestFixture>
+Public Class AccountingTests
+    Private Shared Server, ConString As String
+
+    <OneTimeSetUp>
+    Public Sub MakeDatabase()
+        Dim bin = TestContext.CurrentContext.TestDirectory
+        Dim v As New Dictionary(Of String, String)
+        For Each line In File.ReadAllLines(Path.Combine(bin, "..", "sqlserver", "SqlServer.settings"))
+            If line.Contains("=") AndAlso Not line.StartsWith("#") Then v(line.Split("="c)(0)) = line.Substring(line.IndexOf("="c) + 1)
+        Next
+        Server = "Data Source=127.0.0.1," & v("Port") & ";User ID=" & v("Login") & ";Password=" & v("Password") & ";"
+        Using c As New SqlConnection(Server & "Initial Catalog=master;")
+            c.Open()
+            Call New SqlCommand("IF EXISTS (SELECT * FROM master..sysdatabases WHERE Name = 'dbaccountingtest')" & vbNewLine & "DROP DATABASE [dbaccountingtest]" & vbNewLine & "CREATE DATABASE [dbaccountingtest]", c).ExecuteNonQuery()
+        End Using
+        ConString = Server & "Initial Catalog=dbaccountingtest;"
+        Using c As New SqlConnection(ConString)
+            c.Open()
+            Dim batch As New Text.StringBuilder
+            For Each line In File.ReadAllLines(Path.Combine(bin, "ScriptBraterixAccounting.sql"))
+                If line = "GO" Then
+                    ' A batch that fails is DatabaseScriptTests' to report.
+                    Try
+                        Call New SqlCommand(batch.ToString(), c).ExecuteNonQuery()
+                    Catch ex As SqlException
+                    End Try
+                    batch.Clear()
+                Else
+                    batch.Append(vbNewLine & line)
+                End If
+            Next
+        End Using
+        Call New Classes.ClsClasses().Setvalues(ConString, "1", "1", "1", "False", "ar-Sa", "", "")
+        Call New Accounting.ClsAccounting().Setvalues(ConString, "1", "1", "1", "False", "ar-Sa", "admin", "0", "0", "0", "0", "dbaccountingtest", "", "1", v("Login"), v("Password"), "0", "1")
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub DropDatabase()
+        Using c As New SqlConnection(Server & "Initial Catalog=master;")
+            c.Open()
+            Call New SqlCommand("DROP DATABASE [dbaccountingtest]", c).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Field(frm As Form, name As String) As Object
+        Return frm.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+    End Function
+
+    ' The chart-of-accounts picker shows each account as "AccID || name": a main account at the top
+    ' level and a sub-account under its main account, read with the connection that the login
+    ' handed to the part.
+    <Test>
+    Public Sub TreePickerShowsAccountsUnderTheirMainAccount()
+        Using c As New SqlConnection(ConString)
+            c.Open()
+            For Each a In {({"9", "0", "1", "أصول تجربة"}), ({"91", "9", "2", "صندوق تجربة"})}
+                Dim cmd As New SqlCommand("INSERT INTO TreeAccount (AccID, MainAccountNo, LevelAccount, AccName, AccNameEng, MainFinalAccount) VALUES (@AccID, @Main, @Level, @Name, @Name, 1)", c)
+                cmd.Parameters.AddWithValue("@AccID", a(0))
+                cmd.Parameters.AddWithValue("@Main", a(1))
+                cmd.Parameters.AddWithValue("@Level", CInt(a(2)))
+                cmd.Parameters.AddWithValue("@Name", a(3))
+                cmd.ExecuteNonQuery()
+            Next
+        End Using
+        Dim Frm As New Accounting.FrmTreeAccount
+        Try
+            Frm.Show()
+            Application.DoEvents()
+            Dim Tree As TreeView = Field(Frm, "TreeViewAccount")
+            Dim Main = Tree.Nodes.Cast(Of TreeNode).FirstOrDefault(Function(n) n.Text = " 9 || أصول تجربة")
+            Assert.IsNotNull(Main, "the main account is at the top level")
+            Assert.AreEqual(" 91 || صندوق تجربة", Main.Nodes(0).Text)
+            Assert.AreEqual("91", Main.Nodes(0).Tag.ToString())
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+End Class
