@@ -204,15 +204,27 @@ Public Class MainMDI
     Private Sub MainMDI_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         For Each Part As String() In Screens
             Dim PartMenu As New ToolStripMenuItem(Part(0))
+            ' Reports, and screens past the thirtieth, go into submenus, so that a part's menu fits on
+            ' the screen.
+            Dim ReportsMenu As New ToolStripMenuItem("Reports")
+            Dim MoreMenu As New ToolStripMenuItem("More")
             For i As Integer = 3 To Part.Length - 1
                 Dim Item As String() = Part(i).Split("|"c)
                 Dim FormType As Type = Type.GetType(Part(1) & "." & Item(0) & ", " & Part(2))
                 If FormType IsNot Nothing Then
                     Dim MenuItem As New ToolStripMenuItem(Item(1)) With {.Tag = FormType, .Name = Item(0)}
                     AddHandler MenuItem.Click, AddressOf OpenScreen
-                    PartMenu.DropDownItems.Add(MenuItem)
+                    If Item(1).IndexOf("report", StringComparison.OrdinalIgnoreCase) >= 0 Then
+                        ReportsMenu.DropDownItems.Add(MenuItem)
+                    ElseIf PartMenu.DropDownItems.Count < 30 Then
+                        PartMenu.DropDownItems.Add(MenuItem)
+                    Else
+                        MoreMenu.DropDownItems.Add(MenuItem)
+                    End If
                 End If
             Next
+            If MoreMenu.DropDownItems.Count > 0 Then PartMenu.DropDownItems.Add(MoreMenu)
+            If ReportsMenu.DropDownItems.Count > 0 Then PartMenu.DropDownItems.Add(ReportsMenu)
             If PartMenu.DropDownItems.Count > 0 Then MenuStrip1.Items.Add(PartMenu)
         Next
         MenuStrip1.Items.Add(WindowsMenu)

@@ -32,9 +32,9 @@ Module ModInventory_Account
     ''' <summary>Reads the server, login type and SQL login that the login window's settings stored.</summary>
     Public Sub SetDbPath()
         Dim Clsmain As New Classes.ClsClasses
-        DbPath = CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "DataPath"))
+        DbPath = CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "DataPath")) & ""
         AppTyp = Val(CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "AppTyp")))
-        UserIdRemote = CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "UserName"))
+        UserIdRemote = CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "UserName")) & ""
         UserPasswordRemote = Classes.ClsEncr_Descr.Decrypt(CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "UserPassword")))
     End Sub
 
@@ -42,7 +42,7 @@ Module ModInventory_Account
     Public Sub SqlMainconstring()
         Dim Clsmain As New Classes.ClsClasses
         SetDbPath()
-        DBName = CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "NameDB"))
+        DBName = CStr(Clsmain.GetRegValue(Clsmain.GetApplicationName, "NameDB")) & ""
         Dim Builder As New SqlConnectionStringBuilder With {.DataSource = DbPath, .InitialCatalog = DBName}
         If AppTyp = "0" Then
             Builder.IntegratedSecurity = True
