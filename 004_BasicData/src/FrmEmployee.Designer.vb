@@ -263,16 +263,16 @@ Partial Class FrmEmployee
         Me.TxtNet.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lBLlETTER.SetBounds(110, 15 + 32 * 8, 750, 23)
         Me.TabPage3.Controls.Add(Me.lBLlETTER)
-        Me.PCBLog.SetBounds(20, 15, 150, 150)
+        Me.PCBLog.SetBounds(20, 15, 165, 150)
         Me.PCBLog.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.PCBLog.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtImageLog.Visible = False
         For Each pic In {(Me.BtnAddImage, "صورة", "Picture"), (Me.BtnCamra, "كاميرا", "Camera"), (Me.BtnClear, "مسح", "Clear")}
             pic.Item1.Text = If(english, pic.Item3, pic.Item2)
         Next
-        Me.BtnAddImage.SetBounds(20, 170, 48, 25)
-        Me.BtnCamra.SetBounds(71, 170, 48, 25)
-        Me.BtnClear.SetBounds(122, 170, 48, 25)
+        Me.BtnAddImage.SetBounds(20, 170, 53, 25)
+        Me.BtnCamra.SetBounds(76, 170, 53, 25)
+        Me.BtnClear.SetBounds(132, 170, 53, 25)
         Me.TabPage1.Controls.AddRange(New System.Windows.Forms.Control() {Me.PCBLog, Me.TxtImageLog, Me.BtnAddImage, Me.BtnCamra, Me.BtnClear})
         Me.DayID.Name = "DayID"
         Me.DayID.DataPropertyName = "DayID"
