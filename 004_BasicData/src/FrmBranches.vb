@@ -82,10 +82,10 @@ Public Class FrmBranches
     ''' </summary>
     Private Sub SetThisFormPermissions()
 
-        BtnNew.Enabled = ClsPer.HasPermission(PermissionString, ClsPer.enuBranch.AddBranches)
-        BtnEdit.Enabled = ClsPer.HasPermission(PermissionString, ClsPer.enuBranch.EditBranch)
-        BtnDelete.Enabled = ClsPer.HasPermission(PermissionString, ClsPer.enuBranch.DeleteBranch)
-        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, ClsPer.enuBranch.PrintBranch)
+        BtnNew.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.NewBranchData)
+        BtnEdit.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.EditBranchData)
+        BtnDelete.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.DeleteBranchData)
+        BtnPrint.Enabled = ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.PrintBranchData)
 
 
     End Sub
@@ -810,7 +810,7 @@ Public Class FrmBranches
         Else
 
 
-            If Not ClsPer.HasPermission(PermissionString, ClsPer.enuGeneral.EditWithoutPassword) Then
+            If Not ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.OperationPIN) Then
                 Dim frm As New Classes.FrmConfimPasswordPIN
                 frm.ShowDialog()
                 If frm.P = 0 Then
@@ -940,7 +940,7 @@ Public Class FrmBranches
                 If result = DialogResult.Yes Then
 
                     ' The PIN is asked for only after the user confirms the delete.
-                    If Not ClsPer.HasPermission(PermissionString, ClsPer.enuGeneral.EditWithoutPassword) Then
+                    If Not ClsPer.HasPermission(PermissionString, Classes.ClsPermissions.Permissions.OperationPIN) Then
                         Dim frm As New Classes.FrmConfimPasswordPIN
                         frm.ShowDialog()
                         If frm.P = 0 Then
