@@ -4456,7 +4456,7 @@ BEGIN
 END
 GO
 INSERT INTO [dbo].[SettingSystem] ([ActiveBatchNo], [ActiveExpired], [AddItemWare], [AddWarehouseAuto], [afterDays], [BackupPath], [BarcodeInvoice], [BarcodeStock], [BookingDay], [CashierUnder], [CeateBackupExitP], [ChangeUserDoc], [ChCostCenter], [ChPriceTaxAdd], [ChRequsetQty], [ChRoundSales], [ChSelectPrint], [ChShowDetailsItem], [ChShowSalesman], [ChTaxBounsPurch], [ChTaxBounsSales], [CreateBackupFDay], [CurrencyCode], [CurrencyName], [CurrencyPart], [CustomerMobileCards], [DayNoEditInvoice], [DayNoInstallement], [DisPercent], [DisPercentCashBack], [DisPoint], [EnterIndentifyCustomer], [ExpireDate], [ExpressInvoicePrint], [GaidCostTransfer], [GaidNoSerial], [GaidOnly], [InvoiceReturn], [InvoiceReturnCh], [ItemSerail], [ItemSerialGroup], [LetterPoint], [MinAmount], [MobieCustCahsier], [NamePrintInvoice], [NamePrintVouchars], [PassWordUser], [PathArchiveDoc], [PerSalesTax], [PostType], [PostVouchersSummary], [PriceDeci], [PriceTransferQty], [PrintHeaderBranch], [PrintNameC], [PrintOptionDoc], [PrintSalesInvoice], [QtyDeci], [RepDescGaid], [RerturnInvoiceMobile], [SalesmanPrice], [SelectDepPos], [SendSMSCusto], [SerialBatchNo], [SerialInvoiceNo], [ShowBalanceCustomer], [ShowDeleiveryPrice], [ShowDetailsForm], [ShowFormSalesman], [ShowIcons], [ShowNameBatch], [ShowPaymentPos], [ShowSetup], [StatsCardNo], [TableInvoice], [TimeOrder], [TybeLangeugeNo], [TypeCalendarNo], [TypeCardNo], [TypeIn], [TypeInvoicePayCash], [TypeInvoiceTax], [TypePayPoint], [UpdatePirce], [UpdateWarehouseAuto], [WarningDays], [WarningDaysCh], [WarningDue], [ZacatApproved], [ZacatTypeApproved])
-VALUES (0, 0, 0, 0, 0, N'', 0, 0, 0, N'', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, N'SAR', N'ريال', N'هللة', 0, 0, 0, 0, 0, 0, 0, N'', 0, 0, 0, 0, 0, 0, 0, 0, N'', 0, 0, N'', N'', N'', N'', 0, 0, 0, 2, 0, 0, 0, 0, 0, 2, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, N'', 0, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)
+VALUES (0, 0, 0, 0, 0, N'', 0, 0, 0, N'', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, N'SAR', N'ريال', N'هللة', 0, 0, 0, 0, 0, 0, 0, N'', 0, 0, 0, 0, 0, 0, 0, 0, N'', 0, 0, N'', N'', N'', N'', 0, 0, 0, N'0.00', 0, 0, 0, 0, 0, N'0.00', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, N'', 0, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)
 GO
 INSERT INTO [dbo].[CompanyInformation] ([CIAddressArb], [CIAddressEng], [CIBulidNo], [CIDistrict], [CIExtraNo], [CIGroupVATNo], [CIImage], [CINameArb], [CINameEng], [CityID], [CIVATNo], [CompanyCode], [CountryID], [Emails], [Fax], [NotIm], [PBox], [Phone], [TypeDefiID], [TypeDefiNo])
 VALUES (N'', N'', N'', N'', N'', N'', NULL, N'الشركة', N'Company', 1, N'', 1, 1, N'', N'', 0, N'', N'', 0, N'')
@@ -4474,6 +4474,24 @@ VALUES (1, 2)
 GO
 INSERT INTO [dbo].[UsersData] ([DiscountCash], [DiscountCredit], [FingerPrint], [MinuteWait], [NoActive], [Notes], [TypeUser], [UserDocPassword], [UserID], [UserMobileNo], [UserName], [UserPassword])
 VALUES (0, 0, NULL, N'', 0, N'', 0, N'', 1, N'', N'admin', N'E8vDUL7/erbzi0Jfyrp6Gw==')
+GO
+INSERT INTO [dbo].[LeaveDays] ([DayID], [DayValue], [FromTime], [NameDayArb], [NameDayEng], [Status], [ToTime])
+VALUES (1, 1, N'', N'الأحد', N'Sunday', 0, N'')
+INSERT INTO [dbo].[LeaveDays] ([DayID], [DayValue], [FromTime], [NameDayArb], [NameDayEng], [Status], [ToTime])
+VALUES (2, 2, N'', N'الاثنين', N'Monday', 0, N'')
+INSERT INTO [dbo].[LeaveDays] ([DayID], [DayValue], [FromTime], [NameDayArb], [NameDayEng], [Status], [ToTime])
+VALUES (3, 3, N'', N'الثلاثاء', N'Tuesday', 0, N'')
+INSERT INTO [dbo].[LeaveDays] ([DayID], [DayValue], [FromTime], [NameDayArb], [NameDayEng], [Status], [ToTime])
+VALUES (4, 4, N'', N'الأربعاء', N'Wednesday', 0, N'')
+INSERT INTO [dbo].[LeaveDays] ([DayID], [DayValue], [FromTime], [NameDayArb], [NameDayEng], [Status], [ToTime])
+VALUES (5, 5, N'', N'الخميس', N'Thursday', 0, N'')
+INSERT INTO [dbo].[LeaveDays] ([DayID], [DayValue], [FromTime], [NameDayArb], [NameDayEng], [Status], [ToTime])
+VALUES (6, 6, N'', N'الجمعة', N'Friday', 0, N'')
+INSERT INTO [dbo].[LeaveDays] ([DayID], [DayValue], [FromTime], [NameDayArb], [NameDayEng], [Status], [ToTime])
+VALUES (7, 7, N'', N'السبت', N'Saturday', 0, N'')
+GO
+INSERT INTO [dbo].[UserDataPermissionHR] ([BranchID], [PermssisonString], [UserID])
+VALUES (1, N'1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111', 1)
 GO
 INSERT INTO [dbo].[UserDataPermission] ([BranchFromID], [BranchID], [CashierID], [CostCenterID], [PermssisonString], [PermssisonStringAcc], [SalesmanID], [UserGroupID], [UserID], [WarehouseFromID], [WareHouseID])
 VALUES (1, 1, 0, 0, N'1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111', N'', 0, 0, 1, 2, 2)
