@@ -84,4 +84,22 @@ Public Class AccountingTests
             Frm.Close()
         End Try
     End Sub
+    ' A customer discount voucher that is not cleared stores the simplified e-invoice QR code:
+    ' seller, VAT number, time stamp, total and VAT as tag/length/value in Base64. The image is read
+    ' back with ZXing (beside the program, brought by the barcode stand-in).
+    <Test>
+    Public Sub DiscountVoucherQrCodeHoldsTheInvoiceFields()
+        Dim Png As Byte() = New Accounting.ClsTLV().toQrCode("شركة تجربة", "300000000000003", "2022-04-25T15:30:00Z", 1150.5, 150)
+        Dim Zxing = Reflection.Assembly.LoadFrom(Path.Combine(TestContext.CurrentContext.TestDirectory, "zxing.dll"))
+        Dim Reader As Object = Activator.CreateInstance(Zxing.GetType("ZXing.BarcodeReader"))
+        Dim Tlv As Byte() = Convert.FromBase64String(Reader.Decode(New Drawing.Bitmap(New MemoryStream(Png))).Text)
+        Dim Values As New List(Of String)
+        Dim i As Integer = 0
+        While i < Tlv.Length
+            Assert.AreEqual(Values.Count + 1, Tlv(i), "tags 1 to 5 in order")
+            Values.Add(Text.Encoding.UTF8.GetString(Tlv, i + 2, Tlv(i + 1)))
+            i += 2 + Tlv(i + 1)
+        End While
+        CollectionAssert.AreEqual({"شركة تجربة", "300000000000003", "2022-04-25T15:30:00Z", "1150.50", "150.00"}, Values)
+    End Sub
 End Class

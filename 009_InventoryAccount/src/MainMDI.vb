@@ -188,6 +188,7 @@ Public Class MainMDI
             "FrmSMS_Email_Task|SMS provider settings and automatic SMS triggers",
             "FrmWhatsAppSetting|WhatsApp Business API settings"},
         New String() {"Files", "FilesManager", "FilesManager",
+            "FrmCloseYear|Close the financial year",
             "FrmBackupRestor|Database backup and restore",
             "FrmFingerprintDevices|Attendance fingerprint devices (IP list)",
             "FrmIdentificationIn|Enrol/delete user fingerprints"},
