@@ -696,7 +696,7 @@ CREATE TABLE [dbo].[Documents] (
 GO
 CREATE TABLE [dbo].[EmailSettings] (
     [ClientCredentials] nvarchar(255) NULL,
-    [ClientId] int NULL,
+    [ClientId] nvarchar(255) NULL,
     [ClientSecret] nvarchar(255) NULL,
     [Password] nvarchar(255) NULL,
     [SenderName] nvarchar(255) NULL,
