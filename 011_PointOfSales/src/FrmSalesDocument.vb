@@ -12,6 +12,7 @@ Public Class FrmSalesDocument
     ''' <summary>The kind of document the screen shows (AllInvoices.FrmValue).</summary>
     Protected FrmValue As Integer = 9
     Dim DocNoR As String = ""
+    Dim OrderIDR As String = ""
 
     ''' <summary>
     ''' The caller sets the document number (InvoiceID) here before the form is shown. Addj is
@@ -21,6 +22,14 @@ Public Class FrmSalesDocument
         DocNoR = DocNo
         Return Nothing
     End Function
+
+    ''' <summary>
+    ''' A purchase screen hands over one of its documents (InvoiceCode) to be taken into a new
+    ''' document of this kind: the screen opens on that document's lines, not yet saved.
+    ''' </summary>
+    Public Sub GetOrderID(ByVal OrderID As String)
+        OrderIDR = OrderID
+    End Sub
 
     ''' <summary>
     ''' The screen of a sales document kind (FrmValue), for the report rows that open one; Nothing
@@ -39,6 +48,10 @@ Public Class FrmSalesDocument
     End Function
 
     Private Sub FrmSalesDocument_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        If OrderIDR <> "" Then
+            ShowLines(OrderIDR)
+            Exit Sub
+        End If
         PermissionString = Clsmain.GetEnter6("UserDataPermission", "PermssisonString", "UserID", UserLoginID, "BranchID", BranchID)
         Clsmain.FILLCOMBOBOXUSER8("AllInvoices", "InvoiceID", "InvoiceCode", "BranchID", BranchID, "FrmValue", FrmValue, LisNo, DocNoR, PermissionString)
         ' A number that is not among the entries the user may see gives the message, and the last
@@ -101,6 +114,14 @@ Public Class FrmSalesDocument
             End If
             Dr.Close()
             conn.Close()
+            ShowLines(InvoiceCode)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>Fills the grid with the lines of the document InvoiceCode.</summary>
+    Sub ShowLines(ByVal InvoiceCode As String)
+        Try
             Dim ItemName As String = If(currentLanguage = "en-Us", "ItemNameEng", "ItemName")
             Dim Unit As String = If(currentLanguage = "en-Us", "UnitEng", "Unit")
             Dim Ad As New SqlDataAdapter("Select ItemID," & ItemName & " as ItemName," & Unit & " as Unit,BatchNo,Quantity,QuantityBouns,Price,TotalDetails,DiscountDetails,TaxDetails,NetDetails,NotesItem from ViewAllInvoice_InvoiceDetails where InvoiceCode=@InvoiceCode and BranchID=@BranchID Order By ID", SqlConstring)
