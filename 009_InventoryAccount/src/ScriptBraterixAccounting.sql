@@ -3073,6 +3073,7 @@ CREATE VIEW [dbo].[ViewEmployessStatus] AS
 SELECT s.[Active] AS [Active],
     e.[BranchID] AS [BranchID],
     e.[CategoryID] AS [CategoryID],
+    e.[CostCenterID] AS [CostCenterID],
     e.[DepartmentID] AS [DepartmentID],
     e.[EmployeeCode] AS [EmployeeCode],
     e.[EmployeeNameA] AS [EmployeeNameA],
@@ -3445,6 +3446,7 @@ SELECT p.[AbesnAmount] AS [AbesnAmount],
     e.[CategoryID] AS [CategoryID],
     p.[CheckDate] AS [CheckDate],
     p.[CheckNo] AS [CheckNo],
+    e.[CostCenterID] AS [CostCenterID],
     e.[DepartmentID] AS [DepartmentID],
     d.[DepartmentNameA] AS [DepartmentNameA],
     d.[DepartmentNameE] AS [DepartmentNameE],
@@ -4605,7 +4607,4 @@ VALUES (0, 0, N'', 0, 0, 0, N'', 3, 2, N'الميزانية العمومية', N
 GO
 INSERT INTO [dbo].[SettingSystemHR] ([AramConCh], [AramConDay], [AramDocumentCh], [AramDocumentDay], [AramDocumentOhda], [AramLeaveCh], [AramLeaveDay], [AramOhdCh], [AramPossPortCh], [AramPossPortDay], [Att1], [Att2], [BackupPath], [BackupPathDoc], [BounsDays], [BounsFiveYear], [BounsYears], [BranchID], [CeateBackupExitP], [ChAbsent], [ChkBouns], [ChOverTime], [ChTypeAtt], [ClosePeriodOne], [ClosePeriodTwo], [CreateBackupFDay], [CurrencyCode], [CurrencyName], [CurrencyPart], [DayMoType], [EndTime], [Exit1], [Exit2], [LeaveDays], [LeaveFiveYear], [LeaveYears], [OpenPeriodOne], [OpenPeriodTwo], [PerCom1], [PerCom2], [PerEmp1], [PerEmp2], [PrintNameC], [ShowIcons], [ShowSetup], [StatTime], [TybeLangeugeNo], [TypeCalendarNo])
 VALUES (N'', 0, N'', 0, N'', N'', 0, N'', N'', 0, N'', N'', N'', N'', 0, N'', N'', 0, 0, 0, 0, 0, 0, 0, 0, 0, N'', N'', N'', 0, N'', N'', N'', 0, N'', N'', 0, 0, N'', N'', N'', N'', 0, 0, 0, N'', 0, 1)
-GO
-INSERT INTO [dbo].[SettingBarcode] ([Alignment], [BarPosX], [BarPosY], [ExpirPosX], [ExpirPosY], [FPosX], [FPosY], [HPosX], [HPosY], [ItemIDPosX], [ItemIDPosY], [LabLocation], [OtherData], [OtherPosX], [OtherPosY], [PricePosX], [PricePosY], [RotItems], [ShowCurrency], [ShowExpireDate], [ShowItemName], [ShowItemsNo], [ShowOtherData], [ShowPrice], [ShowText], [ShowWeight], [SizeH], [SizeH1], [SizeW], [SizeW1], [WeiPosX], [WeiPosY])
-VALUES (N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', 0, 0, N'', 0, N'', N'', 0, 0, 0, N'', 0, N'', N'', N'', N'', N'', N'')
 GO
