@@ -74,18 +74,14 @@ Partial Public Class FrmReceiptVouchersComposite
     ''' </summary>
     Friend WithEvents ChSe As DataGridViewCheckBoxColumn
 
-    ''' <summary>
-    ''' These are declared without New, so they stay Nothing until assigned, and any call made
-    ''' through them before then throws NullReferenceException.
-    ''' </summary>
-    Dim Clsmain As ClsClasses
-    Dim ClsPer As ClsPermissions
-    Dim ClsPoAcc As ClsPostingAcc
+    Dim Clsmain As New ClsClasses
+    Dim ClsPer As New ClsPermissions
+    Dim ClsPoAcc As New ClsPostingAcc
     ''' <summary>
     ''' A DataTable keeps each row's state after Fill. The adapter's Update sends only rows marked
     ''' added, modified or deleted, so calling AcceptChanges before Update leaves nothing to save.
     ''' </summary>
-    Dim Tb As DataTable
+    Dim Tb As New DataTable
     Dim Ad As SqlDataAdapter
     ''' <summary>
     ''' SqlCommandBuilder builds the insert, update and delete commands from its adapter's select
@@ -93,7 +89,7 @@ Partial Public Class FrmReceiptVouchersComposite
     ''' or saving fails at run time.
     ''' </summary>
     Dim cmd As SqlCommandBuilder
-    Dim Tb1 As DataTable
+    Dim Tb1 As New DataTable
     Dim Ad1 As SqlDataAdapter
     Dim cmd1 As SqlCommandBuilder
     ''' <summary>
