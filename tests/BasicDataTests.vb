@@ -12,32 +12,10 @@ Public Class BasicDataTests
 
     <OneTimeSetUp>
     Public Sub MakeDatabase()
-        Dim bin = TestContext.CurrentContext.TestDirectory
-        Dim v As New Dictionary(Of String, String)
-        For Each line In File.ReadAllLines(Path.Combine(bin, "..", "sqlserver", "SqlServer.settings"))
-            If line.Contains("=") AndAlso Not line.StartsWith("#") Then v(line.Split("="c)(0)) = line.Substring(line.IndexOf("="c) + 1)
-        Next
-        Server = "Data Source=127.0.0.1," & v("Port") & ";User ID=" & v("Login") & ";Password=" & v("Password") & ";"
-        Using c As New SqlConnection(Server & "Initial Catalog=master;")
-            c.Open()
-            Call New SqlCommand("IF EXISTS (SELECT * FROM master..sysdatabases WHERE Name = 'dbbasicdatatest')" & vbNewLine & "DROP DATABASE [dbbasicdatatest]" & vbNewLine & "CREATE DATABASE [dbbasicdatatest]", c).ExecuteNonQuery()
-        End Using
-        ConString = Server & "Initial Catalog=dbbasicdatatest;"
+        ConString = TestDatabase.Make("dbbasicdatatest")
+        Server = TestDatabase.Server
         Using c As New SqlConnection(ConString)
             c.Open()
-            Dim batch As New Text.StringBuilder
-            For Each line In File.ReadAllLines(Path.Combine(bin, "ScriptBraterixAccounting.sql"))
-                If line = "GO" Then
-                    ' A batch that fails is DatabaseScriptTests' to report.
-                    Try
-                        Call New SqlCommand(batch.ToString(), c).ExecuteNonQuery()
-                    Catch ex As SqlException
-                    End Try
-                    batch.Clear()
-                Else
-                    batch.Append(vbNewLine & line)
-                End If
-            Next
             ' An employment status, as the status screen (FrmEmpStatus) adds it, and the first user's
             ' HR rights, as the user permissions screen grants them.
             Call New SqlCommand("INSERT INTO EmpStatus (StTypeID, StTypeNameA, StTypeNameE) VALUES (1, N'على رأس العمل', N'Working')", c).ExecuteNonQuery()

@@ -11,31 +11,10 @@ Public Class PurchasesTests
 
     <OneTimeSetUp>
     Public Sub MakeDatabase()
-        Dim bin = TestContext.CurrentContext.TestDirectory
-        Dim v As New Dictionary(Of String, String)
-        For Each line In File.ReadAllLines(Path.Combine(bin, "..", "sqlserver", "SqlServer.settings"))
-            If line.Contains("=") AndAlso Not line.StartsWith("#") Then v(line.Split("="c)(0)) = line.Substring(line.IndexOf("="c) + 1)
-        Next
-        Server = "Data Source=127.0.0.1," & v("Port") & ";User ID=" & v("Login") & ";Password=" & v("Password") & ";"
-        Using c As New SqlConnection(Server & "Initial Catalog=master;")
-            c.Open()
-            Call New SqlCommand("IF EXISTS (SELECT * FROM master..sysdatabases WHERE Name = 'dbpurchtest')" & vbNewLine & "DROP DATABASE [dbpurchtest]" & vbNewLine & "CREATE DATABASE [dbpurchtest]", c).ExecuteNonQuery()
-        End Using
-        ConString = Server & "Initial Catalog=dbpurchtest;"
+        ConString = TestDatabase.Make("dbpurchtest")
+        Server = TestDatabase.Server
         Using c As New SqlConnection(ConString)
             c.Open()
-            Dim batch As New Text.StringBuilder
-            For Each line In File.ReadAllLines(Path.Combine(bin, "ScriptBraterixAccounting.sql"))
-                If line = "GO" Then
-                    Try
-                        Call New SqlCommand(batch.ToString(), c).ExecuteNonQuery()
-                    Catch ex As SqlException
-                    End Try
-                    batch.Clear()
-                Else
-                    batch.Append(vbNewLine & line)
-                End If
-            Next
             ' Purchase invoice no. 7 (InvoiceCode 701) with two lines.
             Call New SqlCommand("INSERT INTO AllInvoices (InvoiceCode,InvoiceID,BranchID,FinancialID,FrmValue,PrCuID,CustomerName,DateGr,DueDate,PayType,TotalInv,DiscountInv,TaxAmount,NetInv,UserID,UpdatePrice,QutationID,CurrencyID,Transfer,TaxBounsQty,PaidTaxProvider,CostCenterID,CashierID,OrderPurchase,CopyNo) VALUES (701,7,1,1,12,0,N'Supplier','" & Format(Today, "yyyy/MM/dd") & "','" & Format(Today, "yyyy/MM/dd") & "',1,100,0,15,115,1,0,0,1,1,0,0,0,0,0,0)", c).ExecuteNonQuery()
             Call New SqlCommand("INSERT INTO AllInvoicesDetails (InvoiceCode,ItemID,UnitID,Quantity,Price,TotalDetails,TaxDetails,NetDetails) VALUES (701,'1001',1,2,30,60,9,69)", c).ExecuteNonQuery()

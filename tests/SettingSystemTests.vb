@@ -12,35 +12,10 @@ Public Class SettingSystemTests
 
     <OneTimeSetUp>
     Public Sub MakeDatabase()
-        Dim bin = TestContext.CurrentContext.TestDirectory
-        Dim v As New Dictionary(Of String, String)
-        For Each line In File.ReadAllLines(Path.Combine(bin, "..", "sqlserver", "SqlServer.settings"))
-            If line.Contains("=") AndAlso Not line.StartsWith("#") Then v(line.Split("="c)(0)) = line.Substring(line.IndexOf("="c) + 1)
-        Next
-        Server = "Data Source=127.0.0.1," & v("Port") & ";User ID=" & v("Login") & ";Password=" & v("Password") & ";"
-        Using c As New SqlConnection(Server & "Initial Catalog=master;")
-            c.Open()
-            Call New SqlCommand("IF EXISTS (SELECT * FROM master..sysdatabases WHERE Name = 'dbsettingtest')" & vbNewLine & "DROP DATABASE [dbsettingtest]" & vbNewLine & "CREATE DATABASE [dbsettingtest]", c).ExecuteNonQuery()
-        End Using
-        ConString = Server & "Initial Catalog=dbsettingtest;"
-        Using c As New SqlConnection(ConString)
-            c.Open()
-            Dim batch As New Text.StringBuilder
-            For Each line In File.ReadAllLines(Path.Combine(bin, "ScriptBraterixAccounting.sql"))
-                If line = "GO" Then
-                    ' A batch that fails is DatabaseScriptTests' to report.
-                    Try
-                        Call New SqlCommand(batch.ToString(), c).ExecuteNonQuery()
-                    Catch ex As SqlException
-                    End Try
-                    batch.Clear()
-                Else
-                    batch.Append(vbNewLine & line)
-                End If
-            Next
-        End Using
+        ConString = TestDatabase.Make("dbsettingtest")
+        Server = TestDatabase.Server
         Call New Classes.ClsClasses().Setvalues(ConString, "1", "1", "1", "False", "ar-Sa", "", "")
-        Call New SettingSystem.ClsSetting().Setvalues(ConString, "1", "1", False, "ar-Sa", "1", "dbsettingtest", "", "1", v("Login"), v("Password"))
+        Call New SettingSystem.ClsSetting().Setvalues(ConString, "1", "1", False, "ar-Sa", "1", "dbsettingtest", "", "1", TestDatabase.Settings("Login"), TestDatabase.Settings("Password"))
     End Sub
 
     <OneTimeTearDown>

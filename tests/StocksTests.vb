@@ -12,31 +12,10 @@ Public Class StocksTests
 
     <OneTimeSetUp>
     Public Sub MakeDatabase()
-        Dim bin = TestContext.CurrentContext.TestDirectory
-        Dim v As New Dictionary(Of String, String)
-        For Each line In File.ReadAllLines(Path.Combine(bin, "..", "sqlserver", "SqlServer.settings"))
-            If line.Contains("=") AndAlso Not line.StartsWith("#") Then v(line.Split("="c)(0)) = line.Substring(line.IndexOf("="c) + 1)
-        Next
-        Server = "Data Source=127.0.0.1," & v("Port") & ";User ID=" & v("Login") & ";Password=" & v("Password") & ";"
-        Using c As New SqlConnection(Server & "Initial Catalog=master;")
-            c.Open()
-            Call New SqlCommand("IF EXISTS (SELECT * FROM master..sysdatabases WHERE Name = 'dbstockstest')" & vbNewLine & "DROP DATABASE [dbstockstest]" & vbNewLine & "CREATE DATABASE [dbstockstest]", c).ExecuteNonQuery()
-        End Using
-        ConString = Server & "Initial Catalog=dbstockstest;"
+        ConString = TestDatabase.Make("dbstockstest")
+        Server = TestDatabase.Server
         Using c As New SqlConnection(ConString)
             c.Open()
-            Dim batch As New Text.StringBuilder
-            For Each line In File.ReadAllLines(Path.Combine(bin, "ScriptBraterixAccounting.sql"))
-                If line = "GO" Then
-                    Try
-                        Call New SqlCommand(batch.ToString(), c).ExecuteNonQuery()
-                    Catch ex As SqlException
-                    End Try
-                    batch.Clear()
-                Else
-                    batch.Append(vbNewLine & line)
-                End If
-            Next
             ' Transfer no. 8 (InvoiceCode 801) from branch 1 to branch 2, with two lines.
             Call New SqlCommand("INSERT INTO AllInvoices (InvoiceCode,InvoiceID,BranchID,FinancialID,FrmValue,PrCuID,DateGr,PayType,QutationID,PriceID,TypeReturn,CostCenterID,NetInv,UserID,CopyNo) VALUES (801,8,1,1,5,0,'" & Format(Today, "yyyy/MM/dd") & "',1,2,0,0,0,100,1,0)", c).ExecuteNonQuery()
             Call New SqlCommand("INSERT INTO AllInvoicesDetails (InvoiceCode,ItemID,UnitID,Quantity,Price,TotalDetails,TaxDetails,NetDetails,BatchNo) VALUES (801,'1001',1,2,30,60,0,60,'')", c).ExecuteNonQuery()
