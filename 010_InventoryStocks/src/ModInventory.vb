@@ -67,4 +67,21 @@ Module ModInventory
     Public RecordBefer As Integer = 0
     Public ShowBatch As String = ""
 
+    ''' <summary>
+    ''' CreateObject as the forms call it. There is no COM here, so it makes the loaded class whose
+    ''' ProgId or full name is ProgId (the Excel stand-in is "Excel.Application"); any other name
+    ''' goes on to Visual Basic's CreateObject.
+    ''' </summary>
+    Public Function CreateObject(ProgId As String) As Object
+        For Each Asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
+            Try
+                For Each T As Type In Asm.GetExportedTypes()
+                    Dim Id As Runtime.InteropServices.ProgIdAttribute = Attribute.GetCustomAttribute(T, GetType(Runtime.InteropServices.ProgIdAttribute))
+                    If T.FullName = ProgId OrElse (Id IsNot Nothing AndAlso Id.Value = ProgId) Then Return Activator.CreateInstance(T)
+                Next
+            Catch ex As Exception
+            End Try
+        Next
+        Return Microsoft.VisualBasic.Interaction.CreateObject(ProgId)
+    End Function
 End Module

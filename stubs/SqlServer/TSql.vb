@@ -216,6 +216,8 @@ Public Module TSql
         End While
         If i >= t.Count Then Return Nothing
         Dim k = t(i).L
+        ' A query in parentheses, "(Select ...)", is a SELECT.
+        If k = "(" AndAlso Is_(t, i + 1, "select") Then k = "select"
         Dim s As New Stmt
         If k = "begin" AndAlso Is_(t, i + 1, "try") Then
             s.Kind = "try"
@@ -267,7 +269,7 @@ Public Module TSql
         s.Kind = k
         s.Toks.Add(t(i))
         i += 1
-        Dim depth = 0, caseDepth = 0
+        Dim depth = If(t(i - 1).L = "(", 1, 0), caseDepth = 0
         Dim seenValues = False, seenSet = False
         While i < t.Count
             Dim x = t(i)
