@@ -341,7 +341,7 @@ Public Class FrmBanksCash
                 ' MainData row is saved, and it stays even if that save later fails.
                 If TxtAccountNo.Text <> "0" Then
                     If TxtAccountNo.Text.ToString() <> "" Then
-                        If Clsmain.GetCountNot9("MainData", "MAccID", TxtAccountNo.Text, "BranchID", BranchID, "MFrmValue", "0", "MDCodeID", TxtCashNo.Text) = "0" Then
+                        If Clsmain.GetCountNot9("MainData", "MAccID", TxtAccountNo.Text, "MBranchID", BranchID, "MFrmValue", "0", "MDCodeID", TxtCashNo.Text) = "0" Then
                             If X = False Then
                                 ' The parent account is found with the same lookup that
                                 ' BTNADDRECORD uses for its proposal.

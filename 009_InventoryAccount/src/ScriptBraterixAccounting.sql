@@ -1283,7 +1283,6 @@ CREATE TABLE [dbo].[MainAccPurExp] (
 GO
 CREATE TABLE [dbo].[MainData] (
     [BgColor] nvarchar(255) NULL,
-    [BranchID] int NULL,
     [ChAddQty] bit NULL,
     [CreditLocal] decimal(18,4) NULL,
     [CurrencyID] int NULL,
@@ -2317,6 +2316,7 @@ SELECT x.AccName AS [AccExpName],
     e.[AccID] AS [AccID],
     e.[AccIDExp] AS [AccIDExp],
     e.[Amount] AS [Amount],
+    b.BwCodeID AS [BranchCode],
     e.[BranchID] AS [BranchID],
     e.[CostCenterID] AS [CostCenterID],
     ISNULL(a.CustomerName,N'') AS [Customer],
@@ -2324,7 +2324,7 @@ SELECT x.AccName AS [AccExpName],
     e.[DateHi] AS [DateHi],
     e.[FinancialID] AS [FinancialID],
     e.TypeFrm AS [FrmValue],
-    e.InvoiceID AS [InvNo],
+    a.InvoiceID AS [InvNo],
     a.InvoiceCode AS [InvoiceCode],
     e.[InvoiceID] AS [InvoiceID],
     e.[Notes] AS [Notes],
@@ -2338,7 +2338,7 @@ SELECT x.AccName AS [AccExpName],
     e.[TypeExp] AS [TypeExp],
     e.[TypeFrm] AS [TypeFrm],
     e.[UserID] AS [UserID]
-FROM ExpensesPurchase_Sales e LEFT JOIN AllInvoices a ON a.InvoiceID=e.InvoiceID AND a.BranchID=e.BranchID AND a.FrmValue=e.TypeFrm AND a.FinancialID=e.FinancialID LEFT JOIN ProviderCustomers p ON p.ProviderCustomerID=a.PrCuID LEFT JOIN TreeAccount x ON x.AccID=e.AccIDExp LEFT JOIN TreeAccount f ON f.AccID=e.AccID LEFT JOIN BranchsAndWarehouse b ON b.BWCode=e.BranchID
+FROM ExpensesPurchase_Sales e LEFT JOIN AllInvoices a ON a.InvoiceCode=e.InvoiceID LEFT JOIN ProviderCustomers p ON p.ProviderCustomerID=a.PrCuID LEFT JOIN TreeAccount x ON x.AccID=e.AccIDExp LEFT JOIN TreeAccount f ON f.AccID=e.AccID LEFT JOIN BranchsAndWarehouse b ON b.BWCode=e.BranchID
 GO
 CREATE VIEW [dbo].[View_FexidAssetsDepration] AS
 SELECT d.[AccAmount] AS [AccAmount],
@@ -2400,10 +2400,17 @@ FROM FxiedAssets f LEFT JOIN TreeAccount t ON t.AccID=f.AccID LEFT JOIN MainData
 GO
 CREATE VIEW [dbo].[View_ItemsJoin] AS
 SELECT u.[BranchID] AS [BranchID],
+    g.MName AS [Groups],
     g.MNameEng AS [GroupsEng],
+    j.[ItemID] AS [ItemID],
+    i.[ItemName] AS [ItemName],
     i.[ItemNameEng] AS [ItemNameEng],
     j.[JoinItem] AS [JoinItem],
-    j.[JoinUnitID] AS [JoinUnitID]
+    j.[JoinUnitID] AS [JoinUnitID],
+    j.[Quantity] AS [Quantity],
+    un.MName AS [Unit],
+    un.MNameEng AS [UnitEng],
+    u.[UnitPriceAverage] AS [UnitPriceAverage]
 FROM ItemsJoin j LEFT JOIN Items i ON i.ItemID=j.ItemID LEFT JOIN MainData g ON g.MDCode=i.MDCodeGroup LEFT JOIN MainData un ON un.MDCode=j.UnitID LEFT JOIN UnitsItems u ON u.ItemID=j.ItemID AND u.UnitID=j.UnitID
 GO
 CREATE VIEW [dbo].[View_PageNo] AS
@@ -2532,6 +2539,7 @@ SELECT pay.[AccCashID] AS [AccCashID],
     a.[PayType] AS [PayType],
     p.[PCName] AS [PCName],
     p.[PCNameEng] AS [PCNameEng],
+    p.[PCType] AS [PCType],
     a.[PofitInvoice] AS [PofitInvoice],
     pay.[PointAmount] AS [PointAmount],
     a.[PrCuID] AS [PrCuID],
@@ -2815,6 +2823,7 @@ GO
 CREATE VIEW [dbo].[ViewAllVouchers] AS
 SELECT f.AccName AS [AccName],
     f.AccNameEng AS [AccNameEng],
+    b.BwCodeID AS [BranchCode],
     v.[BranchID] AS [BranchID],
     v.[ClearanceDate] AS [ClearanceDate],
     v.[ClearanceStatus] AS [ClearanceStatus],
@@ -2845,7 +2854,7 @@ SELECT f.AccName AS [AccName],
     v.[VoucherID] AS [VoucherID],
     v.[VoucherTotal] AS [VoucherTotal],
     v.VoucherCode AS [VouNo]
-FROM AllVouchers v LEFT JOIN TreeAccount f ON f.AccID=v.FromAccID
+FROM AllVouchers v LEFT JOIN TreeAccount f ON f.AccID=v.FromAccID LEFT JOIN BranchsAndWarehouse b ON b.BWCode=v.BranchID
 GO
 CREATE VIEW [dbo].[ViewAllVouchers_VouchersDetails] AS
 SELECT d.[BankID] AS [BankID],
@@ -3347,7 +3356,6 @@ FROM LoansDetails d INNER JOIN Loans l ON l.LoanOrderNo=d.LoanOrderNo LEFT JOIN 
 GO
 CREATE VIEW [dbo].[ViewMainData] AS
 SELECT m.[BgColor] AS [BgColor],
-    m.[BranchID] AS [BranchID],
     m.[ChAddQty] AS [ChAddQty],
     m.[CreditLocal] AS [CreditLocal],
     m.[CurrencyID] AS [CurrencyID],
@@ -3404,13 +3412,13 @@ FROM MoveGaidDetails d INNER JOIN MoveGaid g ON g.MoveID=d.MovementID LEFT JOIN 
 GO
 CREATE VIEW [dbo].[ViewMovementsItems] AS
 SELECT a.[BranchID] AS [BranchID],
-    CAST(NULL AS nvarchar(255)) AS [CASIN],
-    CAST(NULL AS nvarchar(255)) AS [CRRSIN],
-    CAST(NULL AS nvarchar(255)) AS [CRSIN],
-    CAST(NULL AS nvarchar(255)) AS [CSRSIN],
+    CAST(NULL AS float) AS [CASIN],
+    CAST(NULL AS float) AS [CRRSIN],
+    CAST(NULL AS float) AS [CRSIN],
+    CAST(NULL AS float) AS [CSRSIN],
     CAST(NULL AS nvarchar(255)) AS [FromDate],
-    CAST(NULL AS nvarchar(255)) AS [NCACIN],
-    CAST(NULL AS nvarchar(255)) AS [NCRCIN],
+    CAST(NULL AS float) AS [NCACIN],
+    CAST(NULL AS float) AS [NCRCIN],
     CAST(NULL AS float) AS [Quantity],
     CAST(NULL AS nvarchar(255)) AS [ToDate]
 FROM AllInvoices a
